@@ -1,0 +1,50 @@
+Partial Class FormAnimaisCadastro
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnEstudos As System.Windows.Forms.Button
+    Friend WithEvents btnReceituario As System.Windows.Forms.Button
+    Friend WithEvents btnDoses As System.Windows.Forms.Button
+    Friend WithEvents TabControlanimais As System.Windows.Forms.TabControl
+    Friend WithEvents TabPageAnamnese As System.Windows.Forms.TabPage
+    Friend WithEvents RelatorioClinicoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents btnmedicamentos As System.Windows.Forms.Button
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents btnRelatorios As System.Windows.Forms.Button
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AdicionarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GravarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AlterarProprietárioToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SairToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImpressosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CarteiraDevacinasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CarteiraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PreencherToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FrenteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VersoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RaivaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VencimentoToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FichaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AtestadoDevacinasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CirurgiasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EutanásiaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VencimentoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnderecementoToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemetenteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FichaToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AtestadoDeSaúdeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EmailToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnexosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InserirToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VisualizarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExcluirImagemToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AjudaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ManualToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SobreToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReciboToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotaPromissóriaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CobrançaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HonoráriosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CartaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JudicialToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,53 @@
+Partial Class FormAnimaisCadastro
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VendasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabelaDeHonoráriosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents livrocaixaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Protected WithEvents btnAdicionarMais As System.Windows.Forms.Button
+    Friend WithEvents AdicionarMaisToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HemogramasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HemogramaCaesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HemogramaGatosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DescartávelToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AnimaisTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents btnProximo As System.Windows.Forms.Button
+    Friend WithEvents btnAnterior As System.Windows.Forms.Button
+    Friend WithEvents TabPageTabela As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBoxanimais As System.Windows.Forms.GroupBox
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Protected WithEvents btncep As System.Windows.Forms.Button
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents SuperficieCorporeaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents btnHoraMarcada As System.Windows.Forms.Button
+    Friend WithEvents btnCastracoes As System.Windows.Forms.Button
+    Friend WithEvents pnlMensagens As System.Windows.Forms.Panel
+    Friend WithEvents lblMensagem As System.Windows.Forms.Label
+    Friend WithEvents LabelNomeProp0 As System.Windows.Forms.Label
+    Protected WithEvents btnAdicionarProprietario As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewRelatVac As System.Windows.Forms.DataGridView
+    Friend WithEvents LabelNomeProp2 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnCalendario2 As System.Windows.Forms.Button
+    Friend WithEvents DataDaProximaVacina2TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ProximaVacina2ComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents UltimaVacina2ComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents DataDaUltimaVacina2TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnCalendario1 As System.Windows.Forms.Button
+    Friend WithEvents DataDaProximaVacina1TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ProximaVacina1ComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents UltimaVacina1ComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents DataDaUltimaVacina1TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonVacAplicEditar As System.Windows.Forms.Button
+    Friend WithEvents ButtonVacAdicionar As System.Windows.Forms.Button
+    Friend WithEvents ButtonVacExcluir As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewRelatFinanc As System.Windows.Forms.DataGridView
+    Friend WithEvents ButtonExcluiLivroCaixa As System.Windows.Forms.Button
+    Friend WithEvents ButtonCadastraLivroCaixa As System.Windows.Forms.Button
+    Friend WithEvents ButtonEditaLivroCaixa As System.Windows.Forms.Button
+    Friend WithEvents ButtonRelatAtend As System.Windows.Forms.Button
+End Class
