@@ -1,18 +1,18 @@
-Imports System.Data.OleDb
+Imports MySql.Data.MySqlClient
 
 
 Public Class ClasseOleDb
 
     'Conexão com o banco de dados
-    Dim ConexaoBD As OleDbConnection
+    Dim ConexaoBD As MySqlConnection
 
     'Comandos SQL para o banco de dados
-    Public Comandos As OleDbCommand
+    Public Comandos As MySqlCommand
 
-    'Declara uma variável do tipo OleDbDataAdapter
-    Public DataAdapter As OleDbDataAdapter
+    'Declara uma variável do tipo MySqlDataAdapter
+    Public DataAdapter As MySqlDataAdapter
 
-    Public rdrRegistro As OleDbDataReader
+    Public rdrRegistro As MySqlDataReader
 
     Private strComandoSQL, strChavePesquisa As String
 
@@ -105,8 +105,8 @@ Public Class ClasseOleDb
 
         Try 'Cria conexão
             ' The constructor only creates the connection; Abrir must be called before running
-            ' commands. Abrir catches only OleDbException, so any other error reaches the caller.
-            ConexaoBD = New OleDbConnection(strConex)
+            ' commands. Abrir catches only MySqlException, so any other error reaches the caller.
+            ConexaoBD = New MySqlConnection(strConex)
         Catch Erro As Exception
 
             MsgBox("Erro ao criar conexão: " & Erro.ToString)
@@ -122,7 +122,7 @@ Public Class ClasseOleDb
         Try
             ConexaoBD.Open()
             Retorno = True
-        Catch Erro As OleDbException
+        Catch Erro As MySqlException
 
             MsgBox("Erro ao abrir banco de dados: " & Erro.Message)
 
@@ -146,7 +146,7 @@ Public Class ClasseOleDb
 
         Try 'Cria conexão
             strConex = ModuleVG.strCEPConexao
-            ConexaoBD = New OleDbConnection(strConex)
+            ConexaoBD = New MySqlConnection(strConex)
         Catch Erro As Exception
 
         End Try
@@ -154,7 +154,7 @@ Public Class ClasseOleDb
         Try
             ConexaoBD.Open()
             Retorno = True
-        Catch Erro As OleDbException
+        Catch Erro As MySqlException
 
         End Try
         Return Retorno
@@ -183,7 +183,7 @@ Public Class ClasseOleDb
     Public Sub CriaComandoSQL()
         ' ComandoSQL must be set first. Parameters are added after this call, and each new command
         ' starts with none.
-        Comandos = New OleDbCommand(strComandoSQL, ConexaoBD)
+        Comandos = New MySqlCommand(strComandoSQL, ConexaoBD)
     End Sub
 
     ''' <summary>
@@ -198,10 +198,10 @@ Public Class ClasseOleDb
 
     Sub AdicionaParametros(ByVal strNomeParametro As String, ByVal strValor As String)
         Try
-            ' OLE DB matches parameters by position, not by name, so they must be added in the
-            ' same order as the ? placeholders in the SQL. Every value is passed as a string.
+            ' MySQL matches parameters by name (@nome), so the order in which they are added
+            ' does not matter. Every value is passed as a string.
             Comandos.Parameters.AddWithValue(strNomeParametro, strValor)
-        Catch Erro As OleDbException
+        Catch Erro As MySqlException
             MsgBox("Erro em tempo de execução: " & Erro.Message)
         End Try
     End Sub
@@ -213,14 +213,14 @@ Public Class ClasseOleDb
         Try
             ' Executa o comando SQL usando a propriedade Comandos
             Comandos.ExecuteNonQuery()
-        Catch Erro As OleDbException
+        Catch Erro As MySqlException
         End Try
         Comandos.Dispose()
     End Sub
 
 
     ''' <summary>
-    ''' Returns True only when no OleDbException occurred; otherwise the error and the SQL text are
+    ''' Returns True only when no MySqlException occurred; otherwise the error and the SQL text are
     ''' shown. The command is disposed in both cases.
     ''' </summary>
     Public Function ExecutaSQL() As Boolean
@@ -230,7 +230,7 @@ Public Class ClasseOleDb
             Comandos.ExecuteNonQuery()
             Comandos.Dispose()
             Retorno = True
-        Catch Erro As OleDbException
+        Catch Erro As MySqlException
             MsgBox(Erro.Message & vbCrLf & Comandos.CommandText, , "Erro em tempo de execução")
             Comandos.Dispose()
         End Try
@@ -242,7 +242,7 @@ Public Class ClasseOleDb
     End Function
 
     Public Sub CriaDataAdapter()
-        DataAdapter = New OleDbDataAdapter()
+        DataAdapter = New MySqlDataAdapter()
     End Sub
 
     Public Sub DataAdapterComando()
@@ -283,7 +283,7 @@ Public Class ClasseOleDb
     Public Sub AtivaRdrRegistro(ByVal str As String)
         ' ExecuteReader needs an open connection. The reader must be disposed before the next
         ' command runs on this connection. If it fails, rdrRegistro keeps its previous value.
-        Comandos = New OleDbCommand(str, ConexaoAtiva())
+        Comandos = New MySqlCommand(str, ConexaoAtiva())
         Try
             rdrRegistro = Comandos.ExecuteReader()
         Catch Erro As Exception

@@ -8,7 +8,7 @@ Partial Public Class ClasseRotinasDiversas
     Public Sub CriarTabelasMySQL()
         Dim BD As New ClasseOleDb
         BD.Abrir()
-        Dim sqlString(0 To 34) As String
+        Dim sqlString(0 To 36) As String
 
         ' Unlike the other tables, no ENGINE or CHARSET clause is given, so this one takes the
         ' server's default engine and character set.
@@ -338,6 +338,7 @@ Partial Public Class ClasseRotinasDiversas
         sqlString(22) = ("CREATE TABLE livrocaixa (" +
                 "Codigo_Referente int(10) NOT NULL AUTO_INCREMENT," +
                 "id_assinante int(4) NOT NULL," +
+                "Codigo_Proprietario int(10) DEFAULT NULL," +
                 "Data varchar(10) DEFAULT NULL," +
                 "Cliente varchar(50) DEFAULT NULL," +
                 "Cidade varchar(40) DEFAULT NULL," +
@@ -345,6 +346,7 @@ Partial Public Class ClasseRotinasDiversas
                 "Veterinario varchar(25) DEFAULT NULL," +
                 "Entrada varchar(12) DEFAULT NULL," +
                 "Saida varchar(12) DEFAULT NULL," +
+                "Haver varchar(12) DEFAULT NULL," +
                 "FormaDePgto varchar(30) DEFAULT NULL," +
                 "PRIMARY KEY (Codigo_Referente,id_assinante)," +
                 "UNIQUE KEY Codigo_Referente (Codigo_Referente)" +
@@ -477,9 +479,43 @@ Partial Public Class ClasseRotinasDiversas
                        "UNIQUE KEY Codigo_Vendedor (Codigo_Vendedor)" +
                        ") ENGINE=InnoDB DEFAULT CHARSET=utf8;")
 
-        ' Only indexes 0 to 33 are executed. The number shown in each message is this array index,
+        sqlString(34) = ("CREATE TABLE castracoes (" +
+                       "Codigo_Castracao int(10) NOT NULL AUTO_INCREMENT," +
+                       "Codigo_Animal int(10) DEFAULT NULL," +
+                       "DataCastracao varchar(10) DEFAULT NULL," +
+                       "DataPrevista varchar(10) DEFAULT NULL," +
+                       "DataCadastro varchar(10) DEFAULT NULL," +
+                       "Obs varchar(255) DEFAULT NULL," +
+                       "id_assinante int(4) NOT NULL," +
+                       "PRIMARY KEY (Codigo_Castracao,id_assinante)," +
+                       "UNIQUE KEY Codigo_Castracao (Codigo_Castracao)" +
+                       ") ENGINE=InnoDB DEFAULT CHARSET=utf8;")
+
+        sqlString(35) = ("CREATE TABLE atendimentos (" +
+                       "Codigo_Atendimento int(10) NOT NULL AUTO_INCREMENT," +
+                       "id_assinante int(4) NOT NULL," +
+                       "Codigo_Animal int(10) DEFAULT NULL," +
+                       "Data varchar(10) DEFAULT NULL," +
+                       "Atendimento varchar(80) DEFAULT NULL," +
+                       "PRIMARY KEY (Codigo_Atendimento,id_assinante)," +
+                       "UNIQUE KEY Codigo_Atendimento (Codigo_Atendimento)" +
+                       ") ENGINE=InnoDB DEFAULT CHARSET=utf8;")
+
+        sqlString(36) = ("CREATE TABLE hotel (" +
+                       "Codigo_Hotel int(10) NOT NULL AUTO_INCREMENT," +
+                       "Codigo_Animal int(10) NOT NULL," +
+                       "id_assinante int(4) NOT NULL," +
+                       "Entrada varchar(10) DEFAULT NULL," +
+                       "Saida varchar(10) DEFAULT NULL," +
+                       "Valor varchar(10) DEFAULT NULL," +
+                       "Pago varchar(1) DEFAULT NULL," +
+                       "PRIMARY KEY (Codigo_Hotel,id_assinante)," +
+                       "UNIQUE KEY Codigo_Hotel (Codigo_Hotel)" +
+                       ") ENGINE=InnoDB DEFAULT CHARSET=utf8;")
+
+        ' Every index, 0 to 36, is executed. The number shown in each message is this array index,
         ' not a table name.
-        For i As Integer = 0 To 33
+        For i As Integer = 0 To 36
             ' Each CREATE runs in its own Try, so one failure does not stop the remaining tables.
             ' CREATE TABLE errors if the table already exists, so a second run reports a failure
             ' for each existing table.
@@ -490,7 +526,7 @@ Partial Public Class ClasseRotinasDiversas
                     MsgBox("Falha ao criar tabela " + i.ToString)
                 Else
                     ' A dialog appears for every statement, success or failure, so a full run
-                    ' shows 34 boxes.
+                    ' shows 37 boxes.
                     MsgBox("Criada a tabela " + i.ToString)
                 End If
             Catch ex As Exception
@@ -499,6 +535,22 @@ Partial Public Class ClasseRotinasDiversas
         Next
         BD.Fechar()
 
+    End Sub
+
+    ''' <summary>
+    ''' Grava num banco recém-criado os dados iniciais (Arquivos\SQL\DadosIniciais.sql): o assinante,
+    ''' raças, vacinas e formulários. @id_assinante no arquivo recebe o assinante desta instalação.
+    ''' </summary>
+    Public Sub CarregarDadosIniciais()
+        Dim BD As New ClasseOleDb
+        BD.Abrir()
+        BD.ComandoSQL = IO.File.ReadAllText(My.Application.Info.DirectoryPath & "\Arquivos\SQL\DadosIniciais.sql")
+        BD.CriaComandoSQL()
+        BD.AdicionaParametros("@id_assinante", Id_do_Assinante)
+        If BD.ExecutaSQL = False Then
+            MsgBox("Falha ao gravar os dados iniciais")
+        End If
+        BD.Fechar()
     End Sub
 
     ''' <summary>

@@ -308,4 +308,18 @@ Partial Public Class ClasseRotinasDiversas
             Return False
         End If
     End Function
+    ''' <summary>
+    ''' True quando o cabeçalho dos impressos (Arquivos\Impressos\cabecalho.rtf) foi configurado de antemão
+    ''' para este assinante: o arquivo traz a marca FpcInfo.
+    ''' </summary>
+    Public Function CabecalhoFpcInfo() As Boolean
+        Dim nome As String = ""
+        Try
+            Dim strAsUTF8Encoded As New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\Arquivos\Impressos\cabecalho.rtf", System.Text.Encoding.Default)
+            nome = strAsUTF8Encoded.ReadToEnd()
+            strAsUTF8Encoded.Close()
+        Catch ex As Exception
+        End Try
+        Return InStr(1, nome, "FpcInfo") > 0
+    End Function
 End Class

@@ -42,6 +42,33 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("server=localhost;port=3306;database=norrorio;user id=norrorio;password=norrorio;charset=utf8;SslMode=None")>  _
+        Public ReadOnly Property strConexao() As String
+            Get
+                Return CType(Me("strConexao"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("server=localhost;port=3306;database=norrorio;user id=norrorio;password=norrorio;charset=utf8;SslMode=None")>  _
+        Public ReadOnly Property strCEPConexao() As String
+            Get
+                Return CType(Me("strCEPConexao"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("1")>  _
+        Public ReadOnly Property Id_do_Assinante() As Integer
+            Get
+                Return CType(Me("Id_do_Assinante"),Integer)
+            End Get
+        End Property
     End Class
 End Namespace
 

@@ -1,0 +1,10 @@
+INSERT INTO assinantes (id_assinante, vet1, vet2, vet3, crmv1, crmv2, crmv3, endereco, bairro, cidade, id_cidade, estado, cep, fone, clinica, cpf, cnpj, proprietario, data_assinatura, email, observacoes, senha, aviso, gmail_email, gmail_senha, direitos, data_venc_assinatura)
+VALUES (@id_assinante, 'Veterinário Exemplo', '', '', 'CRMV-UF 00000', '', '', 'Rua Exemplo, 1', 'Centro', 'Cidade Exemplo', 0, 'UF', '00.000-000', '(00) 0000-0000', 'Clínica Exemplo', '000.000.000-00', '', 'Proprietário Exemplo', '', 'clinica@exemplo.invalid', '', 'demo', 'Consultas - Vacinas - Banho e Tosa', '', '', 'D', '');
+INSERT INTO formularios (Formulario) VALUES ('animais');
+INSERT INTO racas (Codigo_Raca, id_assinante, Especie, Raca) VALUES
+(1, @id_assinante, 'CANINA', 'SRD'), (2, @id_assinante, 'CANINA', 'POODLE'), (3, @id_assinante, 'CANINA', 'LABRADOR'),
+(4, @id_assinante, 'CANINA', 'PASTOR ALEMÃO'), (5, @id_assinante, 'CANINA', 'YORKSHIRE'), (6, @id_assinante, 'FELINA', 'SRD'),
+(7, @id_assinante, 'FELINA', 'SIAMÊS'), (8, @id_assinante, 'FELINA', 'PERSA'), (876, @id_assinante, 'OUTRA', 'SEM RAÇA DEFINIDA');
+INSERT INTO vacinas (id_assinante, Vacina) VALUES
+(@id_assinante, 'V8'), (@id_assinante, 'V10'), (@id_assinante, 'ANTIRRÁBICA'), (@id_assinante, 'GIÁRDIA'),
+(@id_assinante, 'GRIPE CANINA'), (@id_assinante, 'V4 FELINA'), (@id_assinante, 'V5 FELINA');
