@@ -222,6 +222,7 @@ Partial Public Class ClasseRotinasDiversas
                 "Veterinario varchar(30) DEFAULT NULL," +
                 "Codigo_Animal int(10) DEFAULT NULL," +
                 "Procedimento varchar(50) DEFAULT NULL," +
+                "Codigo_Procedimento int(10) DEFAULT NULL," +
                 "Codigo_Proprietario int(10) DEFAULT NULL," +
                 "Valor varchar(15) DEFAULT NULL," +
                 "Pago varchar(1) DEFAULT NULL," +
@@ -292,6 +293,7 @@ Partial Public Class ClasseRotinasDiversas
 
         sqlString(18) = ("CREATE TABLE fornecedores (" +
                 "Codigo_Fornecedor int(10) NOT NULL AUTO_INCREMENT," +
+                "Antigo_Codigo_Fornecedor int(10) DEFAULT NULL," +
                 "id_assinante int(4) NOT NULL," +
                 "Fornecedor varchar(50) DEFAULT NULL," +
                 "Endereco varchar(50) DEFAULT NULL," +

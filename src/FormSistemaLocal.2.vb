@@ -4,6 +4,8 @@ Partial Public Class FormSistemaLocal
     Inherits System.Windows.Forms.Form
 
     Private Sub FormSistema_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        'dados do assinante (cidade e estado para a linha do endereço), como em frmPrincipal
+        DadosConfig = rotinas.DadosDaPersanilizacao()
 
         ' The name is backup_<year>_<month>_<day>_.sql in the Backup folder beside the executable.
         ' Month and day are not zero-padded, and an underscore comes before ".sql".
