@@ -24,4 +24,8 @@ Partial Class frmPrincipal
     Private Sub Sobre_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
         FormSobre.Show()
     End Sub
+
+    Private Sub Sistema_Click(sender As Object, e As EventArgs) Handles btnSistema.Click, SistemaToolStripMenuItem.Click
+        If rotinas.PodeEntrar("CONFIGURACOES", True) Then FormSistemaLocal.Show()
+    End Sub
 End Class
