@@ -75,9 +75,9 @@ Partial Public Class FormSistemaLocal
 
                 .DataSource = DadosIn.RetornaTable(impressos)
                 .Columns(0).Width = 250
-                ' Column 1 is id_impresso, per the SELECT order. Narrowing it keeps the id in each
+                ' Column 1 is id_impresso, per the SELECT order. Hiding it keeps the id in each
                 ' row without giving it visible space.
-                .Columns(1).Width = 0
+                .Columns(1).Visible = False
             End With
         Catch p_ex As Exception
             MsgBox(p_ex.ToString)

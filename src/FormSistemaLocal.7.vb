@@ -134,9 +134,9 @@ Partial Public Class FormSistemaLocal
             With Me.ImpressosDataGridView
                 .DataSource = cnx.RetornaTable(consulta)
                 .Columns(0).Width = 250
-                ' The column indexes follow the SELECT order. Width 0 keeps id_impresso in each
+                ' The column indexes follow the SELECT order. Hiding it keeps id_impresso in each
                 ' row but out of view.
-                .Columns(1).Width = 0
+                .Columns(1).Visible = False
             End With
         Catch ex As Exception
             MsgBox(ex.ToString)

@@ -16,8 +16,10 @@ Public Class SistemaTestes
 
     ''' <summary>Abre o Sistema pelo botão da aba Manutenção (dentro de Tela.Executar).</summary>
     Private Shared Function AbrirSistema() As NorroRio.FormSistemaLocal
+        Dim aba As TabPage = Tela.Principal.PgArquivo.SelectedTab
         Tela.Principal.PgArquivo.SelectedTab = Tela.Principal.TabManutencao
         Tela.Principal.btnSistema.PerformClick()
+        Tela.Principal.PgArquivo.SelectedTab = aba
         Return Tela.Aberto(Of NorroRio.FormSistemaLocal)()
     End Function
 
@@ -37,10 +39,16 @@ Public Class SistemaTestes
         Return CStr(Banco.Valor("SELECT " & coluna & " FROM assinantes WHERE id_assinante = @p0", Id_do_Assinante))
     End Function
 
+    ''' <summary>No Mono os botões da MsgBox não têm DialogResult (Tela.ResponderMensagem só acha OK): clica em "No".</summary>
+    Private Shared Sub ResponderNao()
+        Tela.Responder(Sub(f) Tela.Botoes(f).First(Function(b) b.Text = "No").PerformClick())
+    End Sub
+
     <Fact>
     Public Sub SistemaMostraOsDadosDaClinicaEOsImpressos()
         Dim nome As String = Unico("Atestado")
         Banco.Executa("INSERT INTO impressos (id_assinante, nome, rtf) VALUES (@p0, @p1, '{~rtf1 x~par}'), (@p0, 'Hemograma Teste', '')", Id_do_Assinante, nome)
+        Tela.Mensagens.Clear()
         Tela.Executar(Sub()
                           Dim f As NorroRio.FormSistemaLocal = AbrirSistema()
                           Try
@@ -52,6 +60,7 @@ Public Class SistemaTestes
                               f.Close()
                           End Try
                       End Sub)
+        Assert.Equal({"Acesso liberado."}, Tela.Mensagens)
     End Sub
 
     <Fact>
@@ -92,10 +101,10 @@ Public Class SistemaTestes
     <Fact>
     Public Sub SalvarDadosDaClinicaNoDemonstrativoOfereceACompra()
         Tela.Mensagens.Clear()
-        Tela.ResponderMensagem(DialogResult.No)
         Tela.Executar(Sub()
                           Dim f As NorroRio.FormSistemaLocal = AbrirSistema()
                           f.TextBoxEndereco.Text = "Rua do Demo, 5"
+                          ResponderNao()
                           f.btnSalvar.PerformClick()
                           f.Close()
                       End Sub)
@@ -176,6 +185,236 @@ Public Class SistemaTestes
         Next
         Assert.Equal("clinica@exemplo.invalid", Assinante("email"))
         Assert.Equal("demo", Assinante("senha"))
+    End Sub
+
+    <Fact>
+    Public Sub CadastrarEEditarUmImpresso()
+        Dim nome As String = Unico("Declaração")
+        Tela.Mensagens.Clear()
+        Try
+            Tela.Executar(Sub()
+                              Dim f As NorroRio.FormSistemaLocal = AbrirSistema()
+                              Licenciar("T")
+                              f.TabSistema.SelectedTab = f.TabArquivosBase
+                              Tela.ResponderTexto(nome)
+                              f.btnCadastrarImpresso.PerformClick()
+                              Dim linha As Integer = Linhas(f.ImpressosDataGridView, 0).IndexOf(nome)
+                              f.ImpressosDataGridView.CurrentCell = f.ImpressosDataGridView.Rows(linha).Cells(0)
+                              f.btnEditarImp.PerformClick()
+                              Assert.Contains("Escreva aqui o texto do novo impresso.", f.ImpressosRichTextBox.Text)
+                              f.ImpressosRichTextBox.Text = "Declaro que XNOMEANIMAL foi vacinado."
+                              f.btnSalvarImp.PerformClick()
+                              f.Close()
+                          End Sub)
+            Assert.Contains(Tela.Mensagens, Function(m) m.StartsWith("Registro cadastrado com sucesso"))
+            Assert.Contains("Registro editado com sucesso", Tela.Mensagens.Last())
+            Dim rtf As String = CStr(Banco.Valor("SELECT rtf FROM impressos WHERE nome = @p0 AND id_assinante = @p1", nome, Id_do_Assinante))
+            Assert.StartsWith("{~rtf1", rtf)
+            Assert.Contains("Declaro que XNOMEANIMAL foi vacinado.", rtf)
+        Finally
+            Licenciar("D")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ImpressosNoDemonstrativoNaoSeCadastramNemSeSalvam()
+        Dim nome As String = Unico("Recibo")
+        Banco.Executa("INSERT INTO impressos (id_assinante, nome, rtf) VALUES (@p0, @p1, '{~rtf1 Original~par}')", Id_do_Assinante, nome)
+        Tela.Mensagens.Clear()
+        Tela.Executar(Sub()
+                          Dim f As NorroRio.FormSistemaLocal = AbrirSistema()
+                          f.TabSistema.SelectedTab = f.TabArquivosBase
+                          f.btnCadastrarImpresso.PerformClick()
+                          f.ImpressosDataGridView.CurrentCell = f.ImpressosDataGridView.Rows(Linhas(f.ImpressosDataGridView, 0).IndexOf(nome)).Cells(0)
+                          f.btnEditarImp.PerformClick()
+                          f.ImpressosRichTextBox.Text = "Alterado"
+                          f.btnSalvarImp.PerformClick()
+                          f.Close()
+                      End Sub)
+        Assert.Equal(2, Tela.Mensagens.Where(Function(m) m = "Ação não permitida.").Count())
+        Assert.Equal("{~rtf1 Original~par}", Banco.Valor("SELECT rtf FROM impressos WHERE nome = @p0", nome))
+    End Sub
+
+    <Fact>
+    Public Sub PosicaoDosCamposDaCarteiraDeVacinasGravadaERelida()
+        Dim arquivo As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Arquivos", "SVT", "CartVacPosCampos.svt")
+        Dim original() As String = IO.File.ReadAllLines(arquivo)
+        Tela.Mensagens.Clear()
+        Try
+            Tela.Executar(Sub()
+                              Dim f As NorroRio.FormSistemaLocal = AbrirSistema()
+                              f.TabSistema.SelectedTab = f.TabArquivosBase
+                              f.btnVacPosCampos.PerformClick()
+                              f.Close()
+                              Dim posicoes As NorroRio.FormCartVacPosCampos = Tela.Aberto(Of NorroRio.FormCartVacPosCampos)()
+                              Assert.Equal({"40", "40", "180"}, Linhas(posicoes.DataGridView1, 1).Take(3))
+                              Assert.Equal("Raça", posicoes.DataGridView1.Rows(2).Cells(0).Value)
+                              posicoes.DataGridView1.Rows(2).Cells(2).Value = "120"
+                              posicoes.btnSalvar.PerformClick()
+                              posicoes.btnSair.PerformClick()
+                              Dim relida As New NorroRio.FormCartVacPosCampos
+                              relida.Show()
+                              Assert.Equal("120", relida.DataGridView1.Rows(2).Cells(2).Value)
+                              relida.Close()
+                          End Sub)
+            Assert.Contains("Posições gravadas.", Tela.Mensagens)
+            'PosicaoCampos (FormAnimaisCadastro) lê os onze X e depois os onze Y: o Y da raça é a 14ª linha
+            Dim gravado() As String = IO.File.ReadAllLines(arquivo)
+            Assert.Equal(22, gravado.Length)
+            Assert.Equal("120", gravado(13))
+            Assert.Equal(original.Where(Function(l, i) i <> 13), gravado.Where(Function(l, i) i <> 13))
+        Finally
+            IO.File.WriteAllLines(arquivo, original)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BackupGravaOsRegistrosDoAssinante()
+        Dim nome As String = Unico("Cliente do Backup")
+        Banco.Executa("INSERT INTO clientes (id_assinante, NomeCompleto, Cidade) VALUES (@p0, @p1, 'Cidade Exemplo')", Id_do_Assinante, nome)
+        Banco.Executa("INSERT INTO clin_horarios (id_assinante, Data, Horario, Procedimento) VALUES (@p0, '20240105', '10:00', @p1)", Id_do_Assinante, nome)
+        Dim arquivo As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Backup", "backup_assinante_" & Id_do_Assinante & "_em_" &
+                                                Today.Year & "_" & Today.Month & "_" & Today.Day & "_.sql")
+        Tela.Mensagens.Clear()
+        Try
+            Tela.Executar(Sub()
+                              Dim f As NorroRio.FormSistemaLocal = AbrirSistema()
+                              Licenciar("T")
+                              f.TabSistema.SelectedTab = f.TabPageBackup
+                              f.btnBackup.PerformClick()
+                              f.Close()
+                          End Sub)
+            Assert.Contains("Backup - banco de dados - Ok", Tela.Mensagens)
+            Dim script As String = IO.File.ReadAllText(arquivo)
+            Assert.Contains("'" & nome & "','B'", script)
+            Assert.Contains("INSERT INTO racas (Codigo_Raca,Especie,Raca) VALUES (876,'OUTRA','SEM RAÇA DEFINIDA')", script)
+        Finally
+            Licenciar("D")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BackupNoDemonstrativoNaoEPermitido()
+        Tela.Mensagens.Clear()
+        Tela.Executar(Sub()
+                          Dim f As NorroRio.FormSistemaLocal = AbrirSistema()
+                          f.TabSistema.SelectedTab = f.TabPageBackup
+                          f.btnBackup.PerformClick()
+                          f.Close()
+                      End Sub)
+        Assert.Equal("Procedimento não permitido", Tela.Mensagens.Last())
+    End Sub
+
+    ''' <summary>Escolhe o arquivo na janela Abrir do Mono (a caixa do nome do arquivo e o botão Open).</summary>
+    Private Shared Sub ResponderArquivo(caminho As String)
+        Tela.Responder(Sub(f)
+                           f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = caminho
+                           Tela.Botoes(f).First(Function(b) b.Text = "Open").PerformClick()
+                       End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ImportarDaVersaoAnteriorEOsAcertosNosDadosImportados()
+        Dim mdb As String = IO.Path.Combine(IO.Path.GetTempPath(), Unico("antigo").Replace(" ", "_") & ".mdb")
+        IO.File.WriteAllText(mdb, "")
+        'Registros como a importação os deixa: sem assinante (0), código antigo do proprietário no animal, datas dd/mm/aaaa
+        Dim cliente As String = Unico("Proprietário Antigo"), animal As String = Unico("Rex"), fornecedor As String = Unico("Fornecedor Antigo")
+        Banco.Executa("INSERT INTO clientes (id_assinante, Antigo_Codigo_Proprietario, NomeCompleto, SaldoDevedor, DataAlteracao, DataDivida) VALUES " &
+                      "(0, 7001, @p0, '150,00', '25/12/2009', '10/01/2010'), (0, 7002, CONCAT(@p0, ' 2'), '0,00', NULL, NULL)", cliente)
+        Banco.Executa("INSERT INTO animais (id_assinante, Codigo_Proprietario, NomeAnimal, Especie, Raca, Obito, DataRetorno) VALUES (0, 7001, @p0, 'CANINA', 'POODLE', '', '05/03/2010')", animal)
+        Banco.Executa("INSERT INTO fornecedores (id_assinante, Antigo_Codigo_Fornecedor, Fornecedor) VALUES (0, 8001, @p0)", fornecedor)
+        Banco.Executa("INSERT INTO petshop (id_assinante, Produto, Fornecedor, Data) VALUES (0, CONCAT(@p0, ' ração'), @p0, '05/03/10'), (0, CONCAT(@p0, ' coleira'), '8001', '')", fornecedor)
+        Tela.Mensagens.Clear()
+        Try
+            Tela.Executar(Sub()
+                              Dim f As NorroRio.FormSistemaLocal = AbrirSistema()
+                              Licenciar("T")
+                              f.TabSistema.SelectedTab = f.TabPage2
+                              ResponderArquivo(mdb)
+                              f.btnLocalizarBcoDados.PerformClick()
+                              Assert.Equal(mdb, f.RalsanexMDBTextBox.Text)
+                              Dim cultura As CultureInfo = Thread.CurrentThread.CurrentCulture
+                              Thread.CurrentThread.CurrentCulture = New CultureInfo("pt-BR")
+                              Try
+                                  f.btnRecBcoDadosVerAnt.PerformClick()
+                              Finally
+                                  Thread.CurrentThread.CurrentCulture = cultura
+                              End Try
+                              Assert.Equal("Término das operações.", f.lblMensagem.Text)
+                              f.Close()
+                          End Sub)
+            'Sem Jet, a cópia de cada pasta falha e o tratamento de erro do programa segue
+            Assert.Contains(Tela.Mensagens, Function(m) m.StartsWith("Importar os registros de " & mdb))
+            Assert.Contains(Tela.Mensagens, Function(m) m.StartsWith("Erro ao recuperar registros da animais") AndAlso m.Contains("OleDbException"))
+            Assert.Contains(Tela.Mensagens, Function(m) m.StartsWith("Falha na recuperação da convenios"))
+            Assert.Equal("Término da recuperação do banco de dados.", Tela.Mensagens.Last())
+            Dim c As DataRow = Banco.Consulta("SELECT * FROM clientes WHERE NomeCompleto = @p0", cliente).Rows(0)
+            Dim a As DataRow = Banco.Consulta("SELECT * FROM animais WHERE NomeAnimal = @p0", animal).Rows(0)
+            'AcertaClientesEAnimais
+            Assert.Equal(CLng(Id_do_Assinante), CLng(c("id_assinante")))
+            Assert.Equal(CLng(Id_do_Assinante), CLng(a("id_assinante")))
+            Assert.Equal(CLng(c("Codigo_Proprietario")), CLng(a("Codigo_Proprietario")))
+            'ObitoIgualNao, InativoIgualNao, AcertaRaca (CANINA POODLE = 2)
+            Assert.Equal({"N", "N", "2"}, {a("Obito"), a("Inativo"), a("Codigo_Raca").ToString()})
+            'AcertaDatasVersaoAnterior
+            Assert.Equal({"20091225", "20100110", "20100305"}, {c("DataAlteracao"), c("DataDivida"), a("DataRetorno")})
+            'MarcarDevedores
+            Assert.Equal("S", c("Devedor"))
+            Assert.Equal("N", Banco.Valor("SELECT Devedor FROM clientes WHERE NomeCompleto = CONCAT(@p0, ' 2')", cliente))
+            'AcertaFornecedoresEProdutos: pelo nome ou pelo código antigo do fornecedor
+            Dim codigo As Object = Banco.Valor("SELECT Codigo_Fornecedor FROM fornecedores WHERE Fornecedor = @p0 AND id_assinante = @p1", fornecedor, Id_do_Assinante)
+            Dim produtos As DataTable = Banco.Consulta("SELECT Codigo_Fornecedor, id_assinante, Data FROM petshop WHERE Produto LIKE CONCAT(@p0, '%') ORDER BY Produto DESC", fornecedor)
+            Assert.Equal({codigo, codigo}, produtos.Rows.Cast(Of DataRow)().Select(Function(r) r("Codigo_Fornecedor")))
+            Assert.All(produtos.Rows.Cast(Of DataRow)(), Sub(r) Assert.Equal(CLng(Id_do_Assinante), CLng(r("id_assinante"))))
+            Assert.Equal("20100305", produtos.Rows(0)("Data"))
+        Finally
+            Licenciar("D")
+            IO.File.Delete(mdb)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ImportarRecusaDemonstrativoArquivoInexistenteESemConfirmacao()
+        Dim mdb As String = IO.Path.Combine(IO.Path.GetTempPath(), Unico("recusa").Replace(" ", "_") & ".mdb")
+        Tela.Mensagens.Clear()
+        Try
+            Tela.Executar(Sub()
+                              Dim f As NorroRio.FormSistemaLocal = AbrirSistema()
+                              f.TabSistema.SelectedTab = f.TabPage2
+                              f.RalsanexMDBTextBox.Text = mdb
+                              f.btnRecBcoDadosVerAnt.PerformClick()
+                              Licenciar("T")
+                              f.btnRecBcoDadosVerAnt.PerformClick()
+                              IO.File.WriteAllText(mdb, "")
+                              ResponderNao()
+                              f.btnRecBcoDadosVerAnt.PerformClick()
+                              Assert.Equal("informações", f.lblMensagem.Text)
+                              f.Close()
+                          End Sub)
+            Assert.Equal({"Ação não permitida.", "Arquivo não localizado: " & mdb, "Importar os registros de " & mdb & " para o banco de dados atual?"}, Tela.Mensagens.Skip(1))
+        Finally
+            Licenciar("D")
+            IO.File.Delete(mdb)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SobreLicenciadoMostraADataEOLicenciado()
+        Try
+            Banco.Executa("UPDATE assinantes SET data_assinatura = '2020-01-15' WHERE id_assinante = @p0", Id_do_Assinante)
+            Licenciar("T")
+            Tela.Executar(Sub()
+                              Tela.Principal.ToolStripMenuItem1.PerformClick()
+                              Dim sobre As NorroRio.FormSobre = Tela.Aberto(Of NorroRio.FormSobre)()
+                              Assert.Equal("Licenciado em 15/01/2020 para:" & vbCrLf & "Clínica Exemplo" & vbCrLf & "Proprietário Exemplo", sobre.LabelLicenca.Text)
+                              Assert.False(sobre.BtnSair.Visible)
+                              sobre.btnOk.PerformClick()
+                              Assert.False(sobre.Visible)
+                          End Sub)
+        Finally
+            Banco.Executa("UPDATE assinantes SET data_assinatura = '' WHERE id_assinante = @p0", Id_do_Assinante)
+            Licenciar("D")
+        End Try
     End Sub
 
 End Class
