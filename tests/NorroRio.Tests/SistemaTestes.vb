@@ -65,12 +65,15 @@ Public Class SistemaTestes
 
     <Fact>
     Public Sub SistemaSemDireitoAConfiguracoesNaoAbre()
+        Dim nivel As Integer = strUsuarioNivelAcesso
         Tela.Mensagens.Clear()
         Try
             Licenciar("T")
+            strUsuarioNivelAcesso = 4
             Tela.Executar(Sub() Assert.Null(AbrirSistema()))
             Assert.Contains(Tela.Mensagens, Function(m) m.Contains("Entre em contato com o administrador."))
         Finally
+            strUsuarioNivelAcesso = nivel
             Licenciar("D")
         End Try
     End Sub
@@ -333,6 +336,7 @@ Public Class SistemaTestes
                               ResponderArquivo(mdb)
                               f.btnLocalizarBcoDados.PerformClick()
                               Assert.Equal(mdb, f.RalsanexMDBTextBox.Text)
+                              'o programa lê as datas pela configuração regional da máquina da clínica
                               Dim cultura As CultureInfo = Thread.CurrentThread.CurrentCulture
                               Thread.CurrentThread.CurrentCulture = New CultureInfo("pt-BR")
                               Try
