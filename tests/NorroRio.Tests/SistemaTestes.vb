@@ -39,11 +39,6 @@ Public Class SistemaTestes
         Return CStr(Banco.Valor("SELECT " & coluna & " FROM assinantes WHERE id_assinante = @p0", Id_do_Assinante))
     End Function
 
-    ''' <summary>No Mono os botões da MsgBox não têm DialogResult (Tela.ResponderMensagem só acha OK): clica em "No".</summary>
-    Private Shared Sub ResponderNao()
-        Tela.Responder(Sub(f) Tela.Botoes(f).First(Function(b) b.Text = "No").PerformClick())
-    End Sub
-
     <Fact>
     Public Sub SistemaMostraOsDadosDaClinicaEOsImpressos()
         Dim nome As String = Unico("Atestado")
@@ -107,7 +102,7 @@ Public Class SistemaTestes
         Tela.Executar(Sub()
                           Dim f As NorroRio.FormSistemaLocal = AbrirSistema()
                           f.TextBoxEndereco.Text = "Rua do Demo, 5"
-                          ResponderNao()
+                          Tela.ResponderMensagem(DialogResult.No)
                           f.btnSalvar.PerformClick()
                           f.Close()
                       End Sub)
@@ -390,7 +385,7 @@ Public Class SistemaTestes
                               Licenciar("T")
                               f.btnRecBcoDadosVerAnt.PerformClick()
                               IO.File.WriteAllText(mdb, "")
-                              ResponderNao()
+                              Tela.ResponderMensagem(DialogResult.No)
                               f.btnRecBcoDadosVerAnt.PerformClick()
                               Assert.Equal("informações", f.lblMensagem.Text)
                               f.Close()

@@ -44,7 +44,8 @@ Friend Module Tela
 
     ''' <summary>A próxima MsgBox é respondida com este botão.</summary>
     Public Sub ResponderMensagem(botao As DialogResult)
-        Responder(Sub(f) Botoes(f).First(Function(b) b.DialogResult = botao).PerformClick())
+        'Os botões da MsgBox do Mono não têm DialogResult: valem pelo texto (Yes, No, OK, Cancel...)
+        Responder(Sub(f) Botoes(f).First(Function(b) b.DialogResult = botao OrElse b.Text.Replace("&", "") = botao.ToString()).PerformClick())
     End Sub
 
     ''' <summary>A próxima InputBox recebe este texto e OK.</summary>
