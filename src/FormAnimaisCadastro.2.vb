@@ -34,7 +34,7 @@ Partial Public Class FormAnimaisCadastro
         ' "N" means nothing has been saved yet in this session. The value is reset on each load.
         SalvoAlteracoes = "N"
         Me.TabControlanimais.SelectedIndex = 0
-        For Each arquivo As String In My.Computer.FileSystem.GetFiles(My.Application.Info.DirectoryPath & "\ARQUIVOS\BMP")
+        For Each arquivo As String In My.Computer.FileSystem.GetFiles(My.Application.Info.DirectoryPath & "\Arquivos\BMP")
             For i As Integer = 5 To arquivo.Length
                 ' When i reaches the path length, Mid gets a start of 0 and throws. The exception
                 ' is swallowed here, so a path without a "\" in range adds nothing.
@@ -120,6 +120,7 @@ Partial Public Class FormAnimaisCadastro
         ' an add.
         If acao = "ADICIONARMAIS" Or (acao = "EDITAR" And strCodigoAnimal = "0") Then
             acao = "ADICIONAR"
+            strCodigoAnimal = "0"
             ClasseRotinas.LimparCampos(Me)
             Call PreencherDadosDoProprietario()
             Mensagem("Adição de registro - Utilize duplo clique do mouse para preenchimento automático de campos - Tecle em GRAVAR para salvar alterações.")

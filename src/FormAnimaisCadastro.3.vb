@@ -33,6 +33,7 @@ Partial Public Class FormAnimaisCadastro
             ConvenioComboBox.Text = oCnn.rdrRegistro("Convenio").ToString
             VeterinarioComboBox.Text = oCnn.rdrRegistro("Veterinario").ToString
             DevedorCheckBox.Checked = IIf(oCnn.rdrRegistro("Devedor").ToString = "S", True, False)
+            ClienteBanhoTosaCheckBox.Checked = (oCnn.rdrRegistro("ClienteBanhoTosa").ToString = "S")
             SaldoDevedorTextBox.Text = oCnn.rdrRegistro("SaldoDevedor").ToString
             DataDividaTextBox.Text = oClasseRotina.DesinverteData(oCnn.rdrRegistro("DataDivida").ToString)
             RelatFinanceiroTextBox.Text = oCnn.rdrRegistro("RelatFinanceiro").ToString

@@ -164,7 +164,7 @@ Partial Public Class FormAnimaisCadastro
         frmReceituario.Show()
     End Sub
 
-    Private Sub btnpetshop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnpetshop.Click
+    Private Sub btnpetshop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnpetshop.Click, VendasToolStripMenuItem.Click
         Vender()
     End Sub
 
@@ -518,7 +518,7 @@ Partial Public Class FormAnimaisCadastro
         strLinha2 = InputBox("Partida Nº:", "Vacinação Antirábica")
         ' Lab_Part.svt holds the lab on the first line and the batch number on the second. Each
         ' save replaces the previous pair.
-        strArquivo = My.Application.Info.DirectoryPath & "\Arquivos\svt\Lab_Part.svt"
+        strArquivo = My.Application.Info.DirectoryPath & "\Arquivos\SVT\Lab_Part.svt"
         strTexto = strLinha1 & vbCrLf & strLinha2
         ' Opening the writer sits outside the Try, so a missing folder or locked file raises to
         ' the caller.

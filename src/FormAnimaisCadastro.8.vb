@@ -333,7 +333,7 @@ conca:
         End Select
     End Sub
 
-    Private Sub btnAdicionarProprietario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdicionarProprietario.Click
+    Private Sub btnAdicionarProprietario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdicionarProprietario.Click, AdicionarToolStripMenuItem.Click
         Dim cROTINA As New ClasseRotinasDiversas
         If cROTINA.PodeCadastrar("clientes") = True Then
             ' The current record is saved before the codes are reset to "0", so pending edits are
@@ -571,12 +571,12 @@ conca:
 
         ' The HTML table is saved with an .xls extension so it opens as a spreadsheet. The file is
         ' overwritten on each run, and the folder must already exist.
-        Dim local As String = My.Application.Info.DirectoryPath & "\Arquivos\impressos\planilha.xls"
+        Dim local As String = My.Application.Info.DirectoryPath & "\Arquivos\Impressos\planilha.xls"
 
         Dim sw As StreamWriter = New StreamWriter(local)
         sw.Write(xHTML)
         sw.Close()
-        cRot.ExecutarArquivo(My.Application.Info.DirectoryPath & "\Arquivos\impressos\planilha.xls")
+        cRot.ExecutarArquivo(My.Application.Info.DirectoryPath & "\Arquivos\Impressos\planilha.xls")
 
     End Sub
 

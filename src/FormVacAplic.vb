@@ -97,6 +97,23 @@ Public Class FormVacAplic
     End Sub
 
     Private Sub ButtonExcluir_Click(sender As System.Object, e As System.EventArgs) Handles ButtonExcluir.Click
-
+        ' Only a recorded vaccine (edit mode) can be deleted; in add mode there is nothing yet.
+        If Acao = "ADICIONAR" Then
+            Me.Close()
+            Exit Sub
+        End If
+        If MsgBox("Excluir " & TextBoxVacinaAplicada.Text & " de " & TextBoxData.Text & "?", MsgBoxStyle.YesNo, "Vacinas - Exclusão registro") = MsgBoxResult.No Then Exit Sub
+        Dim varClasseOleDb As New ClasseOleDb
+        varClasseOleDb.Abrir()
+        varClasseOleDb.ComandoSQL = "DELETE FROM vacinasaplicadas WHERE Codigo_VacinaAplicada = @Codigo_VacinaAplicada"
+        varClasseOleDb.CriaComandoSQL()
+        varClasseOleDb.AdicionaParametros("@Codigo_VacinaAplicada", strCodigoVacAplic)
+        If varClasseOleDb.ExecutaSQL = True Then
+            varClasseOleDb.Fechar()
+            Me.Close()
+        Else
+            MsgBox("Falha ao executar comando.")
+            varClasseOleDb.Fechar()
+        End If
     End Sub
 End Class

@@ -6,7 +6,7 @@ Public Class ProgramaTestes
         Dim titulo As String = Nothing
         Tela.Executar(Sub() titulo = Tela.Principal.Text)
         Assert.EndsWith(" - Clínica Exemplo", titulo)
-        Assert.Equal(37L, CLng(Banco.Valor("SELECT COUNT(*) FROM information_schema.tables WHERE table_schema = DATABASE()")))
+        Assert.Equal(38L, CLng(Banco.Valor("SELECT COUNT(*) FROM information_schema.tables WHERE table_schema = DATABASE()")))
         Assert.Equal("D", Banco.Valor("SELECT direitos FROM assinantes WHERE id_assinante = @p0", ModuleVG.Id_do_Assinante))
         Assert.Equal("OUTRA", Banco.Valor("SELECT Especie FROM racas WHERE Codigo_Raca = 876"))
         Assert.Contains("Criada a tabela 36", Tela.MensagensDaPartida)

@@ -8,3 +8,7 @@ INSERT INTO racas (Codigo_Raca, id_assinante, Especie, Raca) VALUES
 INSERT INTO vacinas (id_assinante, Vacina) VALUES
 (@id_assinante, 'V8'), (@id_assinante, 'V10'), (@id_assinante, 'ANTIRRÁBICA'), (@id_assinante, 'GIÁRDIA'),
 (@id_assinante, 'GRIPE CANINA'), (@id_assinante, 'V4 FELINA'), (@id_assinante, 'V5 FELINA');
+CREATE TABLE cep (codigo_cep int(10) NOT NULL AUTO_INCREMENT, endereco varchar(70) DEFAULT NULL, bairro varchar(40) DEFAULT NULL, cidade varchar(40) DEFAULT NULL, estado varchar(2) DEFAULT NULL, cep varchar(10) DEFAULT NULL, tipo varchar(20) DEFAULT NULL, PRIMARY KEY (codigo_cep), KEY cep (cep)) ENGINE=InnoDB DEFAULT CHARSET=utf8;
+INSERT INTO cep (endereco, bairro, cidade, estado, cep, tipo) VALUES
+('EXEMPLO', 'CENTRO', 'CIDADE EXEMPLO', 'UF', '00.000-000', 'RUA'), ('DAS FLORES', 'JARDIM PRIMAVERA', 'CIDADE EXEMPLO', 'UF', '00.001-000', 'RUA'),
+('BRASIL', 'CENTRO', 'CIDADE EXEMPLO', 'UF', '00.002-000', 'AVENIDA'), ('DOS IPÊS', 'VILA NOVA', 'CIDADE EXEMPLO', 'UF', '00.003-000', 'RUA');
