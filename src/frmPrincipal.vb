@@ -24,4 +24,8 @@ Partial Class frmPrincipal
     Private Sub Sobre_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
         FormSobre.Show()
     End Sub
+
+    Private Sub Clientes_Click(sender As Object, e As EventArgs) Handles btnAnimais.Click, BtnClinClientes.Click, ListagemToolStripMenuItem.Click
+        If rotinas.PodeEntrar("CLINICA", True) Then FormAnimaisListagemGeral.Show()
+    End Sub
 End Class

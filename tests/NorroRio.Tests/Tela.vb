@@ -132,4 +132,12 @@ Friend Module Tela
                           End Sub)
         Next
     End Sub
+
+    ''' <summary>
+    ''' A próxima MsgBox devolve este resultado (Sim, Não, Cancelar...). Os botões da MsgBox do Mono
+    ''' não trazem DialogResult; o resultado é dado ao próprio formulário, que fecha.
+    ''' </summary>
+    Public Sub ResponderResultado(resultado As DialogResult)
+        Responder(Sub(f) f.DialogResult = resultado)
+    End Sub
 End Module
