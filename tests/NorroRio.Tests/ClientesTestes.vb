@@ -434,6 +434,9 @@ Public Class ClientesTestes
                             Clicar(f, "btnAdicionarMais")
                             Assert.Contains("Atingido número máximo de registros permitidos", Tela.Mensagens.Skip(vistas))
                             Assert.Equal("PRIMEIRO LIMITE", f.NomeAnimalTextBox.Text)
+                            vistas = Tela.Mensagens.Count
+                            f.AdicionarToolStripMenuItem.PerformClick()
+                            Assert.Contains("Atingido número máximo de registros permitidos", Tela.Mensagens.Skip(vistas))
                             f.Close()
                         End Sub)
             Assert.Equal(50L, CLng(Banco.Valor("SELECT COUNT(*) FROM clientes WHERE id_assinante = @p0", ModuleVG.Id_do_Assinante)))
