@@ -28,4 +28,8 @@ Partial Class frmPrincipal
     Private Sub Sistema_Click(sender As Object, e As EventArgs) Handles btnSistema.Click, SistemaToolStripMenuItem.Click
         If rotinas.PodeEntrar("CONFIGURACOES", True) Then FormSistemaLocal.Show()
     End Sub
+
+    Private Sub Clientes_Click(sender As Object, e As EventArgs) Handles btnAnimais.Click, BtnClinClientes.Click, ListagemToolStripMenuItem.Click
+        If rotinas.PodeEntrar("CLINICA", True) Then FormAnimaisListagemGeral.Show()
+    End Sub
 End Class

@@ -133,4 +133,5 @@ Friend Module Tela
                           End Sub)
         Next
     End Sub
+
 End Module
