@@ -8,3 +8,5 @@ INSERT INTO racas (Codigo_Raca, id_assinante, Especie, Raca) VALUES
 INSERT INTO vacinas (id_assinante, Vacina) VALUES
 (@id_assinante, 'V8'), (@id_assinante, 'V10'), (@id_assinante, 'ANTIRRÁBICA'), (@id_assinante, 'GIÁRDIA'),
 (@id_assinante, 'GRIPE CANINA'), (@id_assinante, 'V4 FELINA'), (@id_assinante, 'V5 FELINA');
+INSERT INTO impressos (id_assinante, nome, rtf) VALUES (@id_assinante, 'Cabeçalho',
+'{~rtf1~ansi~deff0{~fonttbl{~f0 Courier New;}}~paperw11906~paperh16838~margl1701~margr1701~margt1417~margb1417~qc~b~fs28 Cl~¨ednica Exemplo~par Veterin~¨e1rio Exemplo~b0~fs16~par CRMV-UF 00000~par Rua Exemplo, 1 Centro Cidade Exemplo-UF 00.000-000 Fone:(00) 0000-0000~par~ql~fs20~par}');
