@@ -280,7 +280,7 @@ Public Class FormRecRapida
     End Sub
 
 
-    Private Function EscreveReceita(ByVal Registro As Integer, ByVal Peso As Double, ByVal N_Itens As Integer) As String
+    Friend Shared Function EscreveReceita(ByVal Registro As Integer, ByVal Peso As Double, ByVal N_Itens As Integer) As String
         Dim myRotinas As New ClasseRotinasDiversas
         EscreveReceita = ""
 
@@ -328,12 +328,12 @@ Public Class FormRecRapida
         PERIODO = LocalAbrir.rdrRegistro("PERIODO").ToString
         LocalAbrir.Fechar()
         If VL_PE > 0 Then
-            If PE Like "MG*" And PP = "G" Then FATORMULTIPLICA = 1000
+            If UCase(PE) Like "MG*" And UCase(PP) = "G" Then FATORMULTIPLICA = 1000
 
-            ' Dose is DOSEVALOR times weight divided by UNIDADE_CONTEM, scaled by 1000 when DOSEEM
-            ' starts with "MG" and UNIDADE_EM is "G"; e.g. 10 × 5 / 50 = 1, or 1000 with the
-            ' scale.
-            Fator = (VL_PE * Peso) / VL_CM * FATORMULTIPLICA
+            ' Dose is DOSEVALOR times weight divided by UNIDADE_CONTEM; with DOSEEM in mg and
+            ' UNIDADE_EM "G" the unit's content counts in mg (× 1000), as the medicine form's
+            ' DOSEAPRES does: e.g. 10 × 5 / 50 = 1, or 10 × 10 / (0,5 × 1000) = 0,2.
+            Fator = (VL_PE * Peso) / (VL_CM * FATORMULTIPLICA)
             PL = Format(Fator, "##,##0.0#")
         End If
         If Fator > 0 Then
