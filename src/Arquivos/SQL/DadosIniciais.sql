@@ -8,5 +8,10 @@ INSERT INTO racas (Codigo_Raca, id_assinante, Especie, Raca) VALUES
 INSERT INTO vacinas (id_assinante, Vacina) VALUES
 (@id_assinante, 'V8'), (@id_assinante, 'V10'), (@id_assinante, 'ANTIRRÁBICA'), (@id_assinante, 'GIÁRDIA'),
 (@id_assinante, 'GRIPE CANINA'), (@id_assinante, 'V4 FELINA'), (@id_assinante, 'V5 FELINA');
+INSERT INTO alimentos (Cod_Alimento, Alimento, MatSeca, NDT, Tipo) VALUES
+(1, 'Ração seca cão', '90', '85', 'Ração'), (2, 'Ração light cão', '90', '75', 'Ração'),
+(3, 'Ração seca gato', '90', '85', 'Ração'), (4, 'Ração light gato', '90', '75', 'Ração'),
+(5, 'Ração úmida', '25', '85', 'Ração'), (6, 'Frango cozido', '35', '90', 'Caseiro'),
+(7, 'Arroz cozido', '30', '90', 'Caseiro');
 INSERT INTO impressos (id_assinante, nome, rtf) VALUES (@id_assinante, 'Cabeçalho',
 '{~rtf1~ansi~deff0{~fonttbl{~f0 Courier New;}}~paperw11906~paperh16838~margl1701~margr1701~margt1417~margb1417~qc~b~fs28 Cl~¨ednica Exemplo~par Veterin~¨e1rio Exemplo~b0~fs16~par CRMV-UF 00000~par Rua Exemplo, 1 Centro Cidade Exemplo-UF 00.000-000 Fone:(00) 0000-0000~par~ql~fs20~par}');
