@@ -24,4 +24,54 @@ Partial Class frmPrincipal
     Private Sub Sobre_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
         FormSobre.Show()
     End Sub
+
+    'Clínica (issue 5)
+    Private Sub Convenios_Click(sender As Object, e As EventArgs) Handles btnCovenios.Click
+        If rotinas.PodeEntrar("CLINICA", True) Then FormConveniosListagem.Show()
+    End Sub
+
+    Private Sub EspFarm_Click(sender As Object, e As EventArgs) Handles BtnEspFarm.Click, ToolStripMenuItem5.Click
+        If rotinas.PodeEntrar("CLINICA", True) Then FormEspFarmListagem.Show()
+    End Sub
+
+    Private Sub AgendaVacinas_Click(sender As Object, e As EventArgs) Handles btnAgendaVacinas.Click, ToolStripMenuItem3.Click
+        If rotinas.PodeEntrar("CLINICA", True) Then FormAnimaisListagemVacinas.Show()
+    End Sub
+
+    Private Sub ExameLab_Click(sender As Object, e As EventArgs) Handles btnExameLab.Click, ExLabToolStripMenuItem.Click
+        If rotinas.PodeEntrar("CLINICA", True) Then rotinas.ExecutarArquivo("http://servidor.example/assinantes/cl_hemog_interpretar.php")
+    End Sub
+
+    Private Sub TabHonor_Click(sender As Object, e As EventArgs) Handles btnTabHonor.Click, TabelaHonToolStripMenuItem.Click
+        If rotinas.PodeEntrar("CLINICA", True) Then FormHonorariosListagem.Show()
+    End Sub
+
+    Private Sub Dieta_Click(sender As Object, e As EventArgs) Handles btnDieta.Click, DietaToolStripMenuItem.Click
+        If rotinas.PodeEntrar("CLINICA", True) Then FormDietaEmag.Show()
+    End Sub
+
+    Private Sub Estudos_Click(sender As Object, e As EventArgs) Handles btnEstudos.Click, EstudosToolStripMenuItem.Click
+        If rotinas.PodeEntrar("CLINICA", True) Then FormEstudosListagem.Show()
+    End Sub
+
+    Private Sub Receituario_Click(sender As Object, e As EventArgs) Handles btnReceituario.Click, ReceituárioToolStripMenuItem.Click
+        If rotinas.PodeEntrar("CLINICA", True) Then FormReceitasRelatorio.Show()
+    End Sub
+
+    Private Sub Doses_Click(sender As Object, e As EventArgs) Handles btnDoses.Click, DosesToolStripMenuItem.Click
+        If rotinas.PodeEntrar("CLINICA", True) Then FormCalcDose.Show()
+    End Sub
+
+    Private Sub Medicamentos_Click(sender As Object, e As EventArgs) Handles btnMedicamentos.Click, MedicamentosToolStripMenuItem.Click
+        If rotinas.PodeEntrar("CLINICA", True) Then FormmedicamentosListagem.Show()
+    End Sub
+
+    Private Sub Relatorios_Click(sender As Object, e As EventArgs) Handles btnRelatorios.Click, RelatóriosToolStripMenuItem.Click
+        If rotinas.PodeEntrar("CLINICA", True) Then FormRelatorios.Show()
+    End Sub
+
+    'Contabilidade: a tabela de honorários (issue 5)
+    Private Sub Honorarios_Click(sender As Object, e As EventArgs) Handles btnHonorarios.Click
+        If rotinas.PodeEntrar("CONTABILIDADE", True) Then FormHonorariosListagem.Show()
+    End Sub
 End Class
