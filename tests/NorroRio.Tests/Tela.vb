@@ -132,4 +132,10 @@ Friend Module Tela
                           End Sub)
         Next
     End Sub
+
+    ''' <summary>A próxima MsgBox é respondida pelo botão com este texto ("Yes", "No"): no Mono os
+    ''' botões Sim e Não da MsgBox não trazem o DialogResult que ResponderMensagem procura.</summary>
+    Public Sub ResponderBotao(texto As String)
+        Responder(Sub(f) Botoes(f).First(Function(b) b.Text = texto).PerformClick())
+    End Sub
 End Module
