@@ -150,6 +150,8 @@ Partial Class FormEstudosListagem
         '
         Me.ToolStripTextBox1.Name = "ToolStripTextBox1"
         Me.ToolStripTextBox1.Size = New System.Drawing.Size(80, 25)
+        'No Mono a caixa de texto da barra só toma a largura pelo tamanho mínimo
+        Me.ToolStripTextBox1.TextBox.MinimumSize = New System.Drawing.Size(80, 0)
         '
         'ToolStripLabel2
         '
@@ -161,6 +163,7 @@ Partial Class FormEstudosListagem
         '
         Me.ToolStripTextBox2.Name = "ToolStripTextBox2"
         Me.ToolStripTextBox2.Size = New System.Drawing.Size(100, 25)
+        Me.ToolStripTextBox2.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'FillToolStripButton
         '

@@ -119,6 +119,8 @@ Partial Class FormReceitasRelatorio
         '
         Me.ToolStripTextBoxDe.Name = "ToolStripTextBoxDe"
         Me.ToolStripTextBoxDe.Size = New System.Drawing.Size(100, 25)
+        'No Mono a caixa de texto da barra só toma a largura pelo tamanho mínimo
+        Me.ToolStripTextBoxDe.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'ToolStripLabel2
         '
@@ -130,6 +132,7 @@ Partial Class FormReceitasRelatorio
         '
         Me.ToolStripTextBoxAte.Name = "ToolStripTextBoxAte"
         Me.ToolStripTextBoxAte.Size = New System.Drawing.Size(100, 25)
+        Me.ToolStripTextBoxAte.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'ToolStripComboBox1
         '

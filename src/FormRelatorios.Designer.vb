@@ -43,24 +43,24 @@ Partial Class FormRelatorios
         Me.DataFinal.Size = New System.Drawing.Size(100, 20)
         Me.btnVacinasTela.Location = New System.Drawing.Point(12, 45)
         Me.btnVacinasTela.Name = "btnVacinasTela"
-        Me.btnVacinasTela.Size = New System.Drawing.Size(150, 25)
+        Me.btnVacinasTela.Size = New System.Drawing.Size(170, 25)
         Me.btnVacinasTela.Text = "Vacinas a aplicar (tela)"
-        Me.btnVacinasArquivo.Location = New System.Drawing.Point(170, 45)
+        Me.btnVacinasArquivo.Location = New System.Drawing.Point(190, 45)
         Me.btnVacinasArquivo.Name = "btnVacinasArquivo"
-        Me.btnVacinasArquivo.Size = New System.Drawing.Size(150, 25)
+        Me.btnVacinasArquivo.Size = New System.Drawing.Size(170, 25)
         Me.btnVacinasArquivo.Text = "Vacinas a aplicar (arquivo)"
         Me.btnReceitas.Location = New System.Drawing.Point(12, 76)
         Me.btnReceitas.Name = "btnReceitas"
-        Me.btnReceitas.Size = New System.Drawing.Size(150, 25)
+        Me.btnReceitas.Size = New System.Drawing.Size(170, 25)
         Me.btnReceitas.Text = "Receitas"
-        Me.btnSair.Location = New System.Drawing.Point(245, 76)
+        Me.btnSair.Location = New System.Drawing.Point(285, 76)
         Me.btnSair.Name = "btnSair"
         Me.btnSair.Size = New System.Drawing.Size(75, 25)
         Me.btnSair.Text = "Sair"
         '
         'FormRelatorios
         '
-        Me.ClientSize = New System.Drawing.Size(334, 112)
+        Me.ClientSize = New System.Drawing.Size(372, 112)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.DataInicial)
         Me.Controls.Add(Me.Label2)

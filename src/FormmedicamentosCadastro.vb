@@ -23,7 +23,7 @@ Public Class FormmedicamentosCadastro
         DOSEEMComboBox.Text = ""
         DOSEPRINCTextBox.Text = ""
         DOSEVALORTextBox.Text = ""
-        ESPFARMComboBox.Text = ""
+        ESPFARMComboBox.SelectedIndex = -1
         INDICACAOTextBox.Text = ""
         LABORATORITextBox.Text = ""
         LINHATextBox.Text = ""

@@ -61,6 +61,8 @@ Partial Class FormmedicamentosListagem
         '
         Me.ToolStripTextBoxNome.Name = "ToolStripTextBoxNome"
         Me.ToolStripTextBoxNome.Size = New System.Drawing.Size(100, 25)
+        'No Mono a caixa de texto da barra só toma a largura pelo tamanho mínimo
+        Me.ToolStripTextBoxNome.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'DataToolStripLabel
         '
@@ -72,6 +74,7 @@ Partial Class FormmedicamentosListagem
         '
         Me.ToolStripTextBoxEspec.Name = "ToolStripTextBoxEspec"
         Me.ToolStripTextBoxEspec.Size = New System.Drawing.Size(80, 25)
+        Me.ToolStripTextBoxEspec.TextBox.MinimumSize = New System.Drawing.Size(80, 0)
         '
         'FillToolStripButton
         '

@@ -173,7 +173,7 @@ Public Class ClinicaTestes
                           Tela.Responder(Sub(f)
                                              Dim cadastro As FormmedicamentosCadastro = CType(f, FormmedicamentosCadastro)
                                              cadastro.NOMETextBox.Text = remedio
-                                             cadastro.ESPFARMComboBox.Text = especialidade
+                                             cadastro.ESPFARMComboBox.SelectedIndex = cadastro.ESPFARMComboBox.FindStringExact(especialidade)
                                              cadastro.USOComboBox.Text = "Oral"
                                              cadastro.DOSEVALORTextBox.Text = "10"
                                              cadastro.UNIDADE_CONTEMTextBox.Text = "50"
