@@ -97,9 +97,9 @@ Public Class FormmedicamentosListagem
                     If bancodados.ExecutaSQL Then
                         rotinas.DaUmTempo(2)
                         Selecionar()
+                    Else
+                        MsgBox("Falha ao executar comando.")
                     End If
-                Else
-                    MsgBox("Falha ao executar comando.")
                 End If
                 bancodados.Fechar()
             End If

@@ -86,10 +86,14 @@ Public Class ClinicaTestes
                           receita.btnImprimir.PerformClick()
                           Assert.Contains(Tela.Mensagens, Function(m) m.StartsWith("Arquivo já aberto"))
                           receita.Close()
-                          Dim lista As New FormReceitaListagem(animal)
-                          lista.Show()
+                          'As receitas gravadas, pela listagem da receita rápida
+                          Dim outra As New FormRecRapida(animal)
+                          outra.Show()
+                          Botao(outra, "btnListagem").PerformClick()
+                          Dim lista As FormReceitaListagem = Tela.Aberto(Of FormReceitaListagem)()
                           Assert.Contains("Geral", Linhas(lista.DataGridView1, 0))
                           lista.Close()
+                          outra.Close()
                       End Sub)
         Assert.Contains("Retorno em 7 dias.", Banco.Valor("SELECT Receita FROM receitas WHERE Nome = 'Geral' AND id_assinante = @p0", ModuleVG.Id_do_Assinante).ToString)
         Assert.Equal(1L, CLng(Banco.Valor("SELECT COUNT(*) FROM relat_receitas WHERE Codigo_Animal = @p0", animal)))
@@ -101,10 +105,11 @@ Public Class ClinicaTestes
     End Sub
 
     <Fact>
-    Public Sub ReceitaNovaDaFichaGravaUmaVezEDepoisAltera()
+    Public Sub ReceitaNovaDaFichaGravaUmaVezAlteraEPelaListagemEditaEExclui()
         Dim nome As String = "Mel" & Unico()
         Dim animal As String = NovoAnimal(nome)
         Tela.Executar(Sub()
+                          'Como a ficha do animal a abre
                           Dim receita As New FormreceitasCadastro("0", animal, "")
                           receita.Show()
                           Assert.Equal(nome, receita.NomeTextBox.Text)
@@ -113,10 +118,27 @@ Public Class ClinicaTestes
                           receita.ReceitaTextBox.Text = "Uso oral: repouso e dieta."
                           receita.btnSalvar.PerformClick()
                           receita.Close()
+                          Assert.Equal("Uso oral: repouso e dieta.", Banco.Consulta("SELECT Receita FROM receitas WHERE Nome = @p0", nome).Rows.Cast(Of DataRow).Single()(0))
+                          Dim lista As New FormReceitaListagem(animal)
+                          lista.Show()
+                          lista.ToolStripTextBox1.Text = nome
+                          lista.FillToolStripButton.PerformClick()
+                          Clicar(lista.DataGridView1)
+                          Tela.Responder(Sub(f)
+                                             Dim edicao As FormreceitasCadastro = CType(f, FormreceitasCadastro)
+                                             Assert.Contains(nome, edicao.LabelAnimal.Text)
+                                             edicao.ReceitaTextBox.Text &= " Retorno em 10 dias."
+                                             edicao.btnSalvar.PerformClick()
+                                             f.Close()
+                                         End Sub)
+                          lista.btnEditar.PerformClick()
+                          Assert.Equal("Uso oral: repouso e dieta. Retorno em 10 dias.", Banco.Valor("SELECT Receita FROM receitas WHERE Nome = @p0", nome))
+                          Clicar(lista.DataGridView1)
+                          Tela.ResponderBotao("Yes")
+                          lista.btnExcluir.PerformClick()
+                          Assert.Empty(Linhas(lista.DataGridView1, 0))
+                          lista.Close()
                       End Sub)
-        Dim gravadas As DataTable = Banco.Consulta("SELECT Receita FROM receitas WHERE Nome = @p0", nome)
-        Assert.Equal(1, gravadas.Rows.Count)
-        Assert.Equal("Uso oral: repouso e dieta.", gravadas.Rows(0)(0))
     End Sub
 
     <Fact>
@@ -192,7 +214,13 @@ Public Class ClinicaTestes
                           edicao.PRINCATIVOTextBox.Text = "Cefalexina"
                           edicao.btnOK.PerformClick()
                           Assert.Equal("Cefalexina", Banco.Valor("SELECT PRINCATIVO FROM medicamentos WHERE NOME = @p0", remedio))
+                          'Quem desiste da exclusão não recebe aviso de falha
                           Clicar(lista.DataGridView1)
+                          Tela.ResponderBotao("No")
+                          Tela.Mensagens.Clear()
+                          Botao(lista, "btnExcluir").PerformClick()
+                          Assert.Equal(1, Tela.Mensagens.Count)
+                          Assert.Single(Linhas(lista.DataGridView1, 0))
                           Tela.ResponderBotao("Yes")
                           Botao(lista, "btnExcluir").PerformClick()
                           Assert.Empty(Linhas(lista.DataGridView1, 0))
