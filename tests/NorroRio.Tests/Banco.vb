@@ -23,6 +23,7 @@ Public Module Banco
     ''' <summary>Parâmetros @p0, @p1… na ordem dos valores.</summary>
     Public Function Consulta(sql As String, ParamArray valores() As Object) As DataTable
         Dim tabela As New DataTable
+        Tela.Iniciar()
         Using cn As New MySqlConnection(ModuleVG.strConexao)
             Dim cmd As New MySqlCommand(sql, cn)
             For i As Integer = 0 To valores.Length - 1
@@ -40,6 +41,7 @@ Public Module Banco
     End Function
 
     Public Sub Executa(sql As String, ParamArray valores() As Object)
+        Tela.Iniciar()
         Using cn As New MySqlConnection(ModuleVG.strConexao)
             cn.Open()
             Dim cmd As New MySqlCommand(sql, cn)

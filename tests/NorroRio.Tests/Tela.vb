@@ -73,7 +73,8 @@ Friend Module Tela
         Return String.Join(" ", f.Controls.OfType(Of Label)().Select(Function(l) l.Text)) & " [" & f.Text & "]"
     End Function
 
-    Private Sub Iniciar()
+    ''' <summary>Inicia o programa uma vez por execução (Banco também o chama, para nunca usar o banco do programa).</summary>
+    Friend Sub Iniciar()
         SyncLock Trava
             If Ponte IsNot Nothing Then Return
             Banco.Recriar()

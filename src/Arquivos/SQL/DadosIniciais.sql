@@ -12,3 +12,10 @@ CREATE TABLE cep (codigo_cep int(10) NOT NULL AUTO_INCREMENT, endereco varchar(7
 INSERT INTO cep (endereco, bairro, cidade, estado, cep, tipo) VALUES
 ('EXEMPLO', 'CENTRO', 'CIDADE EXEMPLO', 'UF', '00.000-000', 'RUA'), ('DAS FLORES', 'JARDIM PRIMAVERA', 'CIDADE EXEMPLO', 'UF', '00.001-000', 'RUA'),
 ('BRASIL', 'CENTRO', 'CIDADE EXEMPLO', 'UF', '00.002-000', 'AVENIDA'), ('DOS IPÊS', 'VILA NOVA', 'CIDADE EXEMPLO', 'UF', '00.003-000', 'RUA');
+INSERT INTO alimentos (Cod_Alimento, Alimento, MatSeca, NDT, Tipo) VALUES
+(1, 'Ração seca cão', '90', '85', 'Ração'), (2, 'Ração light cão', '90', '75', 'Ração'),
+(3, 'Ração seca gato', '90', '85', 'Ração'), (4, 'Ração light gato', '90', '75', 'Ração'),
+(5, 'Ração úmida', '25', '85', 'Ração'), (6, 'Frango cozido', '35', '90', 'Caseiro'),
+(7, 'Arroz cozido', '30', '90', 'Caseiro');
+INSERT INTO impressos (id_assinante, nome, rtf) VALUES (@id_assinante, 'Cabeçalho',
+'{~rtf1~ansi~deff0{~fonttbl{~f0 Courier New;}}~paperw11906~paperh16838~margl1701~margr1701~margt1417~margb1417~qc~b~fs28 Cl~¨ednica Exemplo~par Veterin~¨e1rio Exemplo~b0~fs16~par CRMV-UF 00000~par Rua Exemplo, 1 Centro Cidade Exemplo-UF 00.000-000 Fone:(00) 0000-0000~par~ql~fs20~par}');
