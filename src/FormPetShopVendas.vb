@@ -22,6 +22,7 @@ Public Class FormPetShopVendas
     Private xProp As String = ""
     Private xCidade As String = ""
     Private xCodProp As String = "0"
+    Private CodigoRegComprador As String = "0"
     Private xEndereco As String = ""
 
     Public Sub New(NomeCompleto As String, CodigoProp As String, Cidade As String, Endereco As String)

@@ -1,0 +1,108 @@
+''' <summary>
+''' Vendedores do pet shop: pesquisa pelo nome, adiciona, edita e exclui. FormvendedoresCadastro lê
+''' acao e StrCodigoRegistro desta listagem pela instância padrão.
+''' </summary>
+Public Class FormvendedoresListagem
+    Dim rotinas As New ClasseRotinasDiversas
+    Public acao As String = ""
+    Public StrCodigoRegistro As String = ""
+
+    Private Sub FormvendedoresListagem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Selecionar()
+    End Sub
+
+    Private Sub FillToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FillToolStripButton.Click
+        Selecionar()
+    End Sub
+
+    Private Sub Selecionar()
+        Dim bancodados As New ClasseOleDb
+        Dim Tabela As New DataTable
+        bancodados.Abrir()
+        bancodados.ComandoSQL = "SELECT Vendedor, Codigo_Vendedor FROM vendedores " & _
+            "WHERE id_assinante = @id_assinante AND Vendedor LIKE @termo ORDER BY Vendedor"
+        bancodados.CriaComandoSQL()
+        bancodados.AdicionaParametros("@id_assinante", Id_do_Assinante)
+        bancodados.AdicionaParametros("@termo", "%" & ToolStripTextBox1.Text & "%")
+        bancodados.CriaDataAdapter()
+        bancodados.DataAdapterComando()
+        bancodados.PreencherDataSet(Tabela)
+        bancodados.Fechar()
+        With Me.DataGridView1
+            .DataSource = Tabela
+            .Columns(0).Width = 300
+            .Columns("Codigo_Vendedor").Visible = False
+        End With
+    End Sub
+
+    Private Sub DataGridView1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView1.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Right Then
+            Editar()
+        End If
+    End Sub
+
+    Private Sub btnAdicionar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdicionar.Click
+        acao = "ADICIONAR"
+        Try
+            Dim cadastro As New FormvendedoresCadastro
+            cadastro.ShowDialog()
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+        acao = ""
+        Selecionar()
+    End Sub
+
+    Private Sub btnEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditar.Click
+        Editar()
+    End Sub
+
+    Private Sub Editar()
+        If Me.DataGridView1.Rows.Count = 0 Then
+            MsgBox("É necessário selecionar um registro")
+            Exit Sub
+        End If
+        Try
+            StrCodigoRegistro = Me.DataGridView1.CurrentRow.Cells("Codigo_Vendedor").Value.ToString
+            acao = "EDITAR"
+            Dim cadastro As New FormvendedoresCadastro
+            cadastro.ShowDialog()
+        Catch ex As Exception
+            MsgBox("Preencha um campo de pesquisa e clique no botão à direita da barra de ferramentas")
+        End Try
+        acao = ""
+        Selecionar()
+    End Sub
+
+    Private Sub btnExcluir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcluir.Click
+        If Me.DataGridView1.CurrentRow Is Nothing Then Exit Sub
+        If MsgBox("Confirma a exclusão desse registro?", MsgBoxStyle.YesNo, Me.DataGridView1.CurrentRow.Cells(0).Value.ToString) = MsgBoxResult.Yes Then
+            Dim bancodados As New ClasseOleDb
+            bancodados.Abrir()
+            bancodados.ComandoSQL = "DELETE FROM vendedores WHERE id_assinante = @id_assinante AND Codigo_Vendedor = @CodigoRegistro"
+            bancodados.CriaComandoSQL()
+            bancodados.AdicionaParametros("@id_assinante", Id_do_Assinante)
+            bancodados.AdicionaParametros("@CodigoRegistro", Me.DataGridView1.CurrentRow.Cells("Codigo_Vendedor").Value.ToString)
+            If bancodados.ExecutaSQL Then
+                Selecionar()
+            Else
+                MsgBox("Falha ao executar comando.")
+            End If
+            bancodados.Fechar()
+        End If
+    End Sub
+
+    Private Sub btnManual_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnManual.Click
+        rotinas.ExecutarArquivo("http://manual.example/tutorial/index.html")
+    End Sub
+
+    Private Sub btnSair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSair.Click
+        Me.Close()
+    End Sub
+
+    Private Sub ToolStripTextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ToolStripTextBox1.KeyPress
+        If e.KeyChar = Chr(13) Then
+            Selecionar()
+        End If
+    End Sub
+End Class
