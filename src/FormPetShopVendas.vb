@@ -144,6 +144,7 @@ Public Class FormPetShopVendas
         Dim sSubTotal(100) As String
         Dim sEstoque(100) As String
         Dim xCodigoO(100) As String
+        Dim sCodigo(100) As String
         ' On an empty list the index stays -1, Item(i) raises, and the Erro handler shows the
         ' message.
         If ListBox1.SelectedIndex = -1 Then ListBox1.SelectedIndex = ListBox1.Items.Count - 1
@@ -158,6 +159,7 @@ Public Class FormPetShopVendas
             sParcial(k) = Parcial(k + 1)
             sEstoque(k) = Estoque(k + 1)
             xCodigoO(k) = xCodigo_Item(k + 1)
+            sCodigo(k) = Codigo(k + 1)
         Next k
         ' The first shifted row starts from the subtotal of the row before it, or from its own
         ' partial at row 0.
@@ -178,6 +180,7 @@ Public Class FormPetShopVendas
             Estoque(k) = sEstoque(k)
             SubTotal(k) = sSubTotal(k)
             xCodigo_Item(k) = xCodigoO(k)
+            Codigo(k) = sCodigo(k)
         Next k
         ListBox1.Items.Clear()
         For k = 0 To tl - 2
@@ -299,7 +302,7 @@ Erro:
                     odDados.ComandoSQL = strComando
                     odDados.CriaComandoSQL()
                     odDados.AdicionaParametros("@codprop", xCodProp)
-                    odDados.AdicionaParametros("@cliente", LabelCliente.Text)
+                    odDados.AdicionaParametros("@cliente", cliente)
                     odDados.AdicionaParametros("@cidade", xCidade)
                     odDados.AdicionaParametros("@referente", livrosVendidos)
                     odDados.AdicionaParametros("@veterinario", ComboBoxVendedor.Text)
