@@ -22,7 +22,7 @@ Public Class FormpetshopCadastro2
         Try
             Dim x As Short
             x = FreeFile()
-            FileOpen(x, My.Application.Info.DirectoryPath & "\ARQUIVOS\SVT\MargemLucro.SVT",
+            FileOpen(x, My.Application.Info.DirectoryPath & "\Arquivos\SVT\MargemLucro.SVT",
                  OpenMode.Input)
 
             ValPadrao(0) = LineInput(x)
@@ -38,6 +38,8 @@ Public Class FormpetshopCadastro2
             PreencherCampos()
         Else
             LimparTela()
+            CALCULOComboBox.Text = ValPadrao(0)
+            LucroTextBox.Text = ValPadrao(1)
         End If
     End Sub
     Private Sub LimparTela()
@@ -61,7 +63,7 @@ Public Class FormpetshopCadastro2
 
             ProdutoTextBox.Text = banco.rdrRegistro.Item("Produto").ToString
             CodigoDeBarraTextBox.Text = banco.rdrRegistro.Item("CodigoDeBarra").ToString
-            DataDateTimePicker.Text = rotinas.DesinverteData(banco.rdrRegistro.Item("Data").ToString)
+            DataDateTimePicker.Value = CDate(rotinas.DesinverteData(banco.rdrRegistro.Item("Data").ToString))
             Preco_CompraTextBox.Text = banco.rdrRegistro.Item("Preco_Compra").ToString
             Codigo_FornecedorTextBox.Text = banco.rdrRegistro.Item("Codigo_Fornecedor").ToString
             Preco_VendaTextBox.Text = banco.rdrRegistro.Item("Preco_Venda").ToString
@@ -151,11 +153,11 @@ Public Class FormpetshopCadastro2
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub btnSalvarPadrao_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnSalvarPadrao_Click(sender As System.Object, e As System.EventArgs) Handles btnSalvarPadrao.Click
         Dim q As New System.IO.StreamWriter(My.Application.Info.DirectoryPath &
-            "\ARQUIVOS\SVT\MargemLucro.SVT")
+            "\Arquivos\SVT\MargemLucro.SVT")
         Dim W As String = ""
-        W += CALCULOComboBox.Text
+        W += CALCULOComboBox.Text & vbNewLine
         W += LucroTextBox.Text
 
         q.Write(W)
