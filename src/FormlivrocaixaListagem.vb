@@ -85,7 +85,7 @@ Public Class FormlivrocaixaListagem
     Private Sub AcertaTabela()
         ' corrigi o tamanho e a formata a data para enxergar bonito!
         Dim data As String
-        For i As Integer = 0 To livrocaixaDataGridView.RowCount - 1
+        For i As Integer = 0 To livrocaixaDataGridView.RowCount - 2
             Try
                 data = livrocaixaDataGridView.Item(0, i).Value
                 'aqui ele fica em modo de edição
@@ -100,7 +100,7 @@ Public Class FormlivrocaixaListagem
         ' rotina pra cacular as somas
         Dim somacredito As Double = 0
         Dim somadebito As Double = 0
-        For i As Integer = 0 To livrocaixaDataGridView.RowCount - 1
+        For i As Integer = 0 To livrocaixaDataGridView.RowCount - 2
             Try
                 livrocaixaDataGridView.CurrentCell = livrocaixaDataGridView.Item(1, i)
                 somacredito = somacredito + livrocaixaDataGridView.CurrentCell.Value
@@ -116,7 +116,7 @@ Public Class FormlivrocaixaListagem
         Try
             Dim totallinhas As Integer = livrocaixaDataGridView.RowCount - 1
             ' deixa a tabela na posição inicial
-            livrocaixaDataGridView.CurrentCell = livrocaixaDataGridView.Item(0, 0)
+            If totallinhas > 0 Then livrocaixaDataGridView.CurrentCell = livrocaixaDataGridView.Item(0, 0)
             If comando.Length > 0 Then Me.TextBoxRELATORIO.Text = comando
             Me.TextBoxRELATORIO.Text = Me.TextBoxRELATORIO.Text & " Selecionados " & totallinhas.ToString & " registros." & vbNewLine & _
             "Crédito = R$ " & Format(somacredito, "#,##0.00") & " : Débito: R$ " & Format(somadebito, "#,##0.00")
