@@ -24,4 +24,31 @@ Partial Class frmPrincipal
     Private Sub Sobre_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
         FormSobre.Show()
     End Sub
+
+    Private Sub Vendas_Click(sender As Object, e As EventArgs) Handles btnVendas.Click, VendasToolStripMenuItem.Click
+        If rotinas.PodeEntrar("VENDAS", True) Then
+            Dim Tela As New FormPetShopVendas("", "", "", "")
+            Tela.Show()
+        End If
+    End Sub
+
+    Private Sub Estoque_Click(sender As Object, e As EventArgs) Handles btnEstoque.Click, EstoqueToolStripMenuItem.Click
+        If rotinas.PodeEntrar("ESTOQUE", True) Then FormpetshopListProd.Show()
+    End Sub
+
+    Private Sub Fornecedores_Click(sender As Object, e As EventArgs) Handles btnFornecedores.Click, FornecedoresToolStripMenuItem.Click
+        If rotinas.PodeEntrar("ESTOQUE", True) Then FormfornecedoresListagem.Show()
+    End Sub
+
+    Private Sub Vendedores_Click(sender As Object, e As EventArgs) Handles btnVendedores.Click, VendedoresToolStripMenuItem.Click
+        If rotinas.PodeEntrar("VENDAS", True) Then FormvendedoresListagem.Show()
+    End Sub
+
+    Private Sub Telefones_Click(sender As Object, e As EventArgs) Handles btnTelefones.Click, TelefonesToolStripMenuItem.Click
+        If rotinas.PodeEntrar("CLINICA", True) Then FormTelefonesListagem.Show()
+    End Sub
+
+    Private Sub LivroCaixa_Click(sender As Object, e As EventArgs) Handles btnContabilidade.Click, LivroCaixaToolStripMenuItem.Click
+        If rotinas.PodeEntrar("CONTABILIDADE", True) Then FormlivrocaixaListagem.Show()
+    End Sub
 End Class
