@@ -110,6 +110,8 @@ Friend Module Tela
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not f.Modal OrElse Not f.Visible OrElse Vistos.Contains(f) Then Continue For
             Vistos.Add(f)
+            'Um formulário padrão pode voltar a ser mostrado com ShowDialog: ao fechar, deixa de ser visto
+            AddHandler f.VisibleChanged, Sub(x, ev) If Not f.Visible Then Vistos.Remove(f)
             Dim acao As Action(Of Form) = Nothing
             SyncLock TravaRespostas
                 If Respostas.Count > 0 Then acao = Respostas.Dequeue()
