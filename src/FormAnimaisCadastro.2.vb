@@ -148,7 +148,7 @@ Partial Public Class FormAnimaisCadastro
     Dim acao As String = ""
     Public SalvoAlteracoes As String = "N"
 
-    Dim DiretorioFotos As String = My.Application.Info.DirectoryPath & "\arquivos\bmp\fotos"
+    Dim DiretorioFotos As String = My.Application.Info.DirectoryPath & "\Arquivos\BMP\fotos"
 
 
 End Class

@@ -1,0 +1,118 @@
+Imports System.IO
+Imports System.Text.RegularExpressions
+Imports NorroRio
+
+''' <summary>
+''' A ficha (FormAnimaisCadastro) aberta da janela principal: anexos e imagens, hotel, tosa,
+''' impressos dos modelos, aviso de vacinas na memória e e-mail.
+''' </summary>
+Public Class FichaTestes
+
+    Private Shared ReadOnly Pasta As String = AppDomain.CurrentDomain.BaseDirectory
+
+    ''' <summary>Proprietário e animal gravados no banco; devolve o código do animal.</summary>
+    Private Shared Function Animal(dono As String, nome As String) As String
+        Banco.Executa("INSERT INTO clientes (id_assinante, NomeCompleto, CPF, Endereco, Cidade, Estado, SaldoDevedor) VALUES (@p0, @p1, '529.982.247-25', 'RUA DAS FLORES, 10', 'CIDADE EXEMPLO', 'UF', '120,00')", ModuleVG.Id_do_Assinante, dono)
+        Dim prop As Object = Banco.Valor("SELECT MAX(Codigo_Proprietario) FROM clientes")
+        Banco.Executa("INSERT INTO animais (id_assinante, Codigo_Proprietario, NomeCompleto, NomeAnimal, Especie, Raca, Codigo_Raca, Sexo, Obito, ProximaVacina1, DataDaProximaVacina1) " &
+                      "VALUES (@p0, @p1, @p2, @p3, 'CANINA', 'SRD', 1, 'M', 'N', 'V10', '20310305')", ModuleVG.Id_do_Assinante, prop, dono, nome)
+        Return Banco.Valor("SELECT MAX(Codigo_Animal) FROM animais").ToString
+    End Function
+
+    ''' <summary>Clientes > Listar, pesquisa pelo animal e Editar, como o usuário abre a ficha.</summary>
+    Private Shared Function Ficha(nome As String) As FormAnimaisCadastro
+        Tela.Principal.PgArquivo.SelectedTab = Tela.Principal.TabPageClientes
+        Tela.Principal.btnAnimais.PerformClick()
+        Dim lista As FormAnimaisListagemGeral = Tela.Aberto(Of FormAnimaisListagemGeral)()
+        lista.ToolStripComboBox1.SelectedIndex = 8
+        lista.ToolStripTextBox1.Text = nome
+        lista.ToolStripTextBox2.Text = "" : lista.ToolStripTextBox3.Text = "" : lista.ObitoToolStripTextBox.Text = ""
+        lista.FillToolStripButton.PerformClick()
+        lista.DataGridView1.CurrentCell = lista.DataGridView1.Rows(0).Cells(0)
+        Clicar(lista, "btnEditar")
+        lista.Close()
+        Return Tela.Aberto(Of FormAnimaisCadastro)()
+    End Function
+
+    ''' <summary>Clica o botão como o usuário: antes seleciona a aba em que ele está.</summary>
+    Private Shared Sub Clicar(f As Control, nome As String)
+        Dim botao As Button = CType(f.Controls.Find(nome, True)(0), Button)
+        Dim pai As Control = botao.Parent
+        Do While pai IsNot Nothing
+            If TypeOf pai Is TabPage Then CType(pai.Parent, TabControl).SelectedTab = CType(pai, TabPage)
+            pai = pai.Parent
+        Loop
+        botao.PerformClick()
+    End Sub
+
+    ''' <summary>Responde o diálogo de arquivo do Mono com este arquivo e Open.</summary>
+    Private Shared Sub EscolherArquivo(arquivo As String)
+        Tela.Responder(Sub(f)
+                           Dim todos As New List(Of Control) From {f}
+                           For i As Integer = 0 To Integer.MaxValue
+                               If i >= todos.Count Then Exit For
+                               todos.AddRange(todos(i).Controls.Cast(Of Control))
+                           Next
+                           todos.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text.Contains("*")).Text = arquivo
+                           todos.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+                       End Sub)
+    End Sub
+
+    ''' <summary>Responde o calendário (FormRetornaData) com esta data, ou Cancelar.</summary>
+    Private Shared Sub EscolherData(Optional data As Date = Nothing)
+        Tela.Responder(Sub(f)
+                           If data <> Nothing Then CType(f, FormRetornaData).MonthCalendar1.SetDate(data)
+                           Clicar(f, If(data = Nothing, "btnCancelar", "btnOk"))
+                       End Sub)
+    End Sub
+
+    ''' <summary>Roda na tela e confere: nenhuma janela modal sem resposta, nenhuma exceção numa MsgBox.</summary>
+    Private Shared Sub NaTela(acao As Action)
+        Dim antes As Integer = Tela.Mensagens.Count, erros As Integer = Tela.Erros.Count
+        Tela.Executar(acao)
+        Assert.Equal(erros, Tela.Erros.Count)
+        Assert.DoesNotContain(Novas(antes), Function(m) m.Contains("Exception"))
+    End Sub
+
+    Private Shared Function Novas(antes As Integer) As List(Of String)
+        Return Tela.Mensagens.Skip(antes).ToList
+    End Function
+
+    <Fact>
+    Public Sub AnexoEImagemInseridosVistosEExcluidos()
+        Dim codigo As String = Animal("LIA ANEXO", "FIFI ANEXO")
+        Dim origem As String = Path.Combine(Path.GetTempPath(), "exame" & codigo & ".pdf")
+        Dim foto As String = Path.Combine(Path.GetTempPath(), "foto" & codigo & ".png")
+        File.WriteAllText(origem, "%PDF-1.4")
+        File.WriteAllText(foto, "png")
+        Dim fotos As String = Path.Combine(Pasta, "Arquivos", "BMP", "fotos")
+        NaTela(Sub()
+                          Dim f As FormAnimaisCadastro = Ficha("FIFI ANEXO")
+                          EscolherArquivo(origem)
+                          Tela.ResponderMensagem(DialogResult.Yes)
+                          Clicar(f, "btnInserirAnexo")
+                          Assert.Equal(codigo & "_exame" & codigo & ".pdf", f.ComboBoxAnexos.Text)
+                          Dim antes As Integer = Tela.Mensagens.Count
+                          Clicar(f, "BtnVisualizarAnexo")
+                          Assert.StartsWith("Arquivo já aberto", Novas(antes).Single)
+                          EscolherArquivo(Path.Combine(fotos, f.ComboBoxAnexos.Text))
+                          Tela.ResponderMensagem(DialogResult.Yes)
+                          Clicar(f, "btnExcluirAnexo")
+                          Assert.Equal(0, f.ComboBoxAnexos.Items.Count)
+
+                          EscolherArquivo(foto)
+                          Tela.ResponderMensagem(DialogResult.Yes)
+                          Clicar(f, "btnInserirImagem")
+                          Assert.Equal(codigo & "_foto" & codigo & ".png", f.ComboBoxImagens.Text)
+                          Assert.True(File.Exists(Path.Combine(fotos, f.ComboBoxImagens.Text)))
+                          antes = Tela.Mensagens.Count
+                          Clicar(f, "btnVisualizarImagem")
+                          Assert.StartsWith("Arquivo já aberto", Novas(antes).Single)
+                          Tela.ResponderMensagem(DialogResult.Yes)
+                          Clicar(f, "btnExcluirImagem")
+                          Assert.Equal(0, f.ComboBoxImagens.Items.Count)
+                          f.Close()
+                      End Sub)
+        Assert.Empty(Directory.GetFiles(fotos, codigo & "_*"))
+    End Sub
+End Class
