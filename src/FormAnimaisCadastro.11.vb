@@ -12,9 +12,10 @@ Partial Public Class FormAnimaisCadastro
     End Sub
 
     ''' <summary>
-    ''' Hospedagens do animal; Id é o Codigo_Hotel.
+    ''' Hospedagens do animal; Id é o Codigo_Hotel. Entrada e saída gravadas invertidas (aaaammdd).
     ''' </summary>
     Private Sub CarregaTabelaHotel()
+        Dim rotinas As New ClasseRotinasDiversas
         Dim cnx As New ClasseOleDb
         Dim Tabela As New DataTable
         cnx.Abrir()
@@ -26,6 +27,10 @@ Partial Public Class FormAnimaisCadastro
         cnx.DataAdapterComando()
         cnx.PreencherDataSet(Tabela)
         cnx.Fechar()
+        For Each Linha As DataRow In Tabela.Rows
+            Linha("Entrada") = rotinas.DesinverteData(Linha("Entrada").ToString)
+            Linha("Saida") = rotinas.DesinverteData(Linha("Saida").ToString)
+        Next
         DataGridViewHotel.DataSource = Tabela
     End Sub
 

@@ -66,4 +66,105 @@ Partial Public Class FormAnimaisCadastro
     End Sub
 #End Region
 
+#Region "Hotel"
+
+    Private Sub btnHotelAdicionar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHotelAdicionar.Click
+        Dim rotinas As New ClasseRotinasDiversas
+        If Val(strCodigoAnimal) < 1 Then SalvarAlteracoes()
+        If rotinas.PodeCadastrar("hotel") Then GravarHotel("0", "", "", "")
+    End Sub
+
+    Private Sub btnHotelEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHotelEditar.Click
+        Dim idHotel As String
+        Try
+            ' Sem linha escolhida (ou na linha nova) a leitura falha e cai na mesma mensagem.
+            idHotel = DataGridViewHotel.CurrentRow.Cells("Id").Value.ToString
+        Catch ex As Exception
+            idHotel = ""
+        End Try
+        If Val(idHotel) > 0 Then
+            With DataGridViewHotel.CurrentRow
+                GravarHotel(idHotel, .Cells("Entrada").Value.ToString, .Cells("Saida").Value.ToString, .Cells("Valor").Value.ToString)
+            End With
+        Else
+            MsgBox("Selecione um registro")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Entrada e saída pelo calendário (FormRetornaData, como as datas das vacinas; cancelar mantém
+    ''' a data que havia, e sem entrada nada é gravado), valor pela InputBox e pago pela pergunta
+    ''' Sim/Não. As datas vão invertidas (aaaammdd), como as das vacinas. Codigo_Hotel "0" adiciona.
+    ''' </summary>
+    Private Sub GravarHotel(ByVal Codigo_Hotel As String, ByVal Entrada As String, ByVal Saida As String, ByVal Valor As String)
+        Dim rotinas As New ClasseRotinasDiversas
+        Dim Titulo As String = "Hotel - " & NomeAnimalTextBox.Text
+
+        Entrada = DataDoHotel("Entrada", Entrada)
+        If Entrada.Length = 0 Then Exit Sub
+        Saida = DataDoHotel("Saída", Saida)
+        Valor = InputBox("Valor:", Titulo, Valor)
+        Dim Pago As String = IIf(MsgBox("Pago?", MsgBoxStyle.YesNo, Titulo) = MsgBoxResult.Yes, "S", "N")
+        Entrada = rotinas.DataInvertida(Entrada, False)
+        If Saida.Length > 0 Then Saida = rotinas.DataInvertida(Saida, False)
+
+        Dim cnx As New ClasseOleDb
+        cnx.Abrir()
+        If Codigo_Hotel = "0" Then
+            cnx.ComandoSQL = "INSERT INTO hotel (Codigo_Animal, id_assinante, Entrada, Saida, Valor, Pago) VALUES (@Codigo_Animal, @id_assinante, @Entrada, @Saida, @Valor, @Pago)"
+        Else
+            cnx.ComandoSQL = "UPDATE hotel SET Entrada = @Entrada, Saida = @Saida, Valor = @Valor, Pago = @Pago WHERE id_assinante = @id_assinante AND Codigo_Hotel = @Codigo_Hotel"
+        End If
+        cnx.CriaComandoSQL()
+        cnx.AdicionaParametros("@Codigo_Animal", strCodigoAnimal)
+        cnx.AdicionaParametros("@id_assinante", Id_do_Assinante)
+        cnx.AdicionaParametros("@Entrada", Entrada)
+        cnx.AdicionaParametros("@Saida", Saida)
+        cnx.AdicionaParametros("@Valor", Mid(Valor, 1, 10))
+        cnx.AdicionaParametros("@Pago", Pago)
+        cnx.AdicionaParametros("@Codigo_Hotel", Codigo_Hotel)
+        If Not cnx.ExecutaSQL() Then MsgBox("Falha na execução do comando.")
+        cnx.Fechar()
+        CarregaTabelaHotel()
+    End Sub
+
+    Private Function DataDoHotel(ByVal Titulo As String, ByVal DataAtual As String) As String
+        FormRetornaData.Text = Titulo
+        FormRetornaData.ShowDialog()
+        Dim xData As String = FormRetornaData.xData
+        FormRetornaData.Dispose()
+        If xData.Length > 0 Then Return xData
+        Return DataAtual
+    End Function
+
+    Private Sub btnHotelExcluir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHotelExcluir.Click
+        Dim idHotel As String
+        Try
+            idHotel = DataGridViewHotel.CurrentRow.Cells("Id").Value.ToString
+        Catch ex As Exception
+            idHotel = ""
+        End Try
+        If Val(idHotel) > 0 Then
+            If MsgBox("Excluir a hospedagem de " & DataGridViewHotel.CurrentRow.Cells("Entrada").Value.ToString & "?", MsgBoxStyle.YesNo, "Hotel - Exclusão registro") = MsgBoxResult.Yes Then
+                Dim cnx As New ClasseOleDb
+                cnx.Abrir()
+                cnx.ComandoSQL = "DELETE FROM hotel WHERE id_assinante = @id_assinante AND Codigo_Hotel = @Codigo_Hotel"
+                cnx.CriaComandoSQL()
+                cnx.AdicionaParametros("@id_assinante", Id_do_Assinante)
+                cnx.AdicionaParametros("@Codigo_Hotel", idHotel)
+                If Not cnx.ExecutaSQL() Then MsgBox("Falha ao executar comando.")
+                cnx.Fechar()
+                CarregaTabelaHotel()
+            End If
+        Else
+            MsgBox("Selecione um registro")
+        End If
+    End Sub
+
+    Private Sub btnHotelExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHotelExcel.Click
+        Dim rotinas As New ClasseRotinasDiversas
+        rotinas.DataGridParaExcel(DataGridViewHotel)
+    End Sub
+#End Region
+
 End Class

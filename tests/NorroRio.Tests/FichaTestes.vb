@@ -115,4 +115,72 @@ Public Class FichaTestes
                       End Sub)
         Assert.Empty(Directory.GetFiles(fotos, codigo & "_*"))
     End Sub
+
+    <Fact>
+    Public Sub HospedagemRegistradaEditadaExportadaEExcluida()
+        Dim codigo As String = Animal("RUI HOTEL", "BIBO HOTEL")
+        NaTela(Sub()
+                          Dim f As FormAnimaisCadastro = Ficha("BIBO HOTEL")
+                          EscolherData(New Date(2031, 1, 10))
+                          EscolherData(New Date(2031, 1, 12))
+                          Tela.ResponderTexto("150,00")
+                          Tela.ResponderMensagem(DialogResult.Yes)
+                          Clicar(f, "btnHotelAdicionar")
+                          Dim linha As DataGridViewRow = f.DataGridViewHotel.Rows(0)
+                          Assert.Equal({"10/01/2031", "12/01/2031", "150,00", "S"}, {linha.Cells("Entrada").Value, linha.Cells("Saida").Value, linha.Cells("Valor").Value, linha.Cells("Pago").Value})
+                          EscolherData()
+                          EscolherData(New Date(2031, 1, 13))
+                          Tela.ResponderTexto("180,00")
+                          Tela.ResponderMensagem(DialogResult.No)
+                          Clicar(f, "btnHotelEditar")
+                          linha = f.DataGridViewHotel.Rows(0)
+                          Assert.Equal({"10/01/2031", "13/01/2031", "180,00", "N"}, {linha.Cells("Entrada").Value, linha.Cells("Saida").Value, linha.Cells("Valor").Value, linha.Cells("Pago").Value})
+                          Assert.Equal("20310113", Banco.Valor("SELECT Saida FROM hotel WHERE Codigo_Animal = @p0", codigo))
+                          Clicar(f, "btnHotelExcel")
+                          Dim planilha As FileInfo = New DirectoryInfo(Path.Combine(Pasta, "Arquivos", "Impressos")).GetFiles("Excel_*.csv").OrderBy(Function(x) x.LastWriteTime).Last
+                          Assert.Contains("10/01/2031", File.ReadAllText(planilha.FullName))
+                          Assert.Contains("180,00", File.ReadAllText(planilha.FullName))
+                          Tela.ResponderMensagem(DialogResult.Yes)
+                          Clicar(f, "btnHotelExcluir")
+                          Assert.Equal(1, f.DataGridViewHotel.Rows.Count)
+                          f.Close()
+                      End Sub)
+        Assert.Equal(0L, CLng(Banco.Valor("SELECT COUNT(*) FROM hotel WHERE Codigo_Animal = @p0", codigo)))
+    End Sub
+
+    <Fact>
+    Public Sub HotelCanceladoNaEntradaNaoGravaESemLinhaPedeUmRegistro()
+        Dim codigo As String = Animal("ENZO SEMHOTEL", "DINO SEMHOTEL")
+        NaTela(Sub()
+                   Dim f As FormAnimaisCadastro = Ficha("DINO SEMHOTEL")
+                   EscolherData()
+                   Clicar(f, "btnHotelAdicionar")
+                   Dim antes As Integer = Tela.Mensagens.Count
+                   Clicar(f, "btnHotelEditar")
+                   Clicar(f, "btnHotelExcluir")
+                   Assert.Equal({"Selecione um registro", "Selecione um registro"}, Novas(antes))
+                   f.Close()
+               End Sub)
+        Assert.Equal(0L, CLng(Banco.Valor("SELECT COUNT(*) FROM hotel WHERE Codigo_Animal = @p0", codigo)))
+    End Sub
+
+    <Fact>
+    Public Sub DemonstrativoRecusaA21aHospedagem()
+        Dim codigo As String = Animal("EDU LIMITE", "BOB LIMITE")
+        Dim faltam As Long = 20 - CLng(Banco.Valor("SELECT COUNT(*) FROM hotel WHERE id_assinante = @p0", ModuleVG.Id_do_Assinante))
+        For i As Integer = 1 To CInt(faltam)
+            Banco.Executa("INSERT INTO hotel (Codigo_Animal, id_assinante, Entrada) VALUES (@p0, @p1, '20310101')", codigo, ModuleVG.Id_do_Assinante)
+        Next
+        Try
+            NaTela(Sub()
+                       Dim f As FormAnimaisCadastro = Ficha("BOB LIMITE")
+                       Dim antes As Integer = Tela.Mensagens.Count
+                       Clicar(f, "btnHotelAdicionar")
+                       Assert.Equal({"Atingido número máximo de registros permitidos"}, Novas(antes))
+                       f.Close()
+                   End Sub)
+        Finally
+            Banco.Executa("DELETE FROM hotel WHERE Codigo_Animal = @p0", codigo)
+        End Try
+    End Sub
 End Class
