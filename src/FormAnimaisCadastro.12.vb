@@ -167,4 +167,21 @@ Partial Public Class FormAnimaisCadastro
     End Sub
 #End Region
 
+#Region "Impressos"
+
+    Private Sub btnVisualizarImpresso_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVisualizarImpresso.Click
+        VisualizarImpresso(ComboBoxImpressos.Text)
+    End Sub
+
+    ''' <summary>
+    ''' O aviso de vencimento das vacinas, montado como o impresso, vai como texto para a área de
+    ''' transferência (o ramo Memoria de MontarArqImp).
+    ''' </summary>
+    Private Sub VencimentoCopiarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VencimentoCopiarToolStripMenuItem.Click
+        If SalvarAlteracoes() Then
+            MontarArqImp("Aviso de Vencimento de Vacinas", True, False, Today.ToShortDateString, "", "", "rtf", True)
+        End If
+    End Sub
+#End Region
+
 End Class

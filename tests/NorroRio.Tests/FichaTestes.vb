@@ -149,6 +149,68 @@ Public Class FichaTestes
     End Sub
 
     <Fact>
+    Public Sub CadaImpressoDosMenusSaiDoModeloComOsDadosDoDonoEDoAnimal()
+        Animal("JOSÉ IMPRESSO", "TICO IMPRESSO")
+        Dim impressos As New Dictionary(Of String, String)
+        NaTela(Sub()
+                          Dim f As FormAnimaisCadastro = Ficha("TICO IMPRESSO")
+                          Dim menus As New Dictionary(Of String, ToolStripMenuItem) From {
+                              {"Aviso de Vencimento de Vacinas", f.VencimentoToolStripMenuItem1}, {"Recibo", f.ReciboToolStripMenuItem},
+                              {"Nota Promissória", f.NotaPromissóriaToolStripMenuItem}, {"Aviso de Honorários", f.HonoráriosToolStripMenuItem},
+                              {"Carta de Cobrança", f.CartaToolStripMenuItem}, {"Cobrança com Nota", f.ComNotaPromissóriaToolStripMenuItem},
+                              {"Cobrança sem Nota", f.SemNotaPromissóriaToolStripMenuItem}, {"Termo de Responsabilidade", f.CirurgiasToolStripMenuItem},
+                              {"Eutanásia", f.EutanásiaToolStripMenuItem}, {"Endereçamento", f.EnderecementoToolStripMenuItem1},
+                              {"Remetente", f.RemetenteToolStripMenuItem}, {"Ficha", f.FichaToolStripMenuItem1},
+                              {"Atestado de Saúde", f.AtestadoDeSaúdeToolStripMenuItem}, {"Atestado Vacinação Antirrábica", f.AtestadoVacRaivaToolStripMenuItem},
+                              {"Carteira de Vacina Descartável", f.DescartávelToolStripMenuItem}}
+                          Dim rtb As New RichTextBox
+                          For Each menu As KeyValuePair(Of String, ToolStripMenuItem) In menus
+                              Dim antes As Integer = Tela.Mensagens.Count
+                              menu.Value.PerformClick()
+                              'Sob o Mono o arquivo não abre: só a mensagem do programa
+                              Assert.StartsWith("Arquivo já aberto", Novas(antes).Single)
+                              rtb.Rtf = File.ReadAllText(Path.Combine(Pasta, "Arquivos", "Impressos", menu.Key & ".rtf"))
+                              impressos(menu.Key) = rtb.Text
+                          Next
+                          f.ComboBoxImpressos.Text = "Recibo"
+                          File.Delete(Path.Combine(Pasta, "Arquivos", "Impressos", "Recibo.rtf"))
+                          Clicar(f, "btnVisualizarImpresso")
+                          Assert.True(File.Exists(Path.Combine(Pasta, "Arquivos", "Impressos", "Recibo.rtf")))
+                          f.Close()
+                      End Sub)
+        For Each impresso As KeyValuePair(Of String, String) In impressos
+            'Sob o cabeçalho da clínica, nenhuma variável do modelo ficou sem dado
+            Assert.StartsWith("Clínica Exemplo", impresso.Value)
+            Assert.DoesNotMatch("Vdados|XVARIAVEL|\bX[A-Z]{4,}", impresso.Value)
+            If impresso.Key <> "Remetente" Then Assert.Contains("JOSÉ IMPRESSO", impresso.Value)
+        Next
+        Assert.Contains("Rua Exemplo, 1", impressos("Remetente"))
+        Assert.Contains("RUA DAS FLORES, 10", impressos("Endereçamento"))
+        Assert.Contains("R$ 120,00", impressos("Nota Promissória"))
+        Assert.Contains("05/03/2031 - V10", impressos("Aviso de Vencimento de Vacinas"))
+        For Each nome As String In {"Recibo", "Ficha", "Atestado de Saúde", "Termo de Responsabilidade", "Carteira de Vacina Descartável"}
+            Assert.Contains("TICO IMPRESSO", impressos(nome))
+        Next
+        Assert.Contains(Today.ToShortDateString, impressos("Recibo"))
+    End Sub
+
+    <Fact>
+    Public Sub AvisoDeVencimentoCopiadoParaAMemoria()
+        Animal("ANA MEMORIA", "PIPA MEMORIA")
+        NaTela(Sub()
+                          Dim f As FormAnimaisCadastro = Ficha("PIPA MEMORIA")
+                          Dim antes As Integer = Tela.Mensagens.Count
+                          f.VencimentoCopiarToolStripMenuItem.PerformClick()
+                          Assert.StartsWith("Utilize Ctrl/V para colar.", Novas(antes).Single)
+                          Dim texto As String = Clipboard.GetText()
+                          Assert.Contains("ANA MEMORIA", texto)
+                          Assert.Contains("PIPA MEMORIA", texto)
+                          Assert.Contains("05/03/2031 - V10", texto)
+                          f.Close()
+                      End Sub)
+    End Sub
+
+    <Fact>
     Public Sub HotelCanceladoNaEntradaNaoGravaESemLinhaPedeUmRegistro()
         Dim codigo As String = Animal("ENZO SEMHOTEL", "DINO SEMHOTEL")
         NaTela(Sub()
@@ -182,5 +244,18 @@ Public Class FichaTestes
         Finally
             Banco.Executa("DELETE FROM hotel WHERE Codigo_Animal = @p0", codigo)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub ImpressoSemModeloAvisaQueNaoLocalizou()
+        Animal("RITA SEMMODELO", "LOLA SEMMODELO")
+        NaTela(Sub()
+                   Dim f As FormAnimaisCadastro = Ficha("LOLA SEMMODELO")
+                   f.ComboBoxImpressos.Text = "Modelo Inexistente"
+                   Dim antes As Integer = Tela.Mensagens.Count
+                   Clicar(f, "btnVisualizarImpresso")
+                   Assert.Equal("Não localizado o registro:  Modelo Inexistente", Novas(antes)(0))
+                   f.Close()
+               End Sub)
     End Sub
 End Class
