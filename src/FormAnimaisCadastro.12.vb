@@ -167,6 +167,14 @@ Partial Public Class FormAnimaisCadastro
     End Sub
 #End Region
 
+#Region "Tosa"
+
+    Private Sub btnTosaExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTosaExcel.Click
+        Dim rotinas As New ClasseRotinasDiversas
+        rotinas.DataGridParaExcel(DataGridViewTosa)
+    End Sub
+#End Region
+
 #Region "Impressos"
 
     Private Sub btnVisualizarImpresso_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVisualizarImpresso.Click

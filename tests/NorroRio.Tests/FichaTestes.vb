@@ -149,6 +149,23 @@ Public Class FichaTestes
     End Sub
 
     <Fact>
+    Public Sub TosaDoAnimalNaGradeComOTosadorEExportada()
+        Dim codigo As String = Animal("TEO TOSA", "MEL TOSA")
+        Banco.Executa("INSERT INTO tosadores (id_assinante, Tosador) VALUES (@p0, 'TOSADOR DA MEL')", ModuleVG.Id_do_Assinante)
+        Banco.Executa("INSERT INTO bthorarios (id_assinante, Data, Hora, Codigo_Tosador, Codigo_Animal, Procedimento, Credito, Pago) VALUES (@p0, '20310204', '10:00', @p1, @p2, 'BANHO', '40,00', 'N')",
+                      ModuleVG.Id_do_Assinante, Banco.Valor("SELECT MAX(Codigo_Tosador) FROM tosadores"), codigo)
+        NaTela(Sub()
+                   Dim f As FormAnimaisCadastro = Ficha("MEL TOSA")
+                   Dim linha As DataGridViewRow = f.DataGridViewTosa.Rows(0)
+                   Assert.Equal({"04/02/2031", "BANHO", "TOSADOR DA MEL"}, {linha.Cells("Data").Value, linha.Cells("Procedimento").Value, linha.Cells("Tosador").Value})
+                   Clicar(f, "btnTosaExcel")
+                   Dim planilha As FileInfo = New DirectoryInfo(Path.Combine(Pasta, "Arquivos", "Impressos")).GetFiles("Excel_*.csv").OrderBy(Function(x) x.LastWriteTime).Last
+                   Assert.Contains("TOSADOR DA MEL", File.ReadAllText(planilha.FullName))
+                   f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CadaImpressoDosMenusSaiDoModeloComOsDadosDoDonoEDoAnimal()
         Animal("JOSÉ IMPRESSO", "TICO IMPRESSO")
         Dim impressos As New Dictionary(Of String, String)
