@@ -228,6 +228,36 @@ Public Class FichaTestes
     End Sub
 
     <Fact>
+    Public Sub EmailGeralEAvisoDeVacinasChegamAoEnvio()
+        Animal("GIL EMAIL", "NINA EMAIL")
+        Banco.Executa("UPDATE clientes SET Email = 'gil@exemplo.invalid' WHERE NomeCompleto = 'GIL EMAIL'")
+        NaTela(Sub()
+                          'A conta de envio do assinante (o servidor smtp.exemplo.invalid não existe)
+                          ModuleVG.vdados(23) = "clinica@exemplo.invalid" : ModuleVG.vdados(24) = "senha"
+                          Try
+                              Dim f As FormAnimaisCadastro = Ficha("NINA EMAIL")
+                              f.GeralToolStripMenuItem.PerformClick()
+                              Dim email As FormGmail = Tela.Aberto(Of FormGmail)()
+                              Assert.Equal("gil@exemplo.invalid", email.txtPara.Text)
+                              email.txtMensagem.Text = "Bom dia"
+                              Dim antes As Integer = Tela.Mensagens.Count
+                              email.btnEnviar.PerformClick()
+                              Assert.StartsWith("Verifique: ", Novas(antes).Single)
+                              email.Close()
+                              antes = Tela.Mensagens.Count
+                              Tela.ResponderMensagem(DialogResult.Yes)
+                              f.vacinasToolStripMenuItem.PerformClick()
+                              Assert.StartsWith("Enviar e-mail para GIL EMAIL", Novas(antes)(0))
+                              Assert.StartsWith("Verifique: ", Novas(antes)(1))
+                              Assert.Contains("NINA EMAIL", File.ReadAllText(Path.Combine(Pasta, "Arquivos", "Impressos", "email.html")))
+                              f.Close()
+                          Finally
+                              ModuleVG.vdados(23) = "" : ModuleVG.vdados(24) = ""
+                          End Try
+                      End Sub)
+    End Sub
+
+    <Fact>
     Public Sub HotelCanceladoNaEntradaNaoGravaESemLinhaPedeUmRegistro()
         Dim codigo As String = Animal("ENZO SEMHOTEL", "DINO SEMHOTEL")
         NaTela(Sub()
@@ -273,6 +303,20 @@ Public Class FichaTestes
                    Clicar(f, "btnVisualizarImpresso")
                    Assert.Equal("Não localizado o registro:  Modelo Inexistente", Novas(antes)(0))
                    f.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EmailSemDestinatarioOuSemContaDoGmailNaoEnvia()
+        NaTela(Sub()
+                   Dim email As New FormGmail("", "Assunto")
+                   email.Show()
+                   Dim antes As Integer = Tela.Mensagens.Count
+                   email.btnEnviar.PerformClick()
+                   email.txtPara.Text = "dono@exemplo.invalid"
+                   email.btnEnviar.PerformClick()
+                   Assert.Equal({"O campo Para está vazio", "Você ainda não cadastrou sua senha do Gmail"}, Novas(antes))
+                   email.Close()
                End Sub)
     End Sub
 End Class
