@@ -242,6 +242,8 @@ Partial Class FormAnimaisListagemGeral
         Me.ToolStripTextBox1.ForeColor = System.Drawing.SystemColors.WindowText
         Me.ToolStripTextBox1.Name = "ToolStripTextBox1"
         Me.ToolStripTextBox1.Size = New System.Drawing.Size(148, 25)
+        'No Mono a caixa de texto da barra só toma a largura pelo tamanho mínimo
+        Me.ToolStripTextBox1.TextBox.MinimumSize = New System.Drawing.Size(148, 0)
         Me.ToolStripTextBox1.Tag = ""
         Me.ToolStripTextBox1.ToolTipText = "digite aqui sua pesquisa"
         '
@@ -262,6 +264,7 @@ Partial Class FormAnimaisListagemGeral
         Me.ToolStripTextBox2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.ToolStripTextBox2.Name = "ToolStripTextBox2"
         Me.ToolStripTextBox2.Size = New System.Drawing.Size(148, 25)
+        Me.ToolStripTextBox2.TextBox.MinimumSize = New System.Drawing.Size(148, 0)
         Me.ToolStripTextBox2.ToolTipText = "digite aqui sua pesquisa"
         '
         'ToolStripComboBox3
@@ -281,6 +284,7 @@ Partial Class FormAnimaisListagemGeral
         Me.ToolStripTextBox3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.ToolStripTextBox3.Name = "ToolStripTextBox3"
         Me.ToolStripTextBox3.Size = New System.Drawing.Size(148, 25)
+        Me.ToolStripTextBox3.TextBox.MinimumSize = New System.Drawing.Size(148, 0)
         Me.ToolStripTextBox3.ToolTipText = "digite aqui sua pesquisa"
         '
         'FormAnimaisListagemGeral

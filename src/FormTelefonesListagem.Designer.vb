@@ -51,6 +51,8 @@ Partial Class FormTelefonesListagem
         '
         Me.ToolStripTextBox1.Name = "ToolStripTextBox1"
         Me.ToolStripTextBox1.Size = New System.Drawing.Size(120, 25)
+        'No Mono a caixa de texto da barra só toma a largura pelo tamanho mínimo
+        Me.ToolStripTextBox1.TextBox.MinimumSize = New System.Drawing.Size(120, 0)
         '
         'FillToolStripButton
         '

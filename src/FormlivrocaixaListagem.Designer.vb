@@ -94,12 +94,15 @@ Partial Class FormlivrocaixaListagem
     '
     Me.ToolStripTextBoxREFERENTE.Name = "ToolStripTextBoxREFERENTE"
     Me.ToolStripTextBoxREFERENTE.Size = New System.Drawing.Size(90, 25)
+    'No Mono a caixa de texto da barra só toma a largura pelo tamanho mínimo
+    Me.ToolStripTextBoxREFERENTE.TextBox.MinimumSize = New System.Drawing.Size(90, 0)
     Me.ToolStripTextBoxREFERENTE.ToolTipText = "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Pesquisa REFERENTE"
     '
     'ToolStripTextBoxCLIENTE
     '
     Me.ToolStripTextBoxCLIENTE.Name = "ToolStripTextBoxCLIENTE"
     Me.ToolStripTextBoxCLIENTE.Size = New System.Drawing.Size(90, 25)
+    Me.ToolStripTextBoxCLIENTE.TextBox.MinimumSize = New System.Drawing.Size(90, 0)
     Me.ToolStripTextBoxCLIENTE.ToolTipText = "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Pesquisa CLIENTE"
     '
     'ToolStripButtonOK

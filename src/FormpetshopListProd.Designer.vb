@@ -65,6 +65,8 @@ Partial Class FormpetshopListProd
         '
         Me.ProdutoToolStripTextBox.Name = "ProdutoToolStripTextBox"
         Me.ProdutoToolStripTextBox.Size = New System.Drawing.Size(100, 25)
+        'No Mono a caixa de texto da barra só toma a largura pelo tamanho mínimo
+        Me.ProdutoToolStripTextBox.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         Me.ProdutoToolStripTextBox.ToolTipText = "Clique Enter para filtrar"
         '
         'CodigoDeBarraToolStripLabel
@@ -77,6 +79,7 @@ Partial Class FormpetshopListProd
         '
         Me.CodigoDeBarraToolStripTextBox.Name = "CodigoDeBarraToolStripTextBox"
         Me.CodigoDeBarraToolStripTextBox.Size = New System.Drawing.Size(100, 25)
+        Me.CodigoDeBarraToolStripTextBox.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         Me.CodigoDeBarraToolStripTextBox.ToolTipText = "Clique Enter para filtrar"
         '
         'FornecedorToolStripLabel
@@ -89,6 +92,7 @@ Partial Class FormpetshopListProd
         '
         Me.FornecedorToolStripTextBox.Name = "FornecedorToolStripTextBox"
         Me.FornecedorToolStripTextBox.Size = New System.Drawing.Size(100, 25)
+        Me.FornecedorToolStripTextBox.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         Me.FornecedorToolStripTextBox.ToolTipText = "Clique Enter para filtrar"
         '
         'FillToolStripButton
