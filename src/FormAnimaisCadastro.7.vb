@@ -151,9 +151,9 @@ Partial Public Class FormAnimaisCadastro
 
         ' When the settings file exists it overrides the defaults, one value per line: eleven X
         ' values first, then eleven Y values, in the same field order PrintPage uses.
-        If File.Exists("" & My.Application.Info.DirectoryPath & "\ARQUIVOS\SVT\CartVacPosCampos.svt") Then
+        If File.Exists("" & My.Application.Info.DirectoryPath & "\Arquivos\SVT\CartVacPosCampos.svt") Then
             Try
-                Dim txtArquivo As New StreamReader("" & My.Application.Info.DirectoryPath & "\ARQUIVOS\SVT\CartVacPosCampos.svt", System.Text.Encoding.Default)
+                Dim txtArquivo As New StreamReader("" & My.Application.Info.DirectoryPath & "\Arquivos\SVT\CartVacPosCampos.svt", System.Text.Encoding.Default)
                 ' A short file makes ReadLine return Nothing and Trim throw. The exception is
                 ' swallowed, so values read before that point are kept and the rest stay at the
                 ' defaults above.

@@ -233,10 +233,19 @@ Public Class SistemaTestes
         Assert.Equal("{~rtf1 Original~par}", Banco.Valor("SELECT rtf FROM impressos WHERE nome = @p0", nome))
     End Sub
 
+    ''' <summary>Há texto desenhado no retângulo de 60 × 16 que começa em (x, y)?</summary>
+    Private Shared Function Escrito(pagina As Drawing.Bitmap, x As Integer, y As Integer) As Boolean
+        Return Enumerable.Range(x, 60).Any(Function(i) Enumerable.Range(y, 16).Any(Function(j) pagina.GetPixel(i, j).R < 128))
+    End Function
+
     <Fact>
     Public Sub PosicaoDosCamposDaCarteiraDeVacinasGravadaERelida()
         Dim arquivo As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Arquivos", "SVT", "CartVacPosCampos.svt")
         Dim original() As String = IO.File.ReadAllLines(arquivo)
+        Banco.Executa("INSERT INTO clientes (id_assinante, NomeCompleto) VALUES (@p0, 'Dono Carteira')", Id_do_Assinante)
+        Banco.Executa("INSERT INTO animais (id_assinante, Codigo_Proprietario, NomeAnimal, Especie, Raca, Codigo_Raca) " &
+                      "SELECT @p0, MAX(Codigo_Proprietario), 'Bidu Carteira', 'CANINA', 'SRD', 1 FROM clientes", Id_do_Assinante)
+        Dim animal As String = Banco.Valor("SELECT MAX(Codigo_Animal) FROM animais").ToString
         Tela.Mensagens.Clear()
         Try
             Tela.Executar(Sub()
@@ -247,19 +256,32 @@ Public Class SistemaTestes
                               Dim posicoes As NorroRio.FormCartVacPosCampos = Tela.Aberto(Of NorroRio.FormCartVacPosCampos)()
                               Assert.Equal({"40", "40", "180"}, Linhas(posicoes.DataGridView1, 1).Take(3))
                               Assert.Equal("Raça", posicoes.DataGridView1.Rows(2).Cells(0).Value)
-                              posicoes.DataGridView1.Rows(2).Cells(2).Value = "120"
+                              posicoes.DataGridView1.Rows(2).Cells(2).Value = "400"
                               posicoes.btnSalvar.PerformClick()
                               posicoes.btnSair.PerformClick()
                               Dim relida As New NorroRio.FormCartVacPosCampos
                               relida.Show()
-                              Assert.Equal("120", relida.DataGridView1.Rows(2).Cells(2).Value)
+                              Assert.Equal("400", relida.DataGridView1.Rows(2).Cells(2).Value)
                               relida.Close()
+                              'A carteira da ficha (como a listagem a abre), desenhada numa imagem: a raça sai em (180, 400), não em (180, 108)
+                              Dim ficha As New NorroRio.FormAnimaisCadastro(animal, "0", "EDITAR")
+                              ficha.Show()
+                              Dim pagina As New Drawing.Bitmap(1169, 827)
+                              Dim g As Drawing.Graphics = Drawing.Graphics.FromImage(pagina)
+                              g.Clear(Drawing.Color.White)
+                              Dim area As New Drawing.Rectangle(0, 0, 1169, 827)
+                              ficha.GetType().GetMethod("PrintDocument1_PrintPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                  Invoke(ficha, New Object() {ficha.PrintDocument1, New Drawing.Printing.PrintPageEventArgs(g, area, area, New Drawing.Printing.PageSettings)})
+                              ficha.Close()
+                              Assert.True(Escrito(pagina, 180, 400))
+                              Assert.False(Escrito(pagina, 180, 108))
+                              Assert.True(Escrito(pagina, 40, 73))
                           End Sub)
             Assert.Contains("Posições gravadas.", Tela.Mensagens)
             'PosicaoCampos (FormAnimaisCadastro) lê os onze X e depois os onze Y: o Y da raça é a 14ª linha
             Dim gravado() As String = IO.File.ReadAllLines(arquivo)
             Assert.Equal(22, gravado.Length)
-            Assert.Equal("120", gravado(13))
+            Assert.Equal("400", gravado(13))
             Assert.Equal(original.Where(Function(l, i) i <> 13), gravado.Where(Function(l, i) i <> 13))
         Finally
             IO.File.WriteAllLines(arquivo, original)
