@@ -24,6 +24,7 @@ Partial Class FormAnimaisListagemVacinas
         Me.Label2 = New System.Windows.Forms.Label()
         Me.DataFinal = New System.Windows.Forms.DateTimePicker()
         Me.btnListar = New System.Windows.Forms.Button()
+        Me.btnEditar = New System.Windows.Forms.Button()
         Me.btnSair = New System.Windows.Forms.Button()
         Me.DataGridView1 = New System.Windows.Forms.DataGridView()
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -64,6 +65,13 @@ Partial Class FormAnimaisListagemVacinas
         Me.btnListar.Size = New System.Drawing.Size(75, 23)
         Me.btnListar.Text = "Listar"
         '
+        'btnEditar
+        '
+        Me.btnEditar.Location = New System.Drawing.Point(380, 10)
+        Me.btnEditar.Name = "btnEditar"
+        Me.btnEditar.Size = New System.Drawing.Size(75, 23)
+        Me.btnEditar.Text = "Editar"
+        '
         'btnSair
         '
         Me.btnSair.Location = New System.Drawing.Point(680, 10)
@@ -88,6 +96,7 @@ Partial Class FormAnimaisListagemVacinas
         Me.ClientSize = New System.Drawing.Size(767, 457)
         Me.Controls.Add(Me.DataGridView1)
         Me.Controls.Add(Me.btnSair)
+        Me.Controls.Add(Me.btnEditar)
         Me.Controls.Add(Me.btnListar)
         Me.Controls.Add(Me.DataFinal)
         Me.Controls.Add(Me.Label2)
@@ -105,6 +114,7 @@ Partial Class FormAnimaisListagemVacinas
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents DataFinal As System.Windows.Forms.DateTimePicker
     Friend WithEvents btnListar As System.Windows.Forms.Button
+    Friend WithEvents btnEditar As System.Windows.Forms.Button
     Friend WithEvents btnSair As System.Windows.Forms.Button
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
 End Class

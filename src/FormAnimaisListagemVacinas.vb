@@ -46,6 +46,24 @@ Public Class FormAnimaisListagemVacinas
         DataGridView1.Columns("Codigo_Proprietario").Visible = False
     End Sub
 
+    ''' <summary>
+    ''' Abre a ficha do animal da linha, como FormAnimaisListagemGeral abre o registro.
+    ''' </summary>
+    Private Sub btnEditar_Click(sender As Object, e As EventArgs) Handles btnEditar.Click, DataGridView1.DoubleClick
+        If DataGridView1.CurrentRow Is Nothing Then
+            MsgBox("Selecione um registro.",, Nothing)
+            Exit Sub
+        End If
+        Dim strCodigoAnimal As String = DataGridView1.CurrentRow.Cells("Codigo_Animal").Value.ToString
+        If rotinas.PodeEntrar("animais", False) Then
+            Dim FormAnimaisCadastro As New FormAnimaisCadastro(strCodigoAnimal, "0", "EDITAR")
+            FormAnimaisCadastro.Show()
+        Else
+            Dim FormBtCadAnCli As New FormBtCadAnCli(strCodigoAnimal, "0", "EDITAR")
+            FormBtCadAnCli.Show()
+        End If
+    End Sub
+
     Private Sub btnSair_Click(sender As Object, e As EventArgs) Handles btnSair.Click
         Me.Close()
     End Sub

@@ -60,6 +60,32 @@ Public Class ClinicaTestes
         Tela.Principal.PgArquivo.SelectedTab = Tela.Principal.TabClinica
     End Sub
 
+    ''' <summary>A ficha do animal, aberta da aba Clínica pela agenda de vacinas (a V10 dele está marcada).</summary>
+    Private Shared Function AbrirFicha(nome As String) As FormAnimaisCadastro
+        AbaClinica()
+        Tela.Principal.btnAgendaVacinas.PerformClick()
+        Dim agenda As FormAnimaisListagemVacinas = Tela.Aberto(Of FormAnimaisListagemVacinas)()
+        'A agenda pode guardar o período de um relatório anterior
+        agenda.DataInicial.Value = Today
+        agenda.DataFinal.Value = Today.AddDays(30)
+        agenda.btnListar.PerformClick()
+        agenda.DataGridView1.CurrentCell = agenda.DataGridView1.Rows(Linhas(agenda.DataGridView1, 2).IndexOf(nome)).Cells(0)
+        agenda.btnEditar.PerformClick()
+        agenda.Close()
+        Assert.Equal(nome, Tela.Aberto(Of FormAnimaisCadastro)().NomeAnimalTextBox.Text)
+        Return Tela.Aberto(Of FormAnimaisCadastro)()
+    End Function
+
+    ''' <summary>Clica um botão da ficha como o usuário: antes seleciona a aba em que ele está.</summary>
+    Private Shared Sub ClicarNaFicha(f As FormAnimaisCadastro, nome As String)
+        Dim pai As Control = Botao(f, nome).Parent
+        Do While pai IsNot Nothing
+            If TypeOf pai Is TabPage Then CType(pai.Parent, TabControl).SelectedTab = CType(pai, TabPage)
+            pai = pai.Parent
+        Loop
+        Botao(f, nome).PerformClick()
+    End Sub
+
     <Fact>
     Public Sub ReceitaRapidaDaFichaCalculaSalvaEditaImprimeELista()
         Dim nome As String = "Rex" & Unico()
@@ -67,9 +93,9 @@ Public Class ClinicaTestes
         Dim remedio As String = "Amoxi" & Unico()
         NovoMedicamento(remedio)
         Tela.Executar(Sub()
-                          'Como a ficha do animal a abre
-                          Dim rapida As New FormRecRapida(animal)
-                          rapida.Show()
+                          Dim ficha As FormAnimaisCadastro = AbrirFicha(nome)
+                          ficha.ToolStripMenuItem6.PerformClick()
+                          Dim rapida As FormRecRapida = Tela.Aberto(Of FormRecRapida)()
                           Assert.Equal("10", rapida.PesoTextBox.Text)
                           rapida.TextSelecMed.Text = remedio
                           rapida.btnSeleciona.PerformClick()
@@ -87,13 +113,14 @@ Public Class ClinicaTestes
                           Assert.Contains(Tela.Mensagens, Function(m) m.StartsWith("Arquivo já aberto"))
                           receita.Close()
                           'As receitas gravadas, pela listagem da receita rápida
-                          Dim outra As New FormRecRapida(animal)
-                          outra.Show()
+                          ficha.ToolStripMenuItem6.PerformClick()
+                          Dim outra As FormRecRapida = Tela.Aberto(Of FormRecRapida)()
                           Botao(outra, "btnListagem").PerformClick()
                           Dim lista As FormReceitaListagem = Tela.Aberto(Of FormReceitaListagem)()
                           Assert.Contains("Geral", Linhas(lista.DataGridView1, 0))
                           lista.Close()
                           outra.Close()
+                          ficha.Close()
                       End Sub)
         Assert.Contains("Retorno em 7 dias.", Banco.Valor("SELECT Receita FROM receitas WHERE Nome = 'Geral' AND id_assinante = @p0", ModuleVG.Id_do_Assinante).ToString)
         Assert.Equal(1L, CLng(Banco.Valor("SELECT COUNT(*) FROM relat_receitas WHERE Codigo_Animal = @p0", animal)))
@@ -109,9 +136,9 @@ Public Class ClinicaTestes
         Dim nome As String = "Mel" & Unico()
         Dim animal As String = NovoAnimal(nome)
         Tela.Executar(Sub()
-                          'Como a ficha do animal a abre
-                          Dim receita As New FormreceitasCadastro("0", animal, "")
-                          receita.Show()
+                          Dim ficha As FormAnimaisCadastro = AbrirFicha(nome)
+                          ClicarNaFicha(ficha, "btnReceituario")
+                          Dim receita As FormreceitasCadastro = Tela.Aberto(Of FormreceitasCadastro)()
                           Assert.Equal(nome, receita.NomeTextBox.Text)
                           receita.ReceitaTextBox.Text = "Uso oral: repouso."
                           receita.btnSalvar.PerformClick()
@@ -138,6 +165,7 @@ Public Class ClinicaTestes
                           lista.btnExcluir.PerformClick()
                           Assert.Empty(Linhas(lista.DataGridView1, 0))
                           lista.Close()
+                          ficha.Close()
                       End Sub)
     End Sub
 
@@ -362,9 +390,9 @@ Public Class ClinicaTestes
         Dim nome As String = "Tom" & Unico()
         Dim animal As String = NovoAnimal(nome)
         Tela.Executar(Sub()
-                          'Como a ficha do animal a abre
-                          Dim consulta As New FormHoraMarcadaCad("0", animal, "ADICIONAR")
-                          consulta.Show()
+                          Dim ficha As FormAnimaisCadastro = AbrirFicha(nome)
+                          ClicarNaFicha(ficha, "btnHoraMarcada")
+                          Dim consulta As FormHoraMarcadaCad = Tela.Aberto(Of FormHoraMarcadaCad)()
                           Assert.Contains(nome, consulta.LabelAnimal.Text)
                           Assert.Equal("Veterinário Exemplo", consulta.VeterinarioComboBox.Text)
                           consulta.DataPicker.Value = Today.AddDays(1)
@@ -374,22 +402,41 @@ Public Class ClinicaTestes
                           consulta.DomicCheckBox.Checked = True
                           consulta.btnOK.PerformClick()
                           Assert.True(consulta.IsDisposed)
+                          ficha.Close()
                       End Sub)
         Dim linha As DataRow = Banco.Consulta("SELECT h.Data, h.Horario, h.Veterinario, h.Valor, h.Pago, h.Domic, h.Codigo_Proprietario = a.Codigo_Proprietario " &
                                               "FROM clin_horarios h JOIN animais a ON a.Codigo_Animal = h.Codigo_Animal WHERE h.Codigo_Animal = @p0", animal).Rows(0)
         Assert.Equal(New Object() {Today.AddDays(1).ToString("yyyyMMdd"), "14:30", "Veterinário Exemplo", "120,00", "N", "S", 1L}, linha.ItemArray.Select(Function(v) If(TypeOf v Is Integer, CLng(v), v)).ToArray)
     End Sub
 
+    ''' <summary>O formulário está aberto; fecha-o (o próximo clique tem de abri-lo de novo).</summary>
+    Private Shared Sub Abriu(Of T As Form)()
+        Assert.NotNull(Tela.Aberto(Of T)())
+        Tela.Aberto(Of T)().Close()
+        Assert.Null(Tela.Aberto(Of T)())
+    End Sub
+
     <Fact>
-    Public Sub CastracaoRegistradaPelaFicha()
-        Dim animal As String = NovoAnimal("Nina" & Unico())
+    Public Sub CastracaoRegistradaPelaFichaQueAbreTambemAsFerramentasDaClinica()
+        Dim nome As String = "Nina" & Unico()
+        Dim animal As String = NovoAnimal(nome)
         Tela.Executar(Sub()
-                          'Como a ficha do animal a abre
-                          Dim castracao As New FormCastracoesCadastro("0", animal, "ADICIONAR")
-                          castracao.Show()
+                          Dim ficha As FormAnimaisCadastro = AbrirFicha(nome)
+                          ClicarNaFicha(ficha, "btnCastracoes")
+                          Dim castracao As FormCastracoesCadastro = Tela.Aberto(Of FormCastracoesCadastro)()
                           castracao.DataPrevistaPicker.Value = Today.AddDays(10)
                           castracao.ObsTextBox.Text = "Jejum de 12 horas"
                           castracao.btnOK.PerformClick()
+                          'Doses, dieta, relatórios e honorários, pelos botões e pelos menus da ficha
+                          ClicarNaFicha(ficha, "btnDoses") : Abriu(Of FormCalcDose)()
+                          ficha.DosesToolStripMenuItem.PerformClick() : Abriu(Of FormCalcDose)()
+                          ClicarNaFicha(ficha, "btnDieta") : Abriu(Of FormDietaEmag)()
+                          ficha.DietaToolStripMenuItem.PerformClick() : Abriu(Of FormDietaEmag)()
+                          ClicarNaFicha(ficha, "btnRelatorios") : Abriu(Of FormRelatorios)()
+                          ficha.RelatóriosToolStripMenuItem.PerformClick() : Abriu(Of FormRelatorios)()
+                          ClicarNaFicha(ficha, "btnTabHonor") : Abriu(Of FormHonorariosListagem)()
+                          ficha.TabelaDeHonoráriosToolStripMenuItem.PerformClick() : Abriu(Of FormHonorariosListagem)()
+                          ficha.Close()
                       End Sub)
         Dim linha As DataRow = Banco.Consulta("SELECT DataPrevista, DataCastracao, DataCadastro, Obs FROM castracoes WHERE Codigo_Animal = @p0", animal).Rows(0)
         Assert.Equal(New Object() {Today.AddDays(10).ToString("yyyyMMdd"), "", Today.ToString("yyyyMMdd"), "Jejum de 12 horas"}, linha.ItemArray)
@@ -423,6 +470,8 @@ Public Class ClinicaTestes
                           Tela.Principal.ToolStripMenuItem3.PerformClick()
                           Assert.Contains(nome, Linhas(Tela.Aberto(Of FormAnimaisListagemVacinas)().DataGridView1, 2))
                           Tela.Aberto(Of FormAnimaisListagemVacinas)().Close()
+                          'e abre a ficha do animal da linha
+                          AbrirFicha(nome).Close()
                       End Sub)
         Dim texto As String = Impresso("Listagemvacinas.txt")
         Assert.Contains(nome & ": Dono de " & nome & " Fone: (00) 5555-0000", texto)
