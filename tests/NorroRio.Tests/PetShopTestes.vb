@@ -66,6 +66,26 @@ Public Class PetShopTestes
         Return CStr(Banco.Valor("SELECT Codigo_Proprietario FROM clientes WHERE NomeCompleto = @p0", nome))
     End Function
 
+    ''' <summary>Um animal do cliente, pelo qual a listagem da aba Clientes acha a ficha.</summary>
+    Private Shared Sub Animal(codigo As String, nome As String)
+        Banco.Executa("INSERT INTO animais (id_assinante, Codigo_Proprietario, NomeAnimal, Especie, Raca, Codigo_Raca, Obito) VALUES (@p0, @p1, @p2, 'CANINA', 'SRD', 1, 'N')",
+                      ModuleVG.Id_do_Assinante, codigo, nome)
+    End Sub
+
+    ''' <summary>A ficha do animal, aberta como o usuário: Clientes > Listar, pesquisa pelo animal, Editar.</summary>
+    Private Shared Function AbrirFicha(animal As String) As FormAnimaisCadastro
+        Aba(Tela.Principal.TabPageClientes).btnAnimais.PerformClick()
+        Dim lista As FormAnimaisListagemGeral = Tela.Aberto(Of FormAnimaisListagemGeral)()
+        lista.ToolStripComboBox1.SelectedIndex = 8
+        lista.ToolStripTextBox1.Text = animal
+        lista.ToolStripTextBox2.Text = "" : lista.ToolStripTextBox3.Text = "" : lista.ObitoToolStripTextBox.Text = "N"
+        lista.FillToolStripButton.PerformClick()
+        lista.DataGridView1.CurrentCell = lista.DataGridView1.Rows(0).Cells(0)
+        Clicar(lista, "btnEditar")
+        lista.Close()
+        Return Tela.Aberto(Of FormAnimaisCadastro)()
+    End Function
+
     ''' <summary>Escolhe o produto pelo nome e põe a linha na lista de venda.</summary>
     Private Shared Sub Item(venda As FormPetShopVendas, nome As String, unidades As String)
         venda.ComboBoxITEM.SelectedIndex = venda.ComboBoxITEM.Items.IndexOf(nome)
@@ -142,9 +162,9 @@ Public Class PetShopTestes
     Public Sub VendaAoClienteDoCadastroGravaOClienteNoRelatorioENoLivroCaixa()
         Dim racao As Long = Produto("Racao Cliente", "8101", "40,00", 6)
         Dim codigo As String = Cliente("Maria Venda", "Santos")
+        Animal(codigo, "Toby Venda")
         EmPortugues(Sub()
-                        'Como FormAnimaisCadastro.Vender cria a janela de vendas
-                        Dim obj As New FormPetShopVendas("Maria Venda", codigo, "Santos", "Rua A, 1")
+                        Dim ficha As FormAnimaisCadastro = AbrirFicha("Toby Venda")
                         Tela.Responder(Sub(f)
                                            Dim venda As FormPetShopVendas = CType(f, FormPetShopVendas)
                                            Assert.Equal("Maria Venda", venda.LabelCliente.Text)
@@ -152,7 +172,10 @@ Public Class PetShopTestes
                                            venda.BtnVender.PerformClick()
                                            venda.Close()
                                        End Sub)
-                        obj.ShowDialog()
+                        Clicar(ficha, "btnpetshop")
+                        'A venda aparece na aba Contabilidade da ficha
+                        Assert.Equal("1    RACAO CLIENTE", ficha.DataGridViewRelatFinanc.Rows(0).Cells("Referente").Value)
+                        ficha.Close()
                     End Sub)
         Assert.Equal("5", Estoque(racao))
         Assert.Equal(codigo, Banco.Valor("SELECT Codigo_Proprietario FROM relat_vendas WHERE Codigo_Item = @p0", racao).ToString)
@@ -281,8 +304,10 @@ Public Class PetShopTestes
     <Fact>
     Public Sub LivroCaixaDoClienteNoCadastroAdicionaComNomeECidadeEEdita()
         Dim codigo As String = Cliente("Carlos Caixa", "Petrópolis")
+        Animal(codigo, "Rex Caixa")
         EmPortugues(Sub()
-                        'Como os botões do livro caixa de FormAnimaisCadastro (aba Contabilidade) criam o cadastro
+                        Dim ficha As FormAnimaisCadastro = AbrirFicha("Rex Caixa")
+                        ficha.TabControlanimais.SelectedTab = ficha.TabPage5
                         Tela.Responder(Sub(f)
                                            Dim cad As FormlivrocaixaCadastro = CType(f, FormlivrocaixaCadastro)
                                            Assert.Equal({"Carlos Caixa", "Petrópolis"}, {cad.ClienteTextBox.Text, cad.CidadeTextBox.Text})
@@ -291,15 +316,18 @@ Public Class PetShopTestes
                                            cad.FormaDePgtoComboBox.Text = "BOLETO"
                                            cad.btnOK.PerformClick()
                                        End Sub)
-                        Call New FormlivrocaixaCadastro("0", codigo, "ADICIONAR").ShowDialog()
-                        Dim id As String = Banco.Valor("SELECT Codigo_Referente FROM livrocaixa WHERE Codigo_Proprietario = @p0", codigo).ToString
+                        Clicar(ficha, "ButtonCadastraLivroCaixa")
+                        Assert.Equal("Vacina Carlos", ficha.DataGridViewRelatFinanc.Rows(0).Cells("Referente").Value)
+                        ficha.DataGridViewRelatFinanc.CurrentCell = ficha.DataGridViewRelatFinanc.Rows(0).Cells(0)
                         Tela.Responder(Sub(f)
                                            Dim cad As FormlivrocaixaCadastro = CType(f, FormlivrocaixaCadastro)
                                            Assert.Equal({"Vacina Carlos", "60,00", "BOLETO"}, {cad.ReferenteTextBox.Text, cad.EntradaTextBox.Text, cad.FormaDePgtoComboBox.Text})
                                            cad.HaverTextBox.Text = "20,00"
                                            cad.btnOK.PerformClick()
                                        End Sub)
-                        Call New FormlivrocaixaCadastro(id, codigo, "EDITAR").ShowDialog()
+                        Clicar(ficha, "ButtonEditaLivroCaixa")
+                        Assert.Equal("20,00", ficha.DataGridViewRelatFinanc.Rows(0).Cells("Haver").Value)
+                        ficha.Close()
                     End Sub)
         Dim linha As DataRow = Banco.Consulta("SELECT * FROM livrocaixa WHERE Codigo_Proprietario = @p0", codigo).Rows(0)
         Assert.Equal({"Carlos Caixa", "Petrópolis", "Vacina Carlos", "60,00", "20,00", Hoje()},
@@ -331,7 +359,7 @@ Public Class PetShopTestes
 
     <Fact>
     Public Sub MargemPadraoSalvaVoltaNoProdutoNovo()
-        Dim arquivo As String = NorroRio.My.MyProject.Application.Info.DirectoryPath & "\ARQUIVOS\SVT\MargemLucro.SVT"
+        Dim arquivo As String = NorroRio.My.MyProject.Application.Info.DirectoryPath & "\Arquivos\SVT\MargemLucro.SVT"
         Try
             EmPortugues(Sub()
                             Dim cad As New FormpetshopCadastro2(0, "ADICIONAR")
