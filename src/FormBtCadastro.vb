@@ -86,7 +86,8 @@ Public Class FormBtCadastro
             ' The combo accepts free text, so the booking's own hour shows even though
             ' HorariosVagos leaves it out as taken.
             HorarioComboBox.Text = ObjNovoOleDb.rdrRegistro("Hora").ToString
-            DateTimePicker1.Text = ObjNovaRotinasDiversas.DesinverteData(ObjNovoOleDb.rdrRegistro("Data").ToString)
+            'O DateTimePicker do Mono só aceita Text no formato longo: a data entra por Value
+            DateTimePicker1.Value = CDate(ObjNovaRotinasDiversas.DesinverteData(ObjNovoOleDb.rdrRegistro("Data").ToString))
             ProcedimentoComboBox.Text = ObjNovoOleDb.rdrRegistro("Procedimento").ToString
             strValor = ObjNovoOleDb.rdrRegistro("Credito").ToString
             Try
@@ -118,7 +119,7 @@ Public Class FormBtCadastro
         End Try
     End Sub
 
-    Private Function HorariosVagos(ByVal xdata As String) As String()
+    Friend Shared Function HorariosVagos(ByVal xdata As String) As String()
         Dim horarios(20) As String
         horarios(0) = "08:00"
         horarios(1) = "08:30"
@@ -580,7 +581,12 @@ Public Class FormBtCadastro
     End Function
 
     Private Sub btntosadores_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btntosadores.Click
+        Dim Selecionado As Object = TosadorComboBox.SelectedValue
         FormtosadoresListagem.ShowDialog()
+        'O combo passa a mostrar os tosadores adicionados, editados ou excluídos na listagem
+        Dim ObjNovaRotinasDiversas As New ClasseRotinasDiversas
+        ObjNovaRotinasDiversas.CarregaCombo(TosadorComboBox, "SELECT tosador,Codigo_tosador FROM tosadores WHERE id_assinante = " & Id_do_Assinante & " ORDER BY Tosador")
+        If Selecionado IsNot Nothing Then TosadorComboBox.SelectedValue = Selecionado
     End Sub
 
     Private Sub StatusTextBox_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatusTextBox.Click,
