@@ -29,6 +29,7 @@ Public Class FormBtCadastro
         Me.strCodigoHorario = Id_Horario
         Me.strDiaSelecionado = DiaSelecionado
         Me.xAcao = Acao
+        Me.strCodigo_Tosador = Codigo_Tosador
     End Sub
 
     Private Sub FormBanhoTosaCadastro_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -211,7 +212,8 @@ Public Class FormBtCadastro
                                             "SELECT tosador,Codigo_tosador FROM tosadores WHERE id_assinante = " &
                                             Id_do_Assinante & " ORDER BY Tosador")
         Try
-            TosadorComboBox.SelectedValue = strCodigo_Tosador
+            'Os valores do combo são inteiros (CarregaCombo)
+            TosadorComboBox.SelectedValue = CInt(strCodigo_Tosador)
         Catch ex As Exception
         End Try
     End Sub

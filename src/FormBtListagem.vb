@@ -31,8 +31,8 @@ Public Class FormBtListagem
         SelecionarSemIntermediario()
 
         'Carrega variaveis de arquivos de configuração:
-        If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\ARQUIVOS\SVT\PromocaoComissao.svt") Then
-            Dim strConfig As New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\ARQUIVOS\SVT\PromocaoComissao.svt", System.Text.Encoding.Default)
+        If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\Arquivos\SVT\PromocaoComissao.svt") Then
+            Dim strConfig As New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\Arquivos\SVT\PromocaoComissao.svt", System.Text.Encoding.Default)
             Try
                 For X = 0 To 6 Step 1
                     vProm(X) = strConfig.ReadLine.Trim
@@ -319,6 +319,8 @@ Public Class FormBtListagem
         ' The row index is kept so the cursor returns to the same position after the reload. If
         ' the list got shorter, the Try absorbs the out-of-range index.
         intLinha = DataGridView1.CurrentCellAddress.Y
+        'Agenda vazia: sem linha atual não há horário para editar
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         Dim NumeroCadastro As String
         NumeroCadastro = DataGridView1.CurrentRow.Cells(14).Value.ToString
         EnviaCodigoAnimal = DataGridView1.CurrentRow.Cells(16).Value.ToString
@@ -623,7 +625,7 @@ Public Class FormBtListagem
         strRelatBTX = New System.IO.StreamWriter(My.Application.Info.DirectoryPath & "\Arquivos\Impressos\" & "RelatBT" & strSelecionarPor & ".rtf", False, System.Text.Encoding.Default)
         ' The template is the RTF header with two groups left open; the closing "}}" is appended
         ' after the totals.
-        strRelat = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\Arquivos\svt\" & "relatbanhotosa.svt", System.Text.Encoding.Default) 'Tipo de letra agenda
+        strRelat = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\Arquivos\SVT\" & "relatbanhotosa.svt", System.Text.Encoding.Default) 'Tipo de letra agenda
 
         'Le Fichario...
         strAcumula = strRelat.ReadToEnd
@@ -808,6 +810,10 @@ Public Class FormBtListagem
         Dim ObjFichaCliente As FormAnimaisCadastro
         Dim objFormCadAniCli As FormBtCadAnCli
         Dim objClasseDiversas As New ClasseRotinasDiversas
+        If DataGridView1.CurrentRow Is Nothing Then
+            MsgBox("Selecione um registro", , "Editar")
+            Exit Sub
+        End If
         EnviaCodigoAnimal = DataGridView1.CurrentRow.Cells(16).Value.ToString
         If EnviaCodigoAnimal.Length > 0 Then
             If objClasseDiversas.PodeEntrar("animais", False) = True Then
@@ -861,6 +867,10 @@ Public Class FormBtListagem
 
     Private Sub btnAgExpress_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAgExpress.Click, AgendamentoAutomáticoToolStripMenuItem.Click
         Dim objAgAuto As FormBtAgAuto
+        If DataGridView1.CurrentRow Is Nothing Then
+            MsgBox("Selecione um Registro")
+            Exit Sub
+        End If
         Dim strCodigo As String = DataGridView1.CurrentRow.Cells(16).Value.ToString
         Dim dtData As Date = DataGridView1.CurrentRow.Cells(0).Value.ToString
         Dim strHora As String = DataGridView1.CurrentRow.Cells(1).Value.ToString

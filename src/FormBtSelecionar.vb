@@ -1,6 +1,5 @@
 Public Class FormBtSelecionar
-    Public Property strValorRetorno As String
-    Dim TosadorCod() As String
+    Public Property strValorRetorno As String = ""
     Dim xId_Prop As String
     Dim xDiaSelecionado As String
 
@@ -65,11 +64,11 @@ Public Class FormBtSelecionar
             If TosadorComboBox.SelectedIndex = -1 Then
                 TosadorComboBox.SelectedIndex = 0
             End If
-            strValorRetorno = IIf(DatasCheckBox.Checked, strDataInvertida & "t" & TosadorCod(TosadorComboBox.SelectedIndex), "t" & TosadorCod(TosadorComboBox.SelectedIndex))
+            strValorRetorno = IIf(DatasCheckBox.Checked, strDataInvertida & "t" & TosadorComboBox.SelectedValue.ToString, "t" & TosadorComboBox.SelectedValue.ToString)
         End If
 
         If Len(strValorRetorno) = 0 Then
-            strValorRetorno = strDataInvertida = "d" & strDataInvertida
+            strValorRetorno = strDataInvertida
         End If
 
         Me.Close()

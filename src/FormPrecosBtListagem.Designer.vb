@@ -63,6 +63,7 @@ Partial Class FormPrecosBtListagem
         '
         Me.RacaToolStripTextBox.Name = "RacaToolStripTextBox"
         Me.RacaToolStripTextBox.Size = New System.Drawing.Size(100, 25)
+        Me.RacaToolStripTextBox.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'ProcedimentoToolStripLabel
         '
@@ -74,6 +75,7 @@ Partial Class FormPrecosBtListagem
         '
         Me.ProcedimentoToolStripTextBox.Name = "ProcedimentoToolStripTextBox"
         Me.ProcedimentoToolStripTextBox.Size = New System.Drawing.Size(100, 25)
+        Me.ProcedimentoToolStripTextBox.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         '
         'FillToolStripButton
         '

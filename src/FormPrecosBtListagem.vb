@@ -44,7 +44,7 @@ Public Class FormPrecosBtListagem
 
         For I As Integer = 0 To 1
             Filtros(I) = rotinas.SanitizaCampo(Filtros(I).Trim)
-            Filtros(I) = Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(Filtros(I))
+            Filtros(I) = Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(Filtros(I) & "") 'SanitizaCampo("") devolve Nothing
             Try
                 Filtros(I) = IIf(Filtros(I).Length > 0, "%" & Filtros(I) & "%", "%")
             Catch ex As Exception

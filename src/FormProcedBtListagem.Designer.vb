@@ -73,6 +73,7 @@ Partial Class FormProcedBtListagem
         '
         Me.ToolStripTextBox1.Name = "ToolStripTextBox1"
         Me.ToolStripTextBox1.Size = New System.Drawing.Size(80, 25)
+        Me.ToolStripTextBox1.TextBox.MinimumSize = New System.Drawing.Size(80, 0)
         '
         'FillToolStripButton
         '
