@@ -27,6 +27,7 @@ Public Class FormBtCadAnCli
         ElseIf (acao = "ADICIONARMAIS") Or (acao = "EDITAR" And strCodigoAnimal = "0") Then
             Call rotinas.LimparCampos(Me)
             Call PreencherDadosDoProprietario()
+            acao = "ADICIONAR"
             Call Mensagem("Adição de registro.")
             Call Desbloquear()
             Call PreencheTabelaanimais()
@@ -39,7 +40,7 @@ Public Class FormBtCadAnCli
         Me.TabControlanimais.SelectedIndex = 0
 
         Dim Foto As String
-        For Each Foto In My.Computer.FileSystem.GetFiles(My.Application.Info.DirectoryPath & "\ARQUIVOS\BMP")
+        For Each Foto In My.Computer.FileSystem.GetFiles(My.Application.Info.DirectoryPath & "\Arquivos\BMP")
             For i = 5 To Foto.Length
                 Try
                     If (Mid(Foto, Foto.Length - i, 1) = "\") And (Mid(Foto, Foto.Length - 5, 2).ToUpper = "FT") Then
@@ -252,7 +253,7 @@ Public Class FormBtCadAnCli
             End If
 
             Cln.Fechar()
-            acao = "NovoAnimal"
+            acao = "ADICIONAR"
             Call rotinas.LimparCampos(Me)
             Call PreencherDadosDoProprietario()
             Call Mensagem("Adição de registro...")
@@ -272,6 +273,7 @@ Public Class FormBtCadAnCli
             End If
 
             If MesmoDono Then
+                acao = "ADICIONAR"
                 rotinas.LimparCampos(Me)
                 PreencherDadosDoProprietario()
                 Call Mensagem("Adição de registro...")
@@ -279,7 +281,7 @@ Public Class FormBtCadAnCli
                 Me.TabControlanimais.SelectedIndex = 0
                 SalvoAlteracoes = "N"
             Else
-                acao = "NovoAnimal"
+                acao = "ADICIONAR"
                 Dim FormClientesLocalizar As New FormClientesLocalizar
                 FormClientesLocalizar.ShowDialog()
                 strCodigoCliente = FormClientesLocalizar.strCodigoDoProprietario
@@ -357,6 +359,7 @@ Public Class FormBtCadAnCli
         sqlEditar += "NASCANO = '" & rotinas.SanitizaCampo(NascAnoTextBox.Text) & "', "
         sqlEditar += "ESPECIE = '" & rotinas.SanitizaCampo(EspecieComboBox.Text) & "', "
         sqlEditar += "RACA = '" & rotinas.SanitizaCampo(RacaComboBox.Text) & "', "
+        sqlEditar += "Codigo_Raca = " & rotinas.RetornaId_Raca(EspecieComboBox.Text, RacaComboBox.Text) & ", "
         sqlEditar += "PESO = '" & rotinas.SanitizaCampo(PesoTextBox.Text) & "', "
         sqlEditar += "PELAGEM = '" & rotinas.SanitizaCampo(PelagemComboBox.Text) & "', "
 
@@ -370,8 +373,9 @@ Public Class FormBtCadAnCli
         sqlEditar += "OBITO = '" + (IIf(ObitoCheckBox.Checked, "S", "N") + "' ")
         sqlEditar += " WHERE id_assinante = " & Id_do_Assinante & " AND Codigo_Animal = " & strCodigoAnimal
 
-        sql = "INSERT INTO animais (Codigo_Proprietario, NOMECOMPLETO, NOMEANIMAL, SEXO, NASCDIA, NASCMES, NASCANO, ESPECIE, RACA, PESO, PELAGEM, IDENTIFICACAO, RelatorioBanhoTosa,  OBITO, FotoAnimal) "
+        sql = "INSERT INTO animais (id_assinante, Codigo_Raca, Codigo_Proprietario, NOMECOMPLETO, NOMEANIMAL, SEXO, NASCDIA, NASCMES, NASCANO, ESPECIE, RACA, PESO, PELAGEM, IDENTIFICACAO, RelatorioBanhoTosa,  OBITO, FotoAnimal) "
         sql = sql & "VALUES ("
+        sql = sql & " " & Id_do_Assinante & ", " & rotinas.RetornaId_Raca(EspecieComboBox.Text, RacaComboBox.Text) & ", "
         sql = sql & " " & strCodigoCliente & ", "
         sql = sql & " '" & rotinas.SanitizaCampo(NomeCompletoTextBox.Text) & "', "
         sql = sql & " '" & rotinas.SanitizaCampo(NomeAnimalTextBox.Text) & "', "
@@ -422,6 +426,8 @@ Public Class FormBtCadAnCli
                     End Try
 
                     Mensagem("Registro adicionado com sucesso.")
+                    'Gravado: um novo GRAVAR (ou SAIR com Sim) edita este registro em vez de repetir o INSERT
+                    acao = "EDITAR"
                 ElseIf acao = "EDITAR" Then
                     Mensagem("Registro salvo com sucesso.")
                 End If
