@@ -110,4 +110,21 @@ Partial Class frmPrincipal
     Private Sub LivroCaixa_Click(sender As Object, e As EventArgs) Handles btnContabilidade.Click, LivroCaixaToolStripMenuItem.Click
         If rotinas.PodeEntrar("CONTABILIDADE", True) Then FormlivrocaixaListagem.Show()
     End Sub
+
+    'Banho e Tosa (issue 6)
+    Private Sub AgendaBT_Click(sender As Object, e As EventArgs) Handles Agenda.Click, AgendaToolStripMenuItem1.Click
+        If rotinas.PodeEntrar("BANHOTOSA", True) Then FormBtListagem.Show()
+    End Sub
+
+    Private Sub Tosadores_Click(sender As Object, e As EventArgs) Handles btnTosadores.Click, TosadoresToolStripMenuItem.Click
+        If rotinas.PodeEntrar("BANHOTOSA", True) Then FormtosadoresListagem.Show()
+    End Sub
+
+    Private Sub ProcedimentosBT_Click(sender As Object, e As EventArgs) Handles btnBTProcedimentos.Click, ProcedimentosToolStripMenuItem.Click
+        If rotinas.PodeEntrar("BANHOTOSA", True) Then FormProcedBtListagem.Show()
+    End Sub
+
+    Private Sub PrecosBT_Click(sender As Object, e As EventArgs) Handles btnBTPrecos.Click, PreçosToolStripMenuItem.Click
+        If rotinas.PodeEntrar("BANHOTOSA", True) Then FormPrecosBtListagem.Show()
+    End Sub
 End Class
