@@ -1,0 +1,651 @@
+Imports System.IO
+Imports NorroRio
+
+''' <summary>
+''' Banho e tosa, a partir da aba Banho e Tosa da janela principal: a agenda, os horários, o
+''' agendamento automático, tosadores, procedimentos e preços, e a ficha só de banho e tosa
+''' (FormBtCadAnCli). Os animais são POODLE (Codigo_Raca 2); o arquivo PromocaoComissao.svt do
+''' programa dá promoção às terças e quartas, 10% de desconto, 40% de comissão e R$ 10 de transporte.
+''' </summary>
+Public Class BanhoTosaTestes
+    Implements IDisposable
+
+    Private abaInicial As TabPage
+    Private erros As Integer
+
+    Public Sub New()
+        Tela.Executar(Sub() abaInicial = Tela.Principal.PgArquivo.SelectedTab)
+        erros = Tela.Erros.Count
+    End Sub
+
+    ''' <summary>A aba volta a ser a inicial; nenhuma falha dentro das janelas respondidas.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Tela.Executar(Sub() Tela.Principal.PgArquivo.SelectedTab = abaInicial)
+        Dim falhas As String = String.Join(vbLf, Tela.Erros.Skip(erros).Select(Function(e) e.ToString))
+        Assert.True(falhas = "", falhas)
+    End Sub
+
+    Private Shared Function Unico() As String
+        Return Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+    End Function
+
+    ''' <summary>O dia da semana pedido, a partir de depois de amanhã (mais semanas).</summary>
+    Private Shared Function Proximo(dia As DayOfWeek, Optional semanas As Integer = 0) As Date
+        Dim d As Date = Today.AddDays(2 + 7 * semanas)
+        While d.DayOfWeek <> dia
+            d = d.AddDays(1)
+        End While
+        Return d
+    End Function
+
+    ''' <summary>Um animal POODLE, de um novo proprietário ou do dado; devolve {animal, proprietário}.</summary>
+    Private Shared Function Animal(nome As String, Optional dono As String = Nothing) As String()
+        If dono Is Nothing Then
+            Banco.Executa("INSERT INTO clientes (id_assinante, NomeCompleto, Fone, Endereco) VALUES (@p0, @p1, '5555-0106', 'Rua da Tosa, 6')", ModuleVG.Id_do_Assinante, "DONO " & nome)
+            dono = Banco.Valor("SELECT MAX(Codigo_Proprietario) FROM clientes").ToString
+        End If
+        Banco.Executa("INSERT INTO animais (id_assinante, Codigo_Proprietario, Codigo_Raca, NomeCompleto, NomeAnimal, Especie, Raca) VALUES (@p0, @p1, 2, @p2, @p3, 'CANINA', 'POODLE')",
+                      ModuleVG.Id_do_Assinante, dono, "DONO " & nome, nome)
+        Return {Banco.Valor("SELECT MAX(Codigo_Animal) FROM animais").ToString, dono}
+    End Function
+
+    ''' <summary>O proprietário dos animais cujo dono o teste não olha (poupa o limite de 50 proprietários do demonstrativo).</summary>
+    Private Shared Function DonoComum() As String
+        Dim codigo As Object = Banco.Valor("SELECT Codigo_Proprietario FROM clientes WHERE NomeCompleto = 'DONO BANHO E TOSA'")
+        If codigo IsNot Nothing Then Return codigo.ToString
+        Banco.Executa("INSERT INTO clientes (id_assinante, NomeCompleto, Fone, Endereco) VALUES (@p0, 'DONO BANHO E TOSA', '5555-0106', 'Rua da Tosa, 6')", ModuleVG.Id_do_Assinante)
+        Return DonoComum()
+    End Function
+
+    Private Shared Function Tosador(nome As String) As String
+        Banco.Executa("INSERT INTO tosadores (id_assinante, Tosador) VALUES (@p0, @p1)", ModuleVG.Id_do_Assinante, nome)
+        Return Banco.Valor("SELECT MAX(Codigo_Tosador) FROM tosadores").ToString
+    End Function
+
+    ''' <summary>Um procedimento com o seu preço para POODLE.</summary>
+    Private Shared Function Procedimento(nome As String, valor As String) As String
+        Banco.Executa("INSERT INTO btprocedimentos (id_assinante, Procedimento) VALUES (@p0, @p1)", ModuleVG.Id_do_Assinante, nome)
+        Dim codigo As String = Banco.Valor("SELECT MAX(Codigo_Procedimento) FROM btprocedimentos").ToString
+        Banco.Executa("INSERT INTO btprecos (id_assinante, Codigo_Raca, Codigo_Procedimento, Valor) VALUES (@p0, 2, @p1, @p2)", ModuleVG.Id_do_Assinante, codigo, valor)
+        Return codigo
+    End Function
+
+    Private Shared Function Horario(a As String(), tosador As String, data As Date, hora As String, Optional credito As String = "50,00",
+                                    Optional pago As String = "N", Optional promocao As String = "N", Optional transporte As String = "N") As String
+        Banco.Executa("INSERT INTO bthorarios (id_assinante, Data, Hora, Codigo_Tosador, Promocao, Codigo_Animal, Procedimento, Codigo_Proprietario, Credito, Pago, Transporte, Status) " &
+                      "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, 'BANHO', @p6, @p7, @p8, @p9, '1')",
+                      ModuleVG.Id_do_Assinante, data.ToString("yyyyMMdd"), hora, tosador, promocao, a(0), a(1), credito, pago, transporte)
+        Return Banco.Valor("SELECT MAX(Codigo_Horarios) FROM bthorarios").ToString
+    End Function
+
+    Private Shared Function Agenda() As FormBtListagem
+        Tela.Principal.PgArquivo.SelectedTab = Tela.Principal.TabBanhoTosa
+        Tela.Principal.Agenda.PerformClick()
+        Return Tela.Aberto(Of FormBtListagem)()
+    End Function
+
+    ''' <summary>O cursor sai do campo (o evento Leave).</summary>
+    Private Shared Sub Sair(campo As Control)
+        campo.GetType().GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(campo, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function Mensagem(lista As FormBtListagem) As String
+        Return lista.Controls.Find("lblMensagem", True)(0).Text
+    End Function
+
+    Private Shared Sub Clicar(f As Control, nome As String)
+        CType(f.Controls.Find(nome, True)(0), Button).PerformClick()
+    End Sub
+
+    Private Shared Function Animais(grade As DataGridView, Optional coluna As Integer = 2) As List(Of String)
+        Return grade.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(coluna).Value.ToString).ToList
+    End Function
+
+    ''' <summary>O usuário clica na linha do animal.</summary>
+    Private Shared Sub Linha(lista As FormBtListagem, nome As String)
+        lista.DataGridView1.CurrentCell = lista.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(2).Value.ToString = nome).Cells(0)
+    End Sub
+
+    ''' <summary>Botão Selecionar: o período que contém o dia; ajustar marca as outras opções.</summary>
+    Private Shared Sub Selecionar(lista As FormBtListagem, dia As Date, Optional ajustar As Action(Of FormBtSelecionar) = Nothing)
+        Tela.Responder(Sub(f)
+                           Dim s As FormBtSelecionar = CType(f, FormBtSelecionar)
+                           s.DateTimePicker1.Value = dia
+                           If ajustar IsNot Nothing Then ajustar(s)
+                           Clicar(s, "btnOk")
+                       End Sub)
+        Clicar(lista, "btnSelecionar")
+    End Sub
+
+    ''' <summary>
+    ''' Responde a janela do horário depois de carregada. Sob o Mono ela já conta como modal e
+    ''' visível durante o Load, em que abre a janela Localizar animal: a resposta dela vem primeiro.
+    ''' </summary>
+    Private Shared Sub ResponderHorario(acao As Action(Of FormBtCadastro))
+        Tela.Responder(Sub(f) AddHandler f.Shown, Sub()
+                                                      Try
+                                                          acao(CType(f, FormBtCadastro))
+                                                      Catch ex As Exception
+                                                          Tela.Erros.Add(ex)
+                                                          f.Close()
+                                                      End Try
+                                                  End Sub)
+    End Sub
+
+    ''' <summary>Na janela Localizar animal: pesquisa pelo nome e escolhe o primeiro.</summary>
+    Private Shared Sub Localizar(nome As String)
+        Tela.Responder(Sub(f)
+                           Dim l As FormAnimaisLocalizar = CType(f, FormAnimaisLocalizar)
+                           l.txtInformacao.Text = nome
+                           l.btnLocalizar.PerformClick()
+                           l.btnOk.PerformClick()
+                       End Sub)
+    End Sub
+
+    Private Shared Function Impresso(nome As String) As String
+        Return File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Arquivos", "Impressos", nome), Text.Encoding.Default)
+    End Function
+
+    ' ---- Trabalhos, da janela principal ----
+
+    <Fact>
+    Public Sub AgendaDoDiaDaSemanaPorTosadorEPorProprietarioComAnteriorEProximo()
+        Dim segunda As Date = Proximo(DayOfWeek.Monday, 3)
+        If segunda.Month <> segunda.AddDays(1).Month Then segunda = segunda.AddDays(7)
+        Dim nome As String = "AG" & Unico()
+        Dim a As String() = Animal(nome)
+        Dim outro As String() = Animal("OUTRO" & nome)
+        Dim t1 As String = Tosador("Ana " & nome)
+        Dim t2 As String = Tosador("Bia " & nome)
+        Horario(a, t1, segunda, "09:00")
+        Horario(a, t2, segunda.AddDays(1), "10:00")
+        Horario(outro, t2, segunda.AddDays(1), "11:00")
+        Tela.Executar(Sub()
+                          Dim lista As FormBtListagem = Agenda()
+                          Assert.Equal("Agenda do dia " & Today.ToShortDateString & ".", Mensagem(lista))
+                          Selecionar(lista, segunda)
+                          Assert.Equal({nome}, Animais(lista.DataGridView1).Where(Function(x) x.Contains(nome)))
+                          Clicar(lista, "btnProximo")
+                          Assert.Equal(segunda.AddDays(1).ToShortDateString, lista.LabelData.Text)
+                          Assert.Equal({nome, "OUTRO" & nome}, Animais(lista.DataGridView1).Where(Function(x) x.Contains(nome)))
+                          Clicar(lista, "btnAnterior")
+                          Assert.Equal(segunda.ToShortDateString, lista.LabelData.Text)
+
+                          Selecionar(lista, segunda, Sub(s) s.RadioButton2.Checked = True)
+                          Assert.Equal(3, Animais(lista.DataGridView1).Where(Function(x) x.Contains(nome)).Count)
+                          Selecionar(lista, segunda.AddDays(1), Sub(s)
+                                                                    s.TosadorCheckBox.Checked = True
+                                                                    s.TosadorComboBox.SelectedValue = CInt(t2)
+                                                                End Sub)
+                          Assert.Equal({"Bia " & nome, "Bia " & nome}, Animais(lista.DataGridView1, 13))
+                          Assert.EndsWith("Tosador: Bia " & nome, Mensagem(lista))
+
+                          Linha(lista, "OUTRO" & nome)
+                          Selecionar(lista, segunda, Sub(s) s.btnProprietario.PerformClick())
+                          Assert.Equal({"OUTRO" & nome}, Animais(lista.DataGridView1))
+                          Assert.StartsWith("Selecionado: DONO OUTRO" & nome, Mensagem(lista))
+                          Clicar(lista, "btnHoje")
+                          Assert.Equal(Today.ToShortDateString, lista.LabelData.Text)
+                          lista.Close()
+                      End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LembreteEDespesasDoDiaSaoGravadosEMostradosDeNovo()
+        Dim dia As Date = Today.AddDays(400)
+        Dim lembrete As String = "Comprar xampu " & Unico()
+        Tela.Executar(Sub()
+                          Dim lista As FormBtListagem = Agenda()
+                          Selecionar(lista, dia)
+                          lista.TextBoxLembretes.Text = lembrete
+                          lista.TextBoxDespesas.Text = "12,50"
+                          Sair(lista.TextBoxLembretes)
+                          Clicar(lista, "btnProximo")
+                          Assert.Equal("", lista.TextBoxLembretes.Text)
+                          Clicar(lista, "btnAnterior")
+                          Assert.Equal(lembrete, lista.TextBoxLembretes.Text)
+                          Assert.Equal("12,50", lista.TextBoxDespesas.Text)
+                          lista.Close()
+                      End Sub)
+        Assert.Equal(lembrete, Banco.Valor("SELECT Lembrete FROM btlembretes WHERE Data = @p0", dia.ToString("yyyyMMdd")))
+    End Sub
+
+    <Fact>
+    Public Sub AgendarPeloNomeComPrecoDaTabelaEPromocaoPagoVaiAoLivroCaixaEAFichaDoCliente()
+        Dim terca As Date = Proximo(DayOfWeek.Tuesday, 5)
+        Dim nome As String = "PAGO" & Unico()
+        Dim a As String() = Animal(nome)
+        Dim tosa As String = "Tosa " & Unico()
+        Procedimento(tosa, "60.00")
+        Dim t As String = Tosador("Caio " & nome)
+        Horario(Animal("VIZINHO" & nome, DonoComum()), t, terca, "08:00")
+        Tela.Executar(Sub()
+                          Dim lista As FormBtListagem = Agenda()
+                          ResponderHorario(Sub(c)
+                                             Assert.Equal({nome, "POODLE", "DONO " & nome}, {c.NomeAnimalTextBox.Text, c.RacaTextBox.Text, c.NomeCompletoTextBox.Text})
+                                             c.DateTimePicker1.Value = terca
+                                             Assert.True(c.PromocaoCheckBox.Checked)
+                                             Assert.False(c.HorarioComboBox.Items.Contains("08:00"))
+                                             c.HorarioComboBox.SelectedItem = "10:00"
+                                             c.ProcedimentoComboBox.SelectedItem = tosa
+                                             Assert.Equal("54", c.ValorTextBox.Text)
+                                             c.TosadorComboBox.SelectedValue = CInt(t)
+                                             c.PagoCheckBox.Checked = True
+                                             c.btnOk3.PerformClick()
+                                         End Sub)
+                          Localizar(nome)
+                          Clicar(lista, "btnAgendar")
+                          lista.Close()
+                      End Sub)
+        Dim h As DataRow = Banco.Consulta("SELECT * FROM bthorarios WHERE Codigo_Animal = @p0", a(0)).Rows(0)
+        Assert.Equal({terca.ToString("yyyyMMdd"), "10:00", t, tosa, "54", "S", "S", a(1)},
+                     {h("Data"), h("Hora"), h("Codigo_Tosador").ToString, h("Procedimento"), h("Credito"), h("Pago"), h("Promocao"), h("Codigo_Proprietario").ToString})
+        Dim caixa As DataRow = Banco.Consulta("SELECT * FROM livrocaixa WHERE Codigo_Proprietario = @p0", a(1)).Rows(0)
+        Assert.Equal({"DONO " & nome, "(" & nome & ")." & tosa, "54", "Caio " & nome}, {caixa("Cliente"), caixa("Referente"), caixa("Entrada"), caixa("Veterinario")})
+        Assert.EndsWith("(" & nome & "). " & tosa & ". R$ 54,00", Banco.Valor("SELECT RelatFinanceiro FROM clientes WHERE Codigo_Proprietario = @p0", a(1)).ToString)
+        Assert.EndsWith("." & tosa, Banco.Valor("SELECT RelatorioBanhoTosa FROM animais WHERE Codigo_Animal = @p0", a(0)).ToString)
+    End Sub
+
+    <Fact>
+    Public Sub AgendarOutroAnimalDoMesmoDonoEditarMantemOTosadorEExcluir()
+        Dim nome As String = "IRMAO" & Unico()
+        Dim a As String() = Animal(nome)
+        Dim irmao As String() = Animal("CACULA" & nome, a(1))
+        Dim t As String = Tosador("Zeca " & nome)
+        Dim codigo As String = Horario(a, t, Today, "07:00")
+        Dim quinta As Date = Proximo(DayOfWeek.Thursday, 1)
+        Tela.Executar(Sub()
+                          Dim lista As FormBtListagem = Agenda()
+                          Linha(lista, nome)
+                          ResponderHorario(Sub(c)
+                                             Assert.Equal("CACULA" & nome, c.NomeAnimalTextBox.Text)
+                                             c.DateTimePicker1.Value = quinta
+                                             c.HorarioComboBox.SelectedItem = "15:00"
+                                             c.ValorTextBox.Text = "35"
+                                             c.btnOk3.PerformClick()
+                                         End Sub)
+                          Tela.Responder(Sub(f)
+                                             Dim l As FormAnimaisLocalizar = CType(f, FormAnimaisLocalizar)
+                                             Assert.Equal({"CACULA" & nome, nome}, Animais(l.DataGridView1, 0))
+                                             l.DataGridView1.CurrentCell = l.DataGridView1.Rows(0).Cells(0)
+                                             l.btnOk.PerformClick()
+                                         End Sub)
+                          Clicar(lista, "btnAgendarMais")
+                          Linha(lista, nome)
+                          Tela.Responder(Sub(f)
+                                             Dim c As FormBtCadastro = CType(f, FormBtCadastro)
+                                             Assert.Equal({"Zeca " & nome, "07:00", "50,00"}, {c.TosadorComboBox.Text, c.HorarioComboBox.Text, c.ValorTextBox.Text})
+                                             c.ValorTextBox.Text = "70"
+                                             c.btnOk3.PerformClick()
+                                         End Sub)
+                          Clicar(lista, "btnEditar")
+                          Linha(lista, nome)
+                          Assert.Equal("70,00", lista.DataGridView1.CurrentRow.Cells(8).Value)
+                          lista.btnExcluir.PerformClick()
+                          Assert.DoesNotContain(nome, Animais(lista.DataGridView1))
+                          lista.Close()
+                      End Sub)
+        Assert.Null(Banco.Valor("SELECT Codigo_Horarios FROM bthorarios WHERE Codigo_Horarios = @p0", codigo))
+        Dim h As DataRow = Banco.Consulta("SELECT * FROM bthorarios WHERE Codigo_Animal = @p0", irmao(0)).Rows(0)
+        Assert.Equal({quinta.ToString("yyyyMMdd"), "15:00", "35", a(1)}, {h("Data"), h("Hora"), h("Credito"), h("Codigo_Proprietario").ToString})
+    End Sub
+
+    <Fact>
+    Public Sub AgendamentoAutomaticoRepeteOServicoNasDatasSeguintesEmHorarioVago()
+        Dim nome As String = "AUTO" & Unico()
+        Dim a As String() = Animal(nome, DonoComum())
+        Dim t As String = Tosador("Duda " & nome)
+        Dim dia As Date = Today.AddDays(600)
+        Horario(a, t, dia, "09:00", "45,00", promocao:="S")
+        Horario(Animal("OCUPA" & nome, DonoComum()), t, dia.AddDays(7), "09:00")
+        Tela.Executar(Sub()
+                          Dim lista As FormBtListagem = Agenda()
+                          Selecionar(lista, dia)
+                          Linha(lista, nome)
+                          lista.btnAgExpress.PerformClick()
+                          Dim auto As FormBtAgAuto = Tela.Aberto(Of FormBtAgAuto)()
+                          Assert.StartsWith(nome & " - BANHO - R$ 45,00", auto.lblAgendamento.Text)
+                          auto.IntervaloNumericUpDown.Value = 7
+                          auto.QuantidadeNumericUpDown.Value = 2
+                          auto.btnOk.PerformClick()
+                          Assert.Equal("Agendamentos gravados: 2" & vbCrLf & dia.AddDays(7).ToShortDateString & " às 08:00" & vbCrLf &
+                                       dia.AddDays(14).ToShortDateString & " às 09:00", Tela.Mensagens.Last)
+                          lista.Close()
+                      End Sub)
+        Dim novos As DataTable = Banco.Consulta("SELECT Data, Hora, Codigo_Tosador, Procedimento, Credito, Pago, Promocao, Transporte, Codigo_Proprietario FROM bthorarios WHERE Codigo_Animal = @p0 AND Data > @p1 ORDER BY Data", a(0), dia.ToString("yyyyMMdd"))
+        Assert.Equal({dia.AddDays(7).ToString("yyyyMMdd"), "08:00", t, "BANHO", "45,00", "N", "S", "N", a(1)}, novos.Rows(0).ItemArray.Select(Function(v) v.ToString))
+        Assert.Equal({dia.AddDays(14).ToString("yyyyMMdd"), "09:00"}, {novos.Rows(1)("Data"), novos.Rows(1)("Hora")})
+    End Sub
+
+    <Fact>
+    Public Sub RelatorioDoPeriodoFichaDeCreditoRendimentosEExcel()
+        Dim dia As Date = Today.AddDays(300)
+        Dim nome As String = "REL" & Unico()
+        Dim a As String() = Animal(nome, DonoComum())
+        Dim t As String = Tosador("Edu " & nome)
+        Horario(a, t, dia, "09:00", "50,00", "S", transporte:="S")
+        Horario(Animal("SEGUNDO" & nome, DonoComum()), t, dia, "10:00", "30,00", "S")
+        Banco.Executa("INSERT INTO btlembretes (id_assinante, Data, Lembrete, Despesa) VALUES (@p0, @p1, 'Luvas', '20')", ModuleVG.Id_do_Assinante, dia.ToString("yyyyMMdd"))
+        Dim antes As Integer = Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Arquivos", "Impressos"), "Excel_*.csv").Length
+        Tela.Executar(Sub()
+                          Dim lista As FormBtListagem = Agenda()
+                          Selecionar(lista, dia)
+                          lista.btnRelatorios.PerformClick()
+                          Linha(lista, nome)
+                          Clicar(lista, "btnFicha")
+                          lista.btnFinanceiro.PerformClick()
+                          Assert.Equal("Total: " & FormatCurrency(80, 2), Tela.Mensagens.Last)
+                          lista.btnExcel.PerformClick()
+                          lista.Close()
+                      End Sub)
+        Dim relatorio As String = Impresso("RelatBTd" & dia.ToString("yyyyMMdd") & ".rtf")
+        Assert.StartsWith("{\rtf1", relatorio)
+        Assert.Contains(dia.ToShortDateString & " 09:00   " & nome & "  ", relatorio)
+        Assert.Contains("\par Lembrete:Luvas\par Despesas: R$ 20", relatorio)
+        Assert.Contains("dito:               " & FormatCurrency(80, 2), relatorio)
+        Assert.Contains("(40%)", relatorio)
+        Assert.Contains("\par Total:                 R$ 36,00" & vbTab & "(60%)", relatorio)
+        Assert.Contains("Total em transporte:   " & FormatCurrency(10, 2), relatorio)
+        Assert.EndsWith("}}", relatorio)
+        Assert.Contains("Cliente: DONO BANHO E TOSA - Fone: 5555-0106 \par Rua da Tosa, 6", Impresso("fichatosa.rtf"))
+        Dim planilhas As String() = Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Arquivos", "Impressos"), "Excel_*.csv")
+        Assert.Equal(antes + 1, planilhas.Length)
+        Assert.Contains(nome, File.ReadAllText(planilhas.OrderBy(Function(p) p).Last))
+    End Sub
+
+    <Fact>
+    Public Sub TosadoresEProcedimentosAdicionaEditaEExclui()
+        Dim nome As String = "Gil " & Unico()
+        Dim proced As String = "Hidratacao " & Unico()
+        Tela.Executar(Sub()
+                          Tela.Principal.PgArquivo.SelectedTab = Tela.Principal.TabBanhoTosa
+                          Tela.Principal.btnTosadores.PerformClick()
+                          Dim tosadores As FormtosadoresListagem = Tela.Aberto(Of FormtosadoresListagem)()
+                          Tela.Responder(Sub(f)
+                                             CType(f, FormtosadoresCadastro).TosadorTextBox.Text = nome
+                                             CType(f, FormtosadoresCadastro).btnOK.PerformClick()
+                                         End Sub)
+                          tosadores.btnAdicionar.PerformClick()
+                          tosadores.ToolStripTextBox1.Text = nome
+                          tosadores.FillToolStripButton.PerformClick()
+                          Assert.Equal({nome}, Animais(tosadores.DataGridView1, 0))
+                          Tela.Responder(Sub(f)
+                                             Assert.Equal(nome, CType(f, FormtosadoresCadastro).TosadorTextBox.Text)
+                                             CType(f, FormtosadoresCadastro).TosadorTextBox.Text = nome & " Jr"
+                                             CType(f, FormtosadoresCadastro).btnOK.PerformClick()
+                                         End Sub)
+                          tosadores.btnEditar.PerformClick()
+                          Assert.Equal({nome & " Jr"}, Animais(tosadores.DataGridView1, 0))
+                          tosadores.btnExcluir.PerformClick()
+                          Assert.Empty(Animais(tosadores.DataGridView1, 0))
+                          tosadores.Close()
+
+                          Tela.Principal.btnBTProcedimentos.PerformClick()
+                          Dim procedimentos As FormProcedBtListagem = Tela.Aberto(Of FormProcedBtListagem)()
+                          Tela.Responder(Sub(f)
+                                             CType(f, FormProcedBtCadastro).ProcedimentoTextBox.Text = proced
+                                             CType(f, FormProcedBtCadastro).btnOK.PerformClick()
+                                         End Sub)
+                          Clicar(procedimentos, "btnAdicionar")
+                          procedimentos.ToolStripTextBox1.Text = proced
+                          procedimentos.FillToolStripButton.PerformClick()
+                          Assert.Equal({proced}, Animais(procedimentos.DataGridView1, 0))
+                          Clicar(procedimentos, "btnEditar")
+                          Dim cadastro As FormProcedBtCadastro = Tela.Aberto(Of FormProcedBtCadastro)()
+                          Assert.Equal(proced, cadastro.ProcedimentoTextBox.Text)
+                          cadastro.ProcedimentoTextBox.Text = proced & " Plus"
+                          cadastro.btnOK.PerformClick()
+                          procedimentos.ToolStripTextBox1.Text = proced & " Plus"
+                          procedimentos.FillToolStripButton.PerformClick()
+                          Clicar(procedimentos, "btnExcluir")
+                          Assert.Empty(Animais(procedimentos.DataGridView1, 0))
+                          procedimentos.Close()
+                      End Sub)
+        Assert.Null(Banco.Valor("SELECT Codigo_Tosador FROM tosadores WHERE Tosador LIKE @p0", nome & "%"))
+        Assert.Null(Banco.Valor("SELECT Codigo_Procedimento FROM btprocedimentos WHERE Procedimento LIKE @p0", proced & "%"))
+    End Sub
+
+    <Fact>
+    Public Sub PrecosAdicionaEditaReajustaExcluiEEscolhidoNoAgendamento()
+        Dim proced As String = "Corte " & Unico()
+        Dim codigo As String = Procedimento(proced, "40")
+        Banco.Executa("DELETE FROM btprecos WHERE Codigo_Procedimento = @p0", codigo)
+        Dim a As String() = Animal("PRECO" & Unico(), DonoComum())
+        Tela.Executar(Sub()
+                          Tela.Principal.PgArquivo.SelectedTab = Tela.Principal.TabBanhoTosa
+                          Tela.Principal.btnBTPrecos.PerformClick()
+                          Dim precos As FormPrecosBtListagem = Tela.Aberto(Of FormPrecosBtListagem)()
+                          Tela.Responder(Sub(f)
+                                             Dim c As FormPrecosBtCadastro = CType(f, FormPrecosBtCadastro)
+                                             c.EspecieComboBox.SelectedItem = "CANINA"
+                                             c.RacaComboBox.SelectedItem = "POODLE"
+                                             c.ProcedimentoComboBox.SelectedValue = CInt(codigo)
+                                             c.ValorTextBox.Text = "40"
+                                             c.btnOK.PerformClick()
+                                         End Sub)
+                          Clicar(precos, "btnAdicionar")
+                          precos.ProcedimentoToolStripTextBox.Text = proced
+                          precos.FillToolStripButton.PerformClick()
+                          Assert.Equal({"POODLE", proced, "40,00", "36,00"}, Enumerable.Range(0, 4).Select(Function(i) precos.DataTable5DataGridView.Rows(0).Cells(i).Value.ToString))
+                          Clicar(precos, "btnEditar")
+                          Dim c2 As FormPrecosBtCadastro = Tela.Aberto(Of FormPrecosBtCadastro)()
+                          Assert.Equal({"CANINA", "POODLE", proced, "40"}, {c2.EspecieComboBox.Text, c2.RacaComboBox.Text, c2.ProcedimentoComboBox.Text, c2.ValorTextBox.Text})
+                          c2.RacaComboBox.SelectedItem = "YORKSHIRE"
+                          c2.ValorTextBox.Text = "50"
+                          c2.btnOK.PerformClick()
+                          precos.FillToolStripButton.PerformClick()
+                          Assert.Equal({"YORKSHIRE", "50,00"}, {precos.DataTable5DataGridView.Rows(0).Cells(0).Value, precos.DataTable5DataGridView.Rows(0).Cells(2).Value})
+                          precos.Close()
+                      End Sub)
+        Dim linha As DataRow = Banco.Consulta("SELECT Codigo_Raca, Valor FROM btprecos WHERE Codigo_Procedimento = @p0", codigo).Rows(0)
+        Assert.Equal({"5", "50"}, {linha(0).ToString, linha(1).ToString})
+        Banco.Executa("UPDATE btprecos SET Codigo_Raca = 2 WHERE Codigo_Procedimento = @p0", codigo)
+        Dim segunda As Date = Proximo(DayOfWeek.Monday)
+        Tela.Executar(Sub()
+                          Dim c As New FormBtCadastro(a(0), "0", segunda.ToShortDateString, "ADICIONAR", "0", "0")
+                          Tela.Responder(Sub(f)
+                                             'O tosador adicionado pelo botão tosadores aparece no combo
+                                             Tela.Responder(Sub(l)
+                                                                Tela.Responder(Sub(x)
+                                                                                   CType(x, FormtosadoresCadastro).TosadorTextBox.Text = "Lia " & proced
+                                                                                   CType(x, FormtosadoresCadastro).btnOK.PerformClick()
+                                                                               End Sub)
+                                                                CType(l, FormtosadoresListagem).btnAdicionar.PerformClick()
+                                                                l.Close()
+                                                            End Sub)
+                                             c.btntosadores.PerformClick()
+                                             Assert.Contains("Lia " & proced, c.TosadorComboBox.Items.Cast(Of DataRowView).Select(Function(r) r("Text").ToString))
+                                             Tela.Responder(Sub(p)
+
+                                                                Dim precos As FormPrecosBtListagem = CType(p, FormPrecosBtListagem)
+                                                                Tela.ResponderMensagem(DialogResult.Yes)
+                                                                Tela.ResponderTexto("10")
+                                                                Clicar(precos, "btnAtPrecos")
+                                                                precos.ProcedimentoToolStripTextBox.Text = proced
+                                                                precos.FillToolStripButton.PerformClick()
+                                                                precos.btnOk.PerformClick()
+                                                            End Sub)
+                                             c.PromocaoCheckBox.Checked = False
+                                             c.btnPrecos.PerformClick()
+                                             Assert.Equal("55,00", c.ValorTextBox.Text)
+                                             c.Close()
+                                         End Sub)
+                          c.ShowDialog()
+                      End Sub)
+        Assert.Equal("55", Banco.Valor("SELECT Valor FROM btprecos WHERE Codigo_Procedimento = @p0", codigo))
+        Tela.Executar(Sub()
+                          Tela.Principal.btnBTPrecos.PerformClick()
+                          Dim precos As FormPrecosBtListagem = Tela.Aberto(Of FormPrecosBtListagem)()
+                          precos.ProcedimentoToolStripTextBox.Text = proced
+                          precos.FillToolStripButton.PerformClick()
+                          Clicar(precos, "btnExcluir")
+                          precos.Close()
+                      End Sub)
+        Assert.Null(Banco.Valor("SELECT Valor FROM btprecos WHERE Codigo_Procedimento = @p0", codigo))
+    End Sub
+
+    <Fact>
+    Public Sub FichaDeBanhoETosaEditaAnimalEDonoAdicionaDoMesmoDonoEDeNovoDonoECep()
+        Dim nome As String = "FICHA" & Unico()
+        Dim a As String() = Animal(nome)
+        Horario(a, Tosador("Fabi " & nome), Today, "07:30")
+        Dim direitos As String = ModuleVG.vdados(15)
+        Dim nivel As Integer = ModuleVG.strUsuarioNivelAcesso
+        Try
+            Tela.Executar(Sub()
+                              Dim lista As FormBtListagem = Agenda()
+                              'Assinante licenciado, usuário só de banho e tosa: a ficha é FormBtCadAnCli
+                              ModuleVG.vdados(15) = "A"
+                              ModuleVG.strUsuarioNivelAcesso = 1
+                              Linha(lista, nome)
+                              lista.btnanimais.PerformClick()
+                              Dim ficha As FormBtCadAnCli = Tela.Aberto(Of FormBtCadAnCli)()
+                              Assert.Equal({nome, "POODLE"}, {ficha.NomeAnimalTextBox.Text, ficha.RacaComboBox.Text})
+                              ficha.NomeAnimalTextBox.Text = nome & "A"
+                              ficha.RacaComboBox.Text = "YORKSHIRE"
+                              ficha.FoneTextBox.Text = "5555-9999"
+                              Tela.Responder(Sub(f)
+                                                 CType(f.Controls.Find("txtCep", True)(0), TextBox).Text = "00001-000"
+                                                 Clicar(f, "btnLocalizar")
+                                                 Clicar(f, "btnOk")
+                                             End Sub)
+                              ficha.EnderecoTextBox.Text = ""
+                              Clicar(ficha, "btncep")
+                              Assert.Equal("00.001-000", ficha.cepTextBox.Text)
+                              Clicar(ficha, "btnGravar")
+                              Clicar(ficha, "btnAdicionarMais")
+                              Assert.Equal({"DONO " & nome, ""}, {ficha.NomeCompleto2TextBox.Text, ficha.NomeAnimalTextBox.Text})
+                              ficha.NomeAnimalTextBox.Text = "NOVO" & nome
+                              ficha.EspecieComboBox.Text = "CANINA"
+                              ficha.RacaComboBox.Text = "LABRADOR"
+                              Clicar(ficha, "btnGravar")
+                              Clicar(ficha, "btnGravar")
+                              ficha.Close()
+
+                              lista.btnNovoAnimal.PerformClick()
+                              Dim geral As FormAnimaisListagemGeral = Tela.Aberto(Of FormAnimaisListagemGeral)()
+                              Clicar(geral, "btnAdicionarProprietario")
+                              ficha = Tela.Aberto(Of FormBtCadAnCli)()
+                              ficha.NomeCompleto2TextBox.Text = "DONO NOVO" & nome
+                              ficha.NomeCompletoTextBox.Text = "DONO NOVO" & nome
+                              ficha.NomeAnimalTextBox.Text = "FILHOTE" & nome
+                              ficha.EspecieComboBox.Text = "FELINA"
+                              ficha.RacaComboBox.Text = "PERSA"
+                              Clicar(ficha, "btnGravar")
+                              ficha.Close()
+                              geral.Close()
+                              lista.Close()
+                          End Sub)
+        Finally
+            ModuleVG.vdados(15) = direitos
+            ModuleVG.strUsuarioNivelAcesso = nivel
+        End Try
+        Dim editado As DataRow = Banco.Consulta("SELECT a.NomeAnimal, a.Codigo_Raca, c.Fone, c.CEP FROM animais a, clientes c WHERE a.Codigo_Proprietario = c.Codigo_Proprietario AND a.Codigo_Animal = @p0", a(0)).Rows(0)
+        Assert.Equal({nome & "A", "5", "5555-9999", "00.001-000"}, editado.ItemArray.Select(Function(v) v.ToString))
+        Dim novos As DataTable = Banco.Consulta("SELECT id_assinante, Codigo_Raca, Codigo_Proprietario FROM animais WHERE NomeAnimal = @p0", "NOVO" & nome)
+        Assert.Equal({ModuleVG.Id_do_Assinante.ToString, "3", a(1)}, novos.Rows.Cast(Of DataRow).Single.ItemArray.Select(Function(v) v.ToString))
+        Dim filhote As DataRow = Banco.Consulta("SELECT a.id_assinante, a.Codigo_Raca, c.NomeCompleto FROM animais a, clientes c WHERE a.Codigo_Proprietario = c.Codigo_Proprietario AND a.NomeAnimal = @p0", "FILHOTE" & nome).Rows(0)
+        Assert.Equal({ModuleVG.Id_do_Assinante.ToString, "8", "DONO NOVO" & nome}, filhote.ItemArray.Select(Function(v) v.ToString))
+    End Sub
+
+    ' ---- Regras em que os trabalhos se apoiam ----
+
+    <Fact>
+    Public Sub PrecoCheioForaDaPromocaoEComDescontoQuandoMarcada()
+        Dim banho As String = "Banho " & Unico()
+        Dim tosa As String = "Tosa " & Unico()
+        Procedimento(banho, "45.00")
+        Procedimento(tosa, "45.00")
+        Dim a As String() = Animal("DESC" & Unico(), DonoComum())
+        Tela.Executar(Sub()
+                          'Como FormBtListagem a abre, com o animal já escolhido
+                          Dim c As New FormBtCadastro(a(0), "0", Today.ToShortDateString, "ADICIONAR", "0", "0")
+                          Tela.Responder(Sub(f)
+                                             c.DateTimePicker1.Value = Proximo(DayOfWeek.Monday)
+                                             c.PromocaoCheckBox.Checked = False
+                                             c.ProcedimentoComboBox.SelectedItem = banho
+                                             Assert.Equal("45", c.ValorTextBox.Text)
+                                             c.PromocaoCheckBox.Checked = True
+                                             Tela.ResponderMensagem(DialogResult.No)
+                                             c.ProcedimentoComboBox.SelectedItem = tosa
+                                             Assert.Equal({"45", "Alterar o valor do procedimento"}, {c.ValorTextBox.Text, Tela.Mensagens.Last})
+                                             Tela.ResponderMensagem(DialogResult.Yes)
+                                             c.ProcedimentoComboBox.SelectedItem = banho
+                                             Assert.Equal("40", c.ValorTextBox.Text)
+                                             c.Close()
+                                         End Sub)
+                          c.ShowDialog()
+                      End Sub)
+
+    End Sub
+
+    <Fact>
+    Public Sub HorariosVagosDeixamDeForaOsMarcadosDoDia()
+        Dim dia As Date = Today.AddDays(200)
+        Assert.Equal(21, FormBtCadastro.HorariosVagos(dia.ToShortDateString).Count(Function(h) h IsNot Nothing))
+        Horario(Animal("VAGO" & Unico(), DonoComum()), "0", dia, "08:30")
+        Dim vagos As String() = FormBtCadastro.HorariosVagos(dia.ToShortDateString).Where(Function(h) h IsNot Nothing).ToArray
+        Assert.Equal(20, vagos.Length)
+        Assert.Equal({"08:00", "09:00"}, vagos.Take(2))
+    End Sub
+
+    <Fact>
+    Public Sub DemonstrativoRecusaO101oHorarioNaAgendaENoAgendamentoAutomatico()
+        Dim nome As String = "LIMITE" & Unico()
+        Dim a As String() = Animal(nome, DonoComum())
+        Dim dia As Date = Today.AddDays(700)
+        Horario(a, Tosador("Gabi " & nome), dia, "09:00")
+        Dim total As Long = CLng(Banco.Valor("SELECT COUNT(*) FROM bthorarios WHERE id_assinante = @p0", ModuleVG.Id_do_Assinante))
+        For i As Long = total + 1 To 100
+            Banco.Executa("INSERT INTO bthorarios (id_assinante, Data, Procedimento) VALUES (@p0, '20000101', 'ENCHE LIMITE')", ModuleVG.Id_do_Assinante)
+        Next
+        Try
+            Tela.Executar(Sub()
+                              Dim lista As FormBtListagem = Agenda()
+                              Dim vistas As Integer = Tela.Mensagens.Count
+                              Clicar(lista, "btnAgendar")
+                              Assert.Equal({"Atingido número máximo de registros permitidos", "Acesso não permitido"}, Tela.Mensagens.Skip(vistas))
+                              Banco.Executa("DELETE FROM bthorarios WHERE Procedimento = 'ENCHE LIMITE' LIMIT 1")
+                              Selecionar(lista, dia)
+                              Linha(lista, nome)
+
+                              lista.btnAgExpress.PerformClick()
+                              Dim auto As FormBtAgAuto = Tela.Aberto(Of FormBtAgAuto)()
+                              auto.QuantidadeNumericUpDown.Value = 3
+                              auto.btnOk.PerformClick()
+                              Assert.StartsWith("Agendamentos gravados: 1", Tela.Mensagens.Last)
+                              lista.Close()
+                          End Sub)
+            Assert.Equal(100L, CLng(Banco.Valor("SELECT COUNT(*) FROM bthorarios WHERE id_assinante = @p0", ModuleVG.Id_do_Assinante)))
+        Finally
+            Banco.Executa("DELETE FROM bthorarios WHERE Procedimento = 'ENCHE LIMITE'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SelecionarSemDatasFechadoNoXDiaVazioECancelarALocalizacaoDoAnimal()
+        Dim dia As Date = Today.AddDays(500)
+        Tela.Executar(Sub()
+                          Dim lista As FormBtListagem = Agenda()
+                          Selecionar(lista, dia, Sub(s) s.DatasCheckBox.Checked = False)
+                          Assert.Equal("Agenda do dia " & dia.ToShortDateString & ".", Mensagem(lista))
+                          Tela.Responder(Sub(f) f.Close())
+                          Clicar(lista, "btnSelecionar")
+                          Assert.Equal("Agenda do dia " & dia.ToShortDateString & ".", Mensagem(lista))
+                          'Dia sem horários: editar não faz nada, os outros pedem um registro
+                          Dim vistas As Integer = Tela.Mensagens.Count
+                          Clicar(lista, "btnEditar")
+                          lista.btnAgExpress.PerformClick()
+                          lista.btnanimais.PerformClick()
+                          Assert.Equal({"Selecione um Registro", "Selecione um registro"}, Tela.Mensagens.Skip(vistas))
+                          Dim antes As Long = CLng(Banco.Valor("SELECT COUNT(*) FROM bthorarios"))
+                          ResponderHorario(Sub(c) Assert.Equal("", c.NomeAnimalTextBox.Text))
+                          Tela.Responder(Sub(f) CType(f, FormAnimaisLocalizar).btnCancelar.PerformClick())
+                          Clicar(lista, "btnAgendar")
+
+                          Assert.Null(Tela.Aberto(Of FormBtCadastro)())
+                          Assert.Equal(antes, CLng(Banco.Valor("SELECT COUNT(*) FROM bthorarios")))
+                          lista.Close()
+                      End Sub)
+    End Sub
+End Class
