@@ -29,6 +29,7 @@ Public Class FormBtCadastro
         Me.strCodigoHorario = Id_Horario
         Me.strDiaSelecionado = DiaSelecionado
         Me.xAcao = Acao
+        Me.strCodigo_Tosador = Codigo_Tosador
     End Sub
 
     Private Sub FormBanhoTosaCadastro_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -86,7 +87,8 @@ Public Class FormBtCadastro
             ' The combo accepts free text, so the booking's own hour shows even though
             ' HorariosVagos leaves it out as taken.
             HorarioComboBox.Text = ObjNovoOleDb.rdrRegistro("Hora").ToString
-            DateTimePicker1.Text = ObjNovaRotinasDiversas.DesinverteData(ObjNovoOleDb.rdrRegistro("Data").ToString)
+            'O DateTimePicker do Mono só aceita Text no formato longo: a data entra por Value
+            DateTimePicker1.Value = CDate(ObjNovaRotinasDiversas.DesinverteData(ObjNovoOleDb.rdrRegistro("Data").ToString))
             ProcedimentoComboBox.Text = ObjNovoOleDb.rdrRegistro("Procedimento").ToString
             strValor = ObjNovoOleDb.rdrRegistro("Credito").ToString
             Try
@@ -118,7 +120,7 @@ Public Class FormBtCadastro
         End Try
     End Sub
 
-    Private Function HorariosVagos(ByVal xdata As String) As String()
+    Friend Shared Function HorariosVagos(ByVal xdata As String) As String()
         Dim horarios(20) As String
         horarios(0) = "08:00"
         horarios(1) = "08:30"
@@ -210,7 +212,8 @@ Public Class FormBtCadastro
                                             "SELECT tosador,Codigo_tosador FROM tosadores WHERE id_assinante = " &
                                             Id_do_Assinante & " ORDER BY Tosador")
         Try
-            TosadorComboBox.SelectedValue = strCodigo_Tosador
+            'Os valores do combo são inteiros (CarregaCombo)
+            TosadorComboBox.SelectedValue = CInt(strCodigo_Tosador)
         Catch ex As Exception
         End Try
     End Sub
@@ -580,7 +583,12 @@ Public Class FormBtCadastro
     End Function
 
     Private Sub btntosadores_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btntosadores.Click
+        Dim Selecionado As Object = TosadorComboBox.SelectedValue
         FormtosadoresListagem.ShowDialog()
+        'O combo passa a mostrar os tosadores adicionados, editados ou excluídos na listagem
+        Dim ObjNovaRotinasDiversas As New ClasseRotinasDiversas
+        ObjNovaRotinasDiversas.CarregaCombo(TosadorComboBox, "SELECT tosador,Codigo_tosador FROM tosadores WHERE id_assinante = " & Id_do_Assinante & " ORDER BY Tosador")
+        If Selecionado IsNot Nothing Then TosadorComboBox.SelectedValue = Selecionado
     End Sub
 
     Private Sub StatusTextBox_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatusTextBox.Click,
