@@ -35,7 +35,8 @@ Partial Public Class FormAnimaisCadastro
     End Sub
 
     ''' <summary>
-    ''' Banhos e tosas do animal (bthorarios com o tosador); Id é o Codigo_Horarios.
+    ''' Banhos e tosas do animal (bthorarios com o tosador); Id é o Codigo_Horarios. O Codigo_Tosador vai
+    ''' ao FormBtCadastro na edição, como na agenda.
     ''' </summary>
     Private Sub CarregaTabelaTosa()
         Dim rotinas As New ClasseRotinasDiversas
@@ -43,7 +44,7 @@ Partial Public Class FormAnimaisCadastro
         Dim Tabela As New DataTable
         cnx.Abrir()
         cnx.ComandoSQL = "SELECT bthorarios.Data, bthorarios.Hora, bthorarios.Procedimento, bthorarios.Credito AS 'R$', bthorarios.Pago AS Pg, " &
-            "tosadores.Tosador, bthorarios.Codigo_Horarios AS Id FROM bthorarios LEFT JOIN tosadores ON tosadores.Codigo_Tosador = bthorarios.Codigo_Tosador " &
+            "tosadores.Tosador, bthorarios.Codigo_Horarios AS Id, bthorarios.Codigo_Tosador FROM bthorarios LEFT JOIN tosadores ON tosadores.Codigo_Tosador = bthorarios.Codigo_Tosador " &
             "WHERE bthorarios.id_assinante = @id_assinante AND bthorarios.Codigo_Animal = @Codigo_Animal ORDER BY bthorarios.Data DESC, bthorarios.Hora"
         cnx.CriaComandoSQL()
         cnx.AdicionaParametros("@id_assinante", Id_do_Assinante)

@@ -169,6 +169,60 @@ Partial Public Class FormAnimaisCadastro
 
 #Region "Tosa"
 
+    ''' <summary>
+    ''' Como FormBtListagem agenda, mas o horário novo já vem com este animal e o seu proprietário.
+    ''' </summary>
+    Private Sub btnTosaCadastrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTosaCadastrar.Click
+        Dim rotinas As New ClasseRotinasDiversas
+        If rotinas.PodeCadastrar("bthorarios") = False Then Exit Sub
+        If Val(strCodigoAnimal) < 1 Then SalvarAlteracoes()
+        Dim objCadastro As New FormBtCadastro(strCodigoAnimal, "0", Today.ToShortDateString, "ADICIONAR", "0", strCodigoCliente)
+        objCadastro.ShowDialog()
+        objCadastro.Dispose()
+        CarregaTabelaTosa()
+    End Sub
+
+    Private Sub btnTosaEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTosaEditar.Click
+        Dim idHorario As String = IdDaTosa()
+        If Val(idHorario) > 0 Then
+            Dim objDialogoHorarios As New FormBtCadastro(strCodigoAnimal, idHorario, "", "EDITAR", DataGridViewTosa.CurrentRow.Cells("Codigo_Tosador").Value.ToString, strCodigoCliente)
+            objDialogoHorarios.ShowDialog()
+            objDialogoHorarios.Dispose()
+            CarregaTabelaTosa()
+        Else
+            MsgBox("Selecione um registro")
+        End If
+    End Sub
+
+    ''' <summary>Exclui o horário escolhido, só deste assinante, como FormBtListagem.</summary>
+    Private Sub btnTosaExcluir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTosaExcluir.Click
+        Dim idHorario As String = IdDaTosa()
+        If Val(idHorario) > 0 Then
+            If MsgBox("Excluir registro?", MsgBoxStyle.YesNo, DataGridViewTosa.CurrentRow.Cells("Procedimento").Value.ToString) = MsgBoxResult.Yes Then
+                Dim cnx As New ClasseOleDb
+                cnx.Abrir()
+                cnx.ComandoSQL = "DELETE FROM bthorarios WHERE id_assinante = @id_assinante AND Codigo_Horarios = @Codigo_Horarios"
+                cnx.CriaComandoSQL()
+                cnx.AdicionaParametros("@id_assinante", Id_do_Assinante)
+                cnx.AdicionaParametros("@Codigo_Horarios", idHorario)
+                If Not cnx.ExecutaSQL() Then MsgBox("Erro ao excluir registro")
+                cnx.Fechar()
+                CarregaTabelaTosa()
+            End If
+        Else
+            MsgBox("Selecione um registro")
+        End If
+    End Sub
+
+    ''' <summary>O Codigo_Horarios da linha escolhida; "" sem linha (ou na linha nova).</summary>
+    Private Function IdDaTosa() As String
+        Try
+            Return DataGridViewTosa.CurrentRow.Cells("Id").Value.ToString
+        Catch ex As Exception
+            Return ""
+        End Try
+    End Function
+
     Private Sub btnTosaExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTosaExcel.Click
         Dim rotinas As New ClasseRotinasDiversas
         rotinas.DataGridParaExcel(DataGridViewTosa)

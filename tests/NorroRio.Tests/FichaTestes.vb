@@ -149,20 +149,47 @@ Public Class FichaTestes
     End Sub
 
     <Fact>
-    Public Sub TosaDoAnimalNaGradeComOTosadorEExportada()
+    Public Sub TosaAgendadaEditadaExportadaEExcluidaPelaFicha()
         Dim codigo As String = Animal("TEO TOSA", "MEL TOSA")
         Banco.Executa("INSERT INTO tosadores (id_assinante, Tosador) VALUES (@p0, 'TOSADOR DA MEL')", ModuleVG.Id_do_Assinante)
-        Banco.Executa("INSERT INTO bthorarios (id_assinante, Data, Hora, Codigo_Tosador, Codigo_Animal, Procedimento, Credito, Pago) VALUES (@p0, '20310204', '10:00', @p1, @p2, 'BANHO', '40,00', 'N')",
-                      ModuleVG.Id_do_Assinante, Banco.Valor("SELECT MAX(Codigo_Tosador) FROM tosadores"), codigo)
+        Dim tosador As Integer = CInt(Banco.Valor("SELECT MAX(Codigo_Tosador) FROM tosadores"))
+        Banco.Executa("INSERT INTO btprocedimentos (id_assinante, Procedimento) VALUES (@p0, 'BANHO DA MEL')", ModuleVG.Id_do_Assinante)
+        'Uma segunda-feira, sem promoção
+        Dim dia As Date = Today.AddDays(400 + (8 - CInt(Today.AddDays(400).DayOfWeek)) Mod 7)
         NaTela(Sub()
                    Dim f As FormAnimaisCadastro = Ficha("MEL TOSA")
+                   Tela.Responder(Sub(x)
+                                      Dim c As FormBtCadastro = CType(x, FormBtCadastro)
+                                      Assert.Equal({"MEL TOSA", "TEO TOSA"}, {c.NomeAnimalTextBox.Text, c.NomeCompletoTextBox.Text})
+                                      c.DateTimePicker1.Value = dia
+                                      c.HorarioComboBox.SelectedItem = "10:00"
+                                      c.ProcedimentoComboBox.SelectedItem = "BANHO DA MEL"
+                                      c.TosadorComboBox.SelectedValue = tosador
+                                      c.ValorTextBox.Text = "40"
+                                      c.btnOk3.PerformClick()
+                                      If c.Visible Then c.Close()
+                                  End Sub)
+                   Clicar(f, "btnTosaCadastrar")
                    Dim linha As DataGridViewRow = f.DataGridViewTosa.Rows(0)
-                   Assert.Equal({"04/02/2031", "BANHO", "TOSADOR DA MEL"}, {linha.Cells("Data").Value, linha.Cells("Procedimento").Value, linha.Cells("Tosador").Value})
+                   Assert.Equal({dia.ToShortDateString, "10:00", "BANHO DA MEL", "40", "TOSADOR DA MEL"},
+                                {linha.Cells("Data").Value, linha.Cells("Hora").Value, linha.Cells("Procedimento").Value, linha.Cells("R$").Value, linha.Cells("Tosador").Value})
+                   Tela.Responder(Sub(x)
+                                      Assert.Equal("TOSADOR DA MEL", CType(x, FormBtCadastro).TosadorComboBox.Text)
+                                      CType(x, FormBtCadastro).ValorTextBox.Text = "45"
+                                      CType(x, FormBtCadastro).btnOk3.PerformClick()
+                                      If x.Visible Then x.Close()
+                                  End Sub)
+                   Clicar(f, "btnTosaEditar")
+                   Assert.Equal("45", f.DataGridViewTosa.Rows(0).Cells("R$").Value)
                    Clicar(f, "btnTosaExcel")
                    Dim planilha As FileInfo = New DirectoryInfo(Path.Combine(Pasta, "Arquivos", "Impressos")).GetFiles("Excel_*.csv").OrderBy(Function(x) x.LastWriteTime).Last
                    Assert.Contains("TOSADOR DA MEL", File.ReadAllText(planilha.FullName))
+                   Tela.ResponderMensagem(DialogResult.Yes)
+                   Clicar(f, "btnTosaExcluir")
+                   Assert.Equal(1, f.DataGridViewTosa.Rows.Count)
                    f.Close()
                End Sub)
+        Assert.Equal(0L, CLng(Banco.Valor("SELECT COUNT(*) FROM bthorarios WHERE Codigo_Animal = @p0", codigo)))
     End Sub
 
     <Fact>
