@@ -541,7 +541,8 @@ Partial Public Class ClasseRotinasDiversas
 
     ''' <summary>
     ''' Grava num banco recém-criado os dados iniciais (Arquivos\SQL\DadosIniciais.sql): o assinante,
-    ''' raças, vacinas e formulários. @id_assinante no arquivo recebe o assinante desta instalação.
+    ''' raças, vacinas, formulários, alimentos, os impressos e a tabela cep com alguns endereços.
+    ''' @id_assinante no arquivo recebe o assinante desta instalação.
     ''' </summary>
     Public Sub CarregarDadosIniciais()
         Dim BD As New ClasseOleDb

@@ -70,7 +70,7 @@ Partial Public Class FormAnimaisCadastro
 
     Private Sub btnHotelAdicionar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHotelAdicionar.Click
         Dim rotinas As New ClasseRotinasDiversas
-        If Val(strCodigoAnimal) < 1 Then SalvarAlteracoes()
+        If Val(strCodigoAnimal) < 1 AndAlso Not SalvarAlteracoes() Then Exit Sub
         If rotinas.PodeCadastrar("hotel") Then GravarHotel("0", "", "", "")
     End Sub
 
@@ -175,7 +175,7 @@ Partial Public Class FormAnimaisCadastro
     Private Sub btnTosaCadastrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTosaCadastrar.Click
         Dim rotinas As New ClasseRotinasDiversas
         If rotinas.PodeCadastrar("bthorarios") = False Then Exit Sub
-        If Val(strCodigoAnimal) < 1 Then SalvarAlteracoes()
+        If Val(strCodigoAnimal) < 1 AndAlso Not SalvarAlteracoes() Then Exit Sub
         Dim objCadastro As New FormBtCadastro(strCodigoAnimal, "0", Today.ToShortDateString, "ADICIONAR", "0", strCodigoCliente)
         objCadastro.ShowDialog()
         objCadastro.Dispose()

@@ -51,7 +51,7 @@ Public Class FormAnimaisListagemVacinas
     ''' </summary>
     Private Sub btnEditar_Click(sender As Object, e As EventArgs) Handles btnEditar.Click, DataGridView1.DoubleClick
         If DataGridView1.CurrentRow Is Nothing Then
-            MsgBox("Selecione um registro.",, Nothing)
+            MsgBox("Selecione um registro")
             Exit Sub
         End If
         Dim strCodigoAnimal As String = DataGridView1.CurrentRow.Cells("Codigo_Animal").Value.ToString

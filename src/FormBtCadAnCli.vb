@@ -359,7 +359,7 @@ Public Class FormBtCadAnCli
         sqlEditar += "NASCANO = '" & rotinas.SanitizaCampo(NascAnoTextBox.Text) & "', "
         sqlEditar += "ESPECIE = '" & rotinas.SanitizaCampo(EspecieComboBox.Text) & "', "
         sqlEditar += "RACA = '" & rotinas.SanitizaCampo(RacaComboBox.Text) & "', "
-        sqlEditar += "Codigo_Raca = " & rotinas.RetornaId_Raca(EspecieComboBox.Text, RacaComboBox.Text) & ", "
+        sqlEditar += "Codigo_Raca = @Codigo_Raca, "
         sqlEditar += "PESO = '" & rotinas.SanitizaCampo(PesoTextBox.Text) & "', "
         sqlEditar += "PELAGEM = '" & rotinas.SanitizaCampo(PelagemComboBox.Text) & "', "
 
@@ -375,7 +375,7 @@ Public Class FormBtCadAnCli
 
         sql = "INSERT INTO animais (id_assinante, Codigo_Raca, Codigo_Proprietario, NOMECOMPLETO, NOMEANIMAL, SEXO, NASCDIA, NASCMES, NASCANO, ESPECIE, RACA, PESO, PELAGEM, IDENTIFICACAO, RelatorioBanhoTosa,  OBITO, FotoAnimal) "
         sql = sql & "VALUES ("
-        sql = sql & " " & Id_do_Assinante & ", " & rotinas.RetornaId_Raca(EspecieComboBox.Text, RacaComboBox.Text) & ", "
+        sql = sql & " @id_assinante, @Codigo_Raca, "
         sql = sql & " " & strCodigoCliente & ", "
         sql = sql & " '" & rotinas.SanitizaCampo(NomeCompletoTextBox.Text) & "', "
         sql = sql & " '" & rotinas.SanitizaCampo(NomeAnimalTextBox.Text) & "', "
@@ -402,6 +402,8 @@ Public Class FormBtCadAnCli
             End If
 
             cln.CriaComandoSQL()
+            cln.AdicionaParametros("@id_assinante", Id_do_Assinante)
+            cln.AdicionaParametros("@Codigo_Raca", rotinas.RetornaId_Raca(EspecieComboBox.Text, RacaComboBox.Text))
 
             rtn = cln.ExecutaSQL
             If rtn Then

@@ -207,15 +207,19 @@ Public Class FormBtCadastro
         Catch ex As Exception
         End Try
 
-        Dim ObjNovaRotinasDiversas As New ClasseRotinasDiversas
-        ObjNovaRotinasDiversas.CarregaCombo(TosadorComboBox,
-                                            "SELECT tosador,Codigo_tosador FROM tosadores WHERE id_assinante = " &
-                                            Id_do_Assinante & " ORDER BY Tosador")
+        CarregaTosadores()
         Try
             'Os valores do combo são inteiros (CarregaCombo)
             TosadorComboBox.SelectedValue = CInt(strCodigo_Tosador)
         Catch ex As Exception
         End Try
+    End Sub
+
+    Private Sub CarregaTosadores()
+        Dim ObjNovaRotinasDiversas As New ClasseRotinasDiversas
+        ObjNovaRotinasDiversas.CarregaCombo(TosadorComboBox,
+                                            "SELECT tosador,Codigo_tosador FROM tosadores WHERE id_assinante = " &
+                                            Id_do_Assinante & " ORDER BY Tosador")
     End Sub
 
     Private Function CodigoDoTosador(ByVal xNome As String) As String
@@ -586,8 +590,7 @@ Public Class FormBtCadastro
         Dim Selecionado As Object = TosadorComboBox.SelectedValue
         FormtosadoresListagem.ShowDialog()
         'O combo passa a mostrar os tosadores adicionados, editados ou excluídos na listagem
-        Dim ObjNovaRotinasDiversas As New ClasseRotinasDiversas
-        ObjNovaRotinasDiversas.CarregaCombo(TosadorComboBox, "SELECT tosador,Codigo_tosador FROM tosadores WHERE id_assinante = " & Id_do_Assinante & " ORDER BY Tosador")
+        CarregaTosadores()
         If Selecionado IsNot Nothing Then TosadorComboBox.SelectedValue = Selecionado
     End Sub
 

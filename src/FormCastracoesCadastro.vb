@@ -4,16 +4,12 @@
 ''' </summary>
 Public Class FormCastracoesCadastro
     Dim rotinas As New ClasseRotinasDiversas
-    Dim strCodigoCastracao As String
     Dim strCodigoAnimal As String
-    Dim acao As String
 
     ''' <summary>A ficha do animal abre com ("0", animal, "ADICIONAR"): esta janela registra uma castração nova.</summary>
     Public Sub New(ByVal id As String, ByVal codAnimal As String, ByVal xAcao As String)
         InitializeComponent()
-        strCodigoCastracao = id
         strCodigoAnimal = codAnimal
-        acao = xAcao
     End Sub
 
     Private Sub FormCastracoesCadastro_Load(sender As Object, e As EventArgs) Handles MyBase.Load

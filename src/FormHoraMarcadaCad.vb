@@ -4,17 +4,13 @@
 ''' </summary>
 Public Class FormHoraMarcadaCad
     Dim rotinas As New ClasseRotinasDiversas
-    Dim strCodigoHorario As String
     Dim strCodigoAnimal As String
     Dim strCodigoProprietario As String = ""
-    Dim acao As String
 
     ''' <summary>A ficha do animal abre com ("0", animal, "ADICIONAR"): esta janela marca uma consulta nova.</summary>
     Public Sub New(ByVal id As String, ByVal codAnimal As String, ByVal xAcao As String)
         InitializeComponent()
-        strCodigoHorario = id
         strCodigoAnimal = codAnimal
-        acao = xAcao
     End Sub
 
     Private Sub FormHoraMarcadaCad_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -18,8 +18,19 @@ Public Class FormPrecosBtCadastro
         For Each Especie As String In rotinas.CriaVetorCampo("racas", "Especie", True)
             If Len(Especie) > 0 Then EspecieComboBox.Items.Add(Especie)
         Next
-        rotinas.CarregaCombo(ProcedimentoComboBox, "SELECT Procedimento, Codigo_Procedimento FROM btprocedimentos WHERE id_assinante = " &
-                             Id_do_Assinante & " ORDER BY Procedimento")
+        Dim Procedimentos As New DataTable
+        Dim bd As New ClasseOleDb
+        bd.Abrir()
+        bd.ComandoSQL = "SELECT Procedimento, Codigo_Procedimento FROM btprocedimentos WHERE id_assinante = @id_assinante ORDER BY Procedimento"
+        bd.CriaComandoSQL()
+        bd.AdicionaParametros("@id_assinante", Id_do_Assinante)
+        bd.CriaDataAdapter()
+        bd.DataAdapterComando()
+        bd.PreencherDataSet(Procedimentos)
+        bd.Fechar()
+        ProcedimentoComboBox.DisplayMember = "Procedimento"
+        ProcedimentoComboBox.ValueMember = "Codigo_Procedimento"
+        ProcedimentoComboBox.DataSource = Procedimentos
         ProcedimentoComboBox.SelectedIndex = -1
         If acao = "EDITAR" Then
             PreencherCampos()

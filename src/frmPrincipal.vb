@@ -33,7 +33,7 @@ Partial Class frmPrincipal
         If rotinas.PodeEntrar("CLINICA", True) Then FormAnimaisListagemGeral.Show()
     End Sub
 
-    'Clínica (issue 5)
+    'Clínica
     Private Sub Convenios_Click(sender As Object, e As EventArgs) Handles btnCovenios.Click
         If rotinas.PodeEntrar("CLINICA", True) Then FormConveniosListagem.Show()
     End Sub
@@ -78,12 +78,12 @@ Partial Class frmPrincipal
         If rotinas.PodeEntrar("CLINICA", True) Then FormRelatorios.Show()
     End Sub
 
-    'Contabilidade: a tabela de honorários (issue 5)
+    'Contabilidade: a tabela de honorários
     Private Sub Honorarios_Click(sender As Object, e As EventArgs) Handles btnHonorarios.Click
         If rotinas.PodeEntrar("CONTABILIDADE", True) Then FormHonorariosListagem.Show()
     End Sub
 
-    'Pet Shop, Agendas e Contabilidade (issue 7)
+    'Pet Shop, Agendas e Contabilidade
     Private Sub Vendas_Click(sender As Object, e As EventArgs) Handles btnVendas.Click, VendasToolStripMenuItem.Click
         If rotinas.PodeEntrar("VENDAS", True) Then
             Dim Tela As New FormPetShopVendas("", "", "", "")
@@ -111,7 +111,7 @@ Partial Class frmPrincipal
         If rotinas.PodeEntrar("CONTABILIDADE", True) Then FormlivrocaixaListagem.Show()
     End Sub
 
-    'Banho e Tosa (issue 6)
+    'Banho e Tosa
     Private Sub AgendaBT_Click(sender As Object, e As EventArgs) Handles Agenda.Click, AgendaToolStripMenuItem1.Click
         If rotinas.PodeEntrar("BANHOTOSA", True) Then FormBtListagem.Show()
     End Sub

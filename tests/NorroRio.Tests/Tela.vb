@@ -25,18 +25,31 @@ Friend Module Tela
     Public Sub Executar(acao As Action)
         Iniciar()
         Dim erro As Exception = Nothing
-        Ponte.Invoke(Sub()
-                         Try
-                             acao()
-                         Catch ex As Exception
-                             erro = ex
-                         End Try
-                     End Sub)
+        Dim r As IAsyncResult = Ponte.BeginInvoke(New Action(Sub()
+                                                                 Try
+                                                                     acao()
+                                                                 Catch ex As Exception
+                                                                     erro = ex
+                                                                 End Try
+                                                             End Sub))
+        If Not r.AsyncWaitHandle.WaitOne(TimeSpan.FromMinutes(3)) Then
+            'Uma janela modal ficou aberta depois da resposta: fecha as modais até a ação terminar
+            Do
+                Ponte.BeginInvoke(New Action(Sub()
+                                                 For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                                                     f.Close()
+                                                 Next
+                                             End Sub))
+            Loop Until r.AsyncWaitHandle.WaitOne(1000)
+            If erro Is Nothing Then erro = New Exception("Janela modal deixada aberta: a ação não terminou em 3 minutos")
+        End If
+        Ponte.EndInvoke(r)
         If erro IsNot Nothing Then Throw New Exception(erro.Message, erro)
     End Sub
 
     ''' <summary>A próxima janela modal que abrir recebe esta ação.</summary>
     Public Sub Responder(acao As Action(Of Form))
+        Iniciar()
         SyncLock TravaRespostas
             Respostas.Enqueue(acao)
         End SyncLock
