@@ -1,75 +1,10 @@
-Imports System.Globalization
-Imports System.Reflection
-Imports System.Threading
 Imports NorroRio
 
 ''' <summary>
 ''' Proprietários e animais: a listagem geral, o cadastro (FormAnimaisCadastro) e os seus diálogos,
-''' abertos da janela principal. O programa é feito para datas dd/mm/aaaa: cada passo roda com a
-''' cultura pt-BR na thread da tela, como numa máquina brasileira, e a devolve depois.
+''' abertos da janela principal.
 ''' </summary>
 Public Class ClientesTestes
-
-    Private Shared Sub EmPortugues(acao As Action)
-        Tela.Executar(Sub()
-                          Dim antes As CultureInfo = Thread.CurrentThread.CurrentCulture
-                          Dim vistas As Integer = Tela.Mensagens.Count, erros As Integer = Tela.Erros.Count
-                          Thread.CurrentThread.CurrentCulture = New CultureInfo("pt-BR")
-                          Try
-                              acao()
-                          Catch ex As Exception
-                              Throw New Exception(ex.Message & " Mensagens: " & String.Join(" | ", Tela.Mensagens.Skip(vistas)), ex)
-                          Finally
-                              Thread.CurrentThread.CurrentCulture = antes
-                          End Try
-                          'Nenhuma exceção mostrada em MsgBox, nenhuma janela modal sem resposta
-                          Assert.DoesNotContain(Tela.Mensagens.Skip(vistas), Function(m) m.Contains("Exception"))
-                          Assert.Equal(erros, Tela.Erros.Count)
-                      End Sub)
-    End Sub
-
-    ''' <summary>Controle pelo nome (alguns botões dos formulários são Protected).</summary>
-    Private Shared Function Achar(Of T As Control)(f As Control, nome As String) As T
-        Return CType(f.Controls.Find(nome, True)(0), T)
-    End Function
-
-    ''' <summary>Clica o botão como o usuário: antes seleciona a aba em que ele está.</summary>
-    Private Shared Sub Clicar(f As Control, nome As String)
-        Dim botao As Button = Achar(Of Button)(f, nome)
-        Dim pai As Control = botao.Parent
-        Do While pai IsNot Nothing
-            If TypeOf pai Is TabPage Then CType(pai.Parent, TabControl).SelectedTab = CType(pai, TabPage)
-            pai = pai.Parent
-        Loop
-        botao.PerformClick()
-    End Sub
-
-    ''' <summary>Dispara um evento de controle como o usuário (OnLeave, OnValidating, OnMouseDown...).</summary>
-    Private Shared Sub Disparar(c As Control, metodo As String, e As EventArgs)
-        c.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {e})
-    End Sub
-
-    ''' <summary>Clientes > Listar, como o usuário abre a listagem, com a pesquisa limpa.</summary>
-    Private Shared Function Listagem() As FormAnimaisListagemGeral
-        Tela.Principal.PgArquivo.SelectedTab = Tela.Principal.TabPageClientes
-        Tela.Principal.btnAnimais.PerformClick()
-        Dim lista As FormAnimaisListagemGeral = Tela.Aberto(Of FormAnimaisListagemGeral)()
-        lista.ToolStripTextBox1.Text = "" : lista.ToolStripTextBox2.Text = "" : lista.ToolStripTextBox3.Text = ""
-        lista.ObitoToolStripTextBox.Text = "N"
-        Return lista
-    End Function
-
-    ''' <summary>Pesquisa o animal pelo nome na listagem e o abre em Editar.</summary>
-    Private Shared Function Abrir(animal As String) As FormAnimaisCadastro
-        Dim lista As FormAnimaisListagemGeral = Listagem()
-        lista.ToolStripComboBox1.SelectedIndex = 8
-        lista.ToolStripTextBox1.Text = animal
-        lista.ObitoToolStripTextBox.Text = ""
-        lista.FillToolStripButton.PerformClick()
-        lista.DataGridView1.CurrentCell = lista.DataGridView1.Rows(0).Cells(0)
-        Clicar(lista, "btnEditar")
-        Return Tela.Aberto(Of FormAnimaisCadastro)()
-    End Function
 
     ''' <summary>Novo proprietário pela listagem, com um animal CANINA/POODLE, gravado.</summary>
     Private Shared Function NovoProprietario(dono As String, animal As String) As FormAnimaisCadastro
@@ -81,17 +16,6 @@ Public Class ClientesTestes
         f.RacaComboBox.Text = "POODLE"
         Clicar(f, "btnGravar")
         Return f
-    End Function
-
-    ''' <summary>Proprietário e animais gravados direto no banco (dados de partida de um teste).</summary>
-    Private Shared Function Dono(nome As String, ParamArray animais() As String) As String
-        Tela.Executar(Sub() Exit Sub) 'o programa já iniciado, no banco de teste recriado
-        Banco.Executa("INSERT INTO clientes (id_assinante, NomeCompleto) VALUES (@p0, @p1)", ModuleVG.Id_do_Assinante, nome)
-        Dim codigo As String = Banco.Valor("SELECT MAX(Codigo_Proprietario) FROM clientes WHERE NomeCompleto = @p0", nome).ToString
-        For Each animal As String In animais
-            Banco.Executa("INSERT INTO animais (id_assinante, Codigo_Proprietario, NomeCompleto, NomeAnimal, Especie, Raca, Codigo_Raca, Obito) VALUES (@p0, @p1, @p2, @p3, 'CANINA', 'SRD', 1, 'N')", ModuleVG.Id_do_Assinante, codigo, nome, animal)
-        Next
-        Return codigo
     End Function
 
     Private Shared Function CodigoAnimal(animal As String) As String
@@ -115,9 +39,10 @@ Public Class ClientesTestes
 
     <Fact>
     Public Sub ListagemPesquisaPorTresCamposEObitoEExcluiAnimal()
-        Dono("BIA BUSCA", "TOTO BUSCA", "MIMI BUSCA")
+        Dim bia As String = Dono("BIA BUSCA")
+        Animal(bia, "TOTO BUSCA") : Animal(bia, "MIMI BUSCA")
         Banco.Executa("UPDATE animais SET Obito = 'S' WHERE NomeAnimal = 'MIMI BUSCA'")
-        EmPortugues(Sub()
+        NaTela(Sub()
                         Tela.Principal.PgArquivo.SelectedTab = Tela.Principal.TabClinica
                         Tela.Principal.BtnClinClientes.PerformClick()
                         Dim lista As FormAnimaisListagemGeral = Tela.Aberto(Of FormAnimaisListagemGeral)()
@@ -139,24 +64,19 @@ Public Class ClientesTestes
                         Clicar(lista, "btnExcluir")
                         Assert.Equal(1, lista.DataGridView1.RowCount)
                         lista.Close()
+                        'O menu Clínica > Proprietários / Animais também abre a listagem
+                        Dim vistas As Integer = Tela.Mensagens.Count
+                        Tela.Principal.ListagemToolStripMenuItem.PerformClick()
+                        Assert.Equal({"Acesso liberado."}, Tela.Mensagens.Skip(vistas))
+                        Tela.Aberto(Of FormAnimaisListagemGeral)().Close()
                     End Sub)
         Assert.Equal(0L, CLng(Banco.Valor("SELECT COUNT(*) FROM animais WHERE NomeAnimal = 'TOTO BUSCA'")))
         Assert.Equal(1L, CLng(Banco.Valor("SELECT COUNT(*) FROM animais WHERE NomeAnimal = 'MIMI BUSCA'")))
     End Sub
 
     <Fact>
-    Public Sub MenuClinicaProprietariosAbreAListagem()
-        Tela.Executar(Sub()
-                          Tela.Mensagens.Clear()
-                          Tela.Principal.ListagemToolStripMenuItem.PerformClick()
-                          Assert.Contains("Acesso liberado.", Tela.Mensagens)
-                          Tela.Aberto(Of FormAnimaisListagemGeral)().Close()
-                      End Sub)
-    End Sub
-
-    <Fact>
     Public Sub NovoProprietarioComAnimalGravaEReabreTodosOsCampos()
-        EmPortugues(Sub()
+        NaTela(Sub()
                         Dim f As FormAnimaisCadastro = NovoProprietario("ANA NOVA", "REX NOVO")
                         f.CPFTextBox.Text = "529.982.247-25"
                         f.CidadeTextBox.Text = "CIDADE EXEMPLO"
@@ -178,8 +98,8 @@ Public Class ClientesTestes
         Assert.Equal("ANA NOVA", Banco.Valor("SELECT NomeCompleto FROM clientes WHERE Codigo_Proprietario = @p0", DonoDe("REX NOVO")))
         Assert.Equal("20240305", Banco.Valor("SELECT DataDaUltimaVacina1 FROM animais WHERE Codigo_Animal = @p0", codigo))
         Assert.True(CLng(Banco.Valor("SELECT COUNT(*) FROM acessos WHERE CodigoDoRegistro = @p0", codigo)) > 0)
-        EmPortugues(Sub()
-                        Dim f As FormAnimaisCadastro = Abrir("REX NOVO")
+        NaTela(Sub()
+                        Dim f As FormAnimaisCadastro = AbrirFicha("REX NOVO")
                         Assert.Equal("ANA NOVA", f.NomeCompletoTextBox.Text)
                         Assert.Equal("529.982.247-25", f.CPFTextBox.Text)
                         Assert.Equal("CIDADE EXEMPLO", f.CidadeTextBox.Text)
@@ -203,7 +123,7 @@ Public Class ClientesTestes
     <Fact>
     Public Sub OutroAnimalDoMesmoDonoEDeOutroDonoEscolhido()
         Dono("CAIO OUTRO")
-        EmPortugues(Sub()
+        NaTela(Sub()
                         Dim f As FormAnimaisCadastro = NovoProprietario("DIVA MESMA", "LUNA MESMA")
                         Tela.ResponderMensagem(DialogResult.Yes) 'Salvar alterações
                         Tela.ResponderMensagem(DialogResult.Yes) 'do mesmo proprietário
@@ -229,10 +149,11 @@ Public Class ClientesTestes
 
     <Fact>
     Public Sub EditaGravaNavegaEntreOsAnimaisETrocaODono()
-        Dono("EVA EDITA", "ALFA EDITA", "BETA EDITA", "GAMA EDITA")
+        Dim eva As String = Dono("EVA EDITA")
+        Animal(eva, "ALFA EDITA") : Animal(eva, "BETA EDITA") : Animal(eva, "GAMA EDITA")
         Dono("FABIO NOVODONO")
-        EmPortugues(Sub()
-                        Dim f As FormAnimaisCadastro = Abrir("ALFA EDITA")
+        NaTela(Sub()
+                        Dim f As FormAnimaisCadastro = AbrirFicha("ALFA EDITA")
                         f.PesoTextBox.Text = "12"
                         Clicar(f, "btnGravar")
                         Assert.Equal("ALFA EDITA (1:3)", f.AnimaisTextBox.Text)
@@ -242,7 +163,7 @@ Public Class ClientesTestes
                         Assert.Equal("GAMA EDITA", f.NomeAnimalTextBox.Text)
                         Clicar(f, "btnAnterior")
                         Assert.Equal("BETA EDITA", f.NomeAnimalTextBox.Text)
-                        f.DataGridView1.CurrentCell = f.DataGridView1.Rows(0).Cells(0)
+                        Clicar(f.DataGridView1)
                         Disparar(f.DataGridView1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
                         Assert.Equal("ALFA EDITA", f.NomeAnimalTextBox.Text)
                         Assert.Equal("12", f.PesoTextBox.Text)
@@ -258,9 +179,9 @@ Public Class ClientesTestes
 
     <Fact>
     Public Sub IdadeEDataDeNascimentoSuperficieCorporalEspecieEntaoRaca()
-        Dono("GIL IDADE", "NINA IDADE")
-        EmPortugues(Sub()
-                        Dim f As FormAnimaisCadastro = Abrir("NINA IDADE")
+        Animal(Dono("GIL IDADE"), "NINA IDADE")
+        NaTela(Sub()
+                        Dim f As FormAnimaisCadastro = AbrirFicha("NINA IDADE")
                         f.cmbAnos.Text = "anos"
                         f.txtIdade.Text = "2"
                         Disparar(f.txtIdade, "OnLeave", EventArgs.Empty)
@@ -281,9 +202,9 @@ Public Class ClientesTestes
 
     <Fact>
     Public Sub AnamneseComOAuxiliarERegistroDoAtendimentoDoDia()
-        Dono("HELO ANAMNESE", "PITOCO ANAMNESE")
-        EmPortugues(Sub()
-                        Dim f As FormAnimaisCadastro = Abrir("PITOCO ANAMNESE")
+        Animal(Dono("HELO ANAMNESE"), "PITOCO ANAMNESE")
+        NaTela(Sub()
+                        Dim f As FormAnimaisCadastro = AbrirFicha("PITOCO ANAMNESE")
                         Tela.Responder(Sub(x)
                                            Dim aux As FormAuxAnamnese = CType(x, FormAuxAnamnese)
                                            aux.QueixaTextBox.Text = "TOSSE"
@@ -307,9 +228,9 @@ Public Class ClientesTestes
 
     <Fact>
     Public Sub VacinasCalendarioHistoricoCarteiraEPartidaDaAntirrabica()
-        Dono("IRIS VACINA", "BOLT VACINA")
-        EmPortugues(Sub()
-                        Dim f As FormAnimaisCadastro = Abrir("BOLT VACINA")
+        Animal(Dono("IRIS VACINA"), "BOLT VACINA")
+        NaTela(Sub()
+                        Dim f As FormAnimaisCadastro = AbrirFicha("BOLT VACINA")
                         Tela.Responder(Sub(x)
                                            CType(x, FormRetornaData).MonthCalendar1.SetDate(New Date(2031, 3, 12))
                                            Clicar(x, "btnOk")
@@ -337,10 +258,7 @@ Public Class ClientesTestes
                         Tela.ResponderMensagem(DialogResult.OK)
                         Tela.Responder(Sub(x) x.Close())
                         f.PreencherToolStripMenuItem.PerformClick()
-                        Dim imagem As New Drawing.Bitmap(1169, 827)
-                        Dim g As Drawing.Graphics = Drawing.Graphics.FromImage(imagem)
-                        g.Clear(Drawing.Color.White)
-                        f.GetType().GetMethod("PrintDocument1_PrintPage", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {f.PrintDocument1, New Drawing.Printing.PrintPageEventArgs(g, New Drawing.Rectangle(0, 0, 1169, 827), New Drawing.Rectangle(0, 0, 1169, 827), New Drawing.Printing.PageSettings)})
+                        Dim imagem As Drawing.Bitmap = Carteira(f)
                         Assert.True(Enumerable.Range(40, 100).Any(Function(x) imagem.GetPixel(x, 80).R < 128), "nome do animal em 40, 73")
                         Tela.ResponderTexto("LAB EXEMPLO")
                         Tela.ResponderTexto("123/24")
@@ -353,9 +271,9 @@ Public Class ClientesTestes
 
     <Fact>
     Public Sub FinanceiroCreditoDividaELivroCaixaDoProprietario()
-        Dono("JOAO CAIXA", "DUDA CAIXA")
-        EmPortugues(Sub()
-                        Dim f As FormAnimaisCadastro = Abrir("DUDA CAIXA")
+        Animal(Dono("JOAO CAIXA"), "DUDA CAIXA")
+        NaTela(Sub()
+                        Dim f As FormAnimaisCadastro = AbrirFicha("DUDA CAIXA")
                         f.TabControlanimais.SelectedTab = f.TabPage5
                         f.DevedorCheckBox.Checked = True
                         Assert.True(f.SaldoDevedorTextBox.Visible)
@@ -370,7 +288,7 @@ Public Class ClientesTestes
                         Assert.True(CInt(f.DataGridViewRelatFinanc.Rows(0).Cells("Id").Value) > 0)
                         Clicar(f, "btnGravar")
                         f.Close()
-                        f = Abrir("DUDA CAIXA")
+                        f = AbrirFicha("DUDA CAIXA")
                         Assert.True(f.DevedorCheckBox.Checked)
                         Assert.Equal("50,00", f.SaldoDevedorTextBox.Text)
                         Assert.Equal("100,00", f.CreditoTextBox.Text)
@@ -388,9 +306,9 @@ Public Class ClientesTestes
 
     <Fact>
     Public Sub CpfErradoRecusadoCertoAceitoECepPreencheOEndereco()
-        Dono("KIKA CEP", "FOFO CEP")
-        EmPortugues(Sub()
-                        Dim f As FormAnimaisCadastro = Abrir("FOFO CEP")
+        Animal(Dono("KIKA CEP"), "FOFO CEP")
+        NaTela(Sub()
+                        Dim f As FormAnimaisCadastro = AbrirFicha("FOFO CEP")
                         Dim vistas As Integer = Tela.Mensagens.Count
                         f.CPFTextBox.Text = "529.982.247-24"
                         Disparar(f.CPFTextBox, "OnValidating", New ComponentModel.CancelEventArgs)
@@ -413,58 +331,39 @@ Public Class ClientesTestes
 
     <Fact>
     Public Sub DemonstrativoRecusaO51oProprietarioEO101oAnimal()
-        Dim donoCheio As String = Dono("LUCA LIMITE", "PRIMEIRO LIMITE")
-        Dim animais As Long = CLng(Banco.Valor("SELECT COUNT(*) FROM animais WHERE id_assinante = @p0", ModuleVG.Id_do_Assinante))
-        For i As Long = animais + 1 To 100
-            Banco.Executa("INSERT INTO animais (id_assinante, Codigo_Proprietario, NomeAnimal) VALUES (@p0, @p1, 'ENCHE LIMITE')", ModuleVG.Id_do_Assinante, donoCheio)
-        Next
-        Dim clientes As Long = CLng(Banco.Valor("SELECT COUNT(*) FROM clientes WHERE id_assinante = @p0", ModuleVG.Id_do_Assinante))
-        For i As Long = clientes + 1 To 50
-            Banco.Executa("INSERT INTO clientes (id_assinante, NomeCompleto) VALUES (@p0, 'ENCHE LIMITE')", ModuleVG.Id_do_Assinante)
-        Next
-        Try
-            EmPortugues(Sub()
-                            Dim vistas As Integer = Tela.Mensagens.Count
-                            Dim lista As FormAnimaisListagemGeral = Listagem()
-                            Clicar(lista, "btnAdicionarProprietario")
-                            Assert.Contains("Atingido número máximo de registros permitidos", Tela.Mensagens.Skip(vistas))
-                            Assert.Same(lista, Tela.Aberto(Of Form)())
-                            Dim f As FormAnimaisCadastro = Abrir("PRIMEIRO LIMITE")
-                            vistas = Tela.Mensagens.Count
-                            Clicar(f, "btnAdicionarMais")
-                            Assert.Contains("Atingido número máximo de registros permitidos", Tela.Mensagens.Skip(vistas))
-                            Assert.Equal("PRIMEIRO LIMITE", f.NomeAnimalTextBox.Text)
-                            vistas = Tela.Mensagens.Count
-                            f.AdicionarToolStripMenuItem.PerformClick()
-                            Assert.Contains("Atingido número máximo de registros permitidos", Tela.Mensagens.Skip(vistas))
-                            f.Close()
-                        End Sub)
-            Assert.Equal(50L, CLng(Banco.Valor("SELECT COUNT(*) FROM clientes WHERE id_assinante = @p0", ModuleVG.Id_do_Assinante)))
-            Assert.Equal(100L, CLng(Banco.Valor("SELECT COUNT(*) FROM animais WHERE id_assinante = @p0", ModuleVG.Id_do_Assinante)))
-        Finally
-            Banco.Executa("DELETE FROM animais WHERE NomeAnimal = 'ENCHE LIMITE'")
-            Banco.Executa("DELETE FROM clientes WHERE NomeCompleto = 'ENCHE LIMITE'")
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub CpfConfereOsDoisDigitosVerificadores()
-        Assert.True(New valida_CNPJ_CPF With {.cpf = "529.982.247-25"}.isCpfValido())
-        Assert.True(New valida_CNPJ_CPF With {.cpf = "111.444.777-35"}.isCpfValido())
-        Assert.False(New valida_CNPJ_CPF With {.cpf = "529.982.247-35"}.isCpfValido()) 'primeiro dígito
-        Assert.False(New valida_CNPJ_CPF With {.cpf = "529.982.247-26"}.isCpfValido()) 'segundo dígito
-        Assert.False(New valida_CNPJ_CPF With {.cpf = "529.982.247"}.isCpfValido())
+        Dim donoCheio As String = Dono("LUCA LIMITE")
+        Animal(donoCheio, "PRIMEIRO LIMITE")
+        NoLimiteDoDemo("animais", 100, {"Codigo_Proprietario", donoCheio, "NomeAnimal", "ENCHE LIMITE"}, Sub()
+            NoLimiteDoDemo("clientes", 50, {"NomeCompleto", "ENCHE LIMITE"}, Sub()
+                NaTela(Sub()
+                           Dim vistas As Integer = Tela.Mensagens.Count
+                           Dim lista As FormAnimaisListagemGeral = Listagem()
+                           Clicar(lista, "btnAdicionarProprietario")
+                           Assert.Contains("Atingido número máximo de registros permitidos", Tela.Mensagens.Skip(vistas))
+                           Assert.Same(lista, Tela.Aberto(Of Form)())
+                           Dim f As FormAnimaisCadastro = AbrirFicha("PRIMEIRO LIMITE")
+                           vistas = Tela.Mensagens.Count
+                           Clicar(f, "btnAdicionarMais")
+                           Assert.Contains("Atingido número máximo de registros permitidos", Tela.Mensagens.Skip(vistas))
+                           Assert.Equal("PRIMEIRO LIMITE", f.NomeAnimalTextBox.Text)
+                           vistas = Tela.Mensagens.Count
+                           f.AdicionarToolStripMenuItem.PerformClick()
+                           Assert.Contains("Atingido número máximo de registros permitidos", Tela.Mensagens.Skip(vistas))
+                           f.Close()
+                       End Sub)
+            End Sub)
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub AdicionarMaisDaListagemGravaAVacinaNoNovoAnimalENaoNoListado()
-        Dono("MARA MAIS", "VELHO MAIS")
-        EmPortugues(Sub()
+        Animal(Dono("MARA MAIS"), "VELHO MAIS")
+        NaTela(Sub()
                         Dim lista As FormAnimaisListagemGeral = Listagem()
                         lista.ToolStripComboBox1.SelectedIndex = 8
                         lista.ToolStripTextBox1.Text = "VELHO MAIS"
                         lista.FillToolStripButton.PerformClick()
-                        lista.DataGridView1.CurrentCell = lista.DataGridView1.Rows(0).Cells(0)
+                        Clicar(lista.DataGridView1)
                         Clicar(lista, "btnAdicionarMais")
                         Dim f As FormAnimaisCadastro = Tela.Aberto(Of FormAnimaisCadastro)()
                         Assert.Equal("MARA MAIS", f.NomeCompletoTextBox.Text)

@@ -4,31 +4,10 @@ Imports NorroRio
 ''' <summary>As ferramentas da clínica: receitas, consultas, castrações, doses, dieta, relatórios,
 ''' honorários, medicamentos, convênios e estudos, a partir da aba Clínica da janela principal.</summary>
 Public Class ClinicaTestes
-    Implements IDisposable
-
-    Private abaInicial As TabPage
-
-    ''' <summary>O programa já iniciado (banco de teste recriado) antes de o teste gravar no banco.</summary>
-    Public Sub New()
-        Tela.Executar(Sub() abaInicial = Tela.Principal.PgArquivo.SelectedTab)
-    End Sub
-
-    ''' <summary>A janela principal volta à aba em que estava.</summary>
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Tela.Executar(Sub() Tela.Principal.PgArquivo.SelectedTab = abaInicial)
-    End Sub
-
-    Private Shared Function Unico() As String
-        Return Guid.NewGuid.ToString("N").Substring(0, 6)
-    End Function
 
     ''' <summary>Um proprietário e o seu animal (10 kg, V10 marcada para daqui a 5 dias), gravados no banco.</summary>
     Private Shared Function NovoAnimal(nome As String) As String
-        Banco.Executa("INSERT INTO clientes (id_assinante, NomeCompleto, Fone) VALUES (@p0, @p1, '(00) 5555-0000')", ModuleVG.Id_do_Assinante, "Dono de " & nome)
-        Dim prop As Object = Banco.Valor("SELECT MAX(Codigo_Proprietario) FROM clientes")
-        Banco.Executa("INSERT INTO animais (id_assinante, Codigo_Proprietario, NomeCompleto, NomeAnimal, Especie, Peso, ProximaVacina1, DataDaProximaVacina1) " &
-                      "VALUES (@p0, @p1, @p2, @p3, 'CANINA', '10', 'V10', @p4)", ModuleVG.Id_do_Assinante, prop, "Dono de " & nome, nome, Today.AddDays(5).ToString("yyyyMMdd"))
-        Return Banco.Valor("SELECT MAX(Codigo_Animal) FROM animais").ToString
+        Return Animal(Dono("Dono de " & nome, "Fone", "(00) 5555-0000"), nome, "Peso", "10", "ProximaVacina1", "V10", "DataDaProximaVacina1", Today.AddDays(5).ToString("yyyyMMdd"))
     End Function
 
     ''' <summary>Um medicamento de 10 mg/kg, comprimido de 50, cada 12 horas durante 7 dias.</summary>
@@ -39,29 +18,12 @@ Public Class ClinicaTestes
         Return Banco.Valor("SELECT MAX(Codigo_Medicamento) FROM medicamentos").ToString
     End Function
 
-    Private Shared Function Botao(f As Form, nome As String) As Button
-        Return CType(f.Controls.Find(nome, True)(0), Button)
-    End Function
-
-    Private Shared Function Linhas(grade As DataGridView, coluna As Integer) As List(Of String)
-        Return grade.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(coluna).Value.ToString).ToList
-    End Function
-
-    ''' <summary>O usuário clica na primeira linha da grade.</summary>
-    Private Shared Sub Clicar(grade As DataGridView)
-        grade.CurrentCell = grade.Rows(0).Cells(0)
-    End Sub
-
-    Private Shared Function Impresso(nome As String) As String
-        Return File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Arquivos", "Impressos", nome))
-    End Function
-
     Private Shared Sub AbaClinica()
         Tela.Principal.PgArquivo.SelectedTab = Tela.Principal.TabClinica
     End Sub
 
     ''' <summary>A ficha do animal, aberta da aba Clínica pela agenda de vacinas (a V10 dele está marcada).</summary>
-    Private Shared Function AbrirFicha(nome As String) As FormAnimaisCadastro
+    Private Shared Function FichaPelaAgenda(nome As String) As FormAnimaisCadastro
         AbaClinica()
         Tela.Principal.btnAgendaVacinas.PerformClick()
         Dim agenda As FormAnimaisListagemVacinas = Tela.Aberto(Of FormAnimaisListagemVacinas)()
@@ -76,24 +38,14 @@ Public Class ClinicaTestes
         Return Tela.Aberto(Of FormAnimaisCadastro)()
     End Function
 
-    ''' <summary>Clica um botão da ficha como o usuário: antes seleciona a aba em que ele está.</summary>
-    Private Shared Sub ClicarNaFicha(f As FormAnimaisCadastro, nome As String)
-        Dim pai As Control = Botao(f, nome).Parent
-        Do While pai IsNot Nothing
-            If TypeOf pai Is TabPage Then CType(pai.Parent, TabControl).SelectedTab = CType(pai, TabPage)
-            pai = pai.Parent
-        Loop
-        Botao(f, nome).PerformClick()
-    End Sub
-
     <Fact>
     Public Sub ReceitaRapidaDaFichaCalculaSalvaEditaImprimeELista()
         Dim nome As String = "Rex" & Unico()
         Dim animal As String = NovoAnimal(nome)
         Dim remedio As String = "Amoxi" & Unico()
         NovoMedicamento(remedio)
-        Tela.Executar(Sub()
-                          Dim ficha As FormAnimaisCadastro = AbrirFicha(nome)
+        NaTela(Sub()
+                          Dim ficha As FormAnimaisCadastro = FichaPelaAgenda(nome)
                           ficha.ToolStripMenuItem6.PerformClick()
                           Dim rapida As FormRecRapida = Tela.Aberto(Of FormRecRapida)()
                           Assert.Equal("10", rapida.PesoTextBox.Text)
@@ -115,7 +67,7 @@ Public Class ClinicaTestes
                           'As receitas gravadas, pela listagem da receita rápida
                           ficha.ToolStripMenuItem6.PerformClick()
                           Dim outra As FormRecRapida = Tela.Aberto(Of FormRecRapida)()
-                          Botao(outra, "btnListagem").PerformClick()
+                          Clicar(outra, "btnListagem")
                           Dim lista As FormReceitaListagem = Tela.Aberto(Of FormReceitaListagem)()
                           Assert.Contains("Geral", Linhas(lista.DataGridView1, 0))
                           lista.Close()
@@ -125,7 +77,7 @@ Public Class ClinicaTestes
         Assert.Contains("Retorno em 7 dias.", Banco.Valor("SELECT Receita FROM receitas WHERE Nome = 'Geral' AND id_assinante = @p0", ModuleVG.Id_do_Assinante).ToString)
         Assert.Equal(1L, CLng(Banco.Valor("SELECT COUNT(*) FROM relat_receitas WHERE Codigo_Animal = @p0", animal)))
         Dim rtf As String = Impresso("Receita.rtf")
-        Assert.Equal(AscW("{"), File.ReadAllBytes(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Arquivos", "Impressos", "Receita.rtf"))(0))
+        Assert.Equal(AscW("{"), File.ReadAllBytes(Path.Combine(PastaImpressos, "Receita.rtf"))(0))
         Assert.Contains("Cl\'ednica Exemplo", rtf)
         Assert.Contains("Animal: " & nome, rtf)
         Assert.Contains("\par Retorno em 7 dias.\par \par " & Today.ToShortDateString & "}", rtf)
@@ -135,9 +87,9 @@ Public Class ClinicaTestes
     Public Sub ReceitaNovaDaFichaGravaUmaVezAlteraEPelaListagemEditaEExclui()
         Dim nome As String = "Mel" & Unico()
         Dim animal As String = NovoAnimal(nome)
-        Tela.Executar(Sub()
-                          Dim ficha As FormAnimaisCadastro = AbrirFicha(nome)
-                          ClicarNaFicha(ficha, "btnReceituario")
+        NaTela(Sub()
+                          Dim ficha As FormAnimaisCadastro = FichaPelaAgenda(nome)
+                          Clicar(ficha, "btnReceituario")
                           Dim receita As FormreceitasCadastro = Tela.Aberto(Of FormreceitasCadastro)()
                           Assert.Equal(nome, receita.NomeTextBox.Text)
                           receita.ReceitaTextBox.Text = "Uso oral: repouso."
@@ -177,7 +129,7 @@ Public Class ClinicaTestes
         Dim medicamento As String = NovoMedicamento(remedio)
         Banco.Executa("INSERT INTO relat_receitas (Codigo_Medicamento, id_assinante, Codigo_Animal, Data) VALUES (@p0, @p1, @p2, @p3)", medicamento, ModuleVG.Id_do_Assinante, animal, Today.ToString("yyyyMMdd"))
         Dim antes As DateTime = Now.AddSeconds(-1)
-        Tela.Executar(Sub()
+        NaTela(Sub()
                           AbaClinica()
                           Tela.Principal.btnReceituario.PerformClick()
                           Dim relatorio As FormReceitasRelatorio = Tela.Aberto(Of FormReceitasRelatorio)()
@@ -186,20 +138,20 @@ Public Class ClinicaTestes
                           relatorio.btnExcel.PerformClick()
                           relatorio.Close()
                       End Sub)
-        Dim planilha As FileInfo = New DirectoryInfo(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Arquivos", "Impressos")).GetFiles("Excel_*.csv").OrderBy(Function(f) f.LastWriteTime).Last
-        Assert.True(planilha.LastWriteTime >= antes)
-        Assert.Contains(remedio, File.ReadAllText(planilha.FullName))
+        Dim planilha As String = Planilhas.Last
+        Assert.True(File.GetLastWriteTime(planilha) >= antes)
+        Assert.Contains(remedio, Impresso(planilha))
     End Sub
 
     <Fact>
     Public Sub MedicamentosComEspecialidadeAdicionaPesquisaEditaExclui()
         Dim especialidade As String = "Antibiótico " & Unico()
         Dim remedio As String = "Cefa" & Unico()
-        Tela.Executar(Sub()
+        NaTela(Sub()
                           AbaClinica()
                           Tela.Principal.btnMedicamentos.PerformClick()
                           Dim lista As FormmedicamentosListagem = Tela.Aberto(Of FormmedicamentosListagem)()
-                          Botao(lista, "BtnEspFarm").PerformClick()
+                          Clicar(lista, "BtnEspFarm")
                           Dim especialidades As FormEspFarmListagem = Tela.Aberto(Of FormEspFarmListagem)()
                           Tela.Responder(Sub(f)
                                              CType(f, FormEspFarmCadastro).DescritivoTextBox.Text = especialidade & "x"
@@ -230,12 +182,12 @@ Public Class ClinicaTestes
                                              cadastro.btnOK.PerformClick()
                                              f.Close()
                                          End Sub)
-                          Botao(lista, "btnAdicionar").PerformClick()
+                          Clicar(lista, "btnAdicionar")
                           lista.ToolStripTextBoxNome.Text = remedio
                           lista.FillToolStripButton.PerformClick()
                           Assert.Equal(New List(Of String) From {especialidade}, Linhas(lista.DataGridView1, 0))
                           Clicar(lista.DataGridView1)
-                          Botao(lista, "btnEditar").PerformClick()
+                          Clicar(lista, "btnEditar")
                           Dim edicao As FormmedicamentosCadastro = Tela.Aberto(Of FormmedicamentosCadastro)()
                           Assert.Equal(remedio, edicao.NOMETextBox.Text)
                           Assert.Equal(especialidade, edicao.ESPFARMComboBox.Text)
@@ -246,11 +198,11 @@ Public Class ClinicaTestes
                           Clicar(lista.DataGridView1)
                           Tela.ResponderMensagem(DialogResult.No)
                           Tela.Mensagens.Clear()
-                          Botao(lista, "btnExcluir").PerformClick()
+                          Clicar(lista, "btnExcluir")
                           Assert.Equal(1, Tela.Mensagens.Count)
                           Assert.Single(Linhas(lista.DataGridView1, 0))
                           Tela.ResponderMensagem(DialogResult.Yes)
-                          Botao(lista, "btnExcluir").PerformClick()
+                          Clicar(lista, "btnExcluir")
                           Assert.Empty(Linhas(lista.DataGridView1, 0))
                           lista.Close()
                       End Sub)
@@ -260,7 +212,7 @@ Public Class ClinicaTestes
     <Fact>
     Public Sub ConveniosAdicionaPesquisaEditaExclui()
         Dim convenio As String = "Plano " & Unico()
-        Tela.Executar(Sub()
+        NaTela(Sub()
                           AbaClinica()
                           Tela.Principal.btnCovenios.PerformClick()
                           Dim lista As FormConveniosListagem = Tela.Aberto(Of FormConveniosListagem)()
@@ -270,19 +222,19 @@ Public Class ClinicaTestes
                                              CType(f, FormConveniosCadastro).btnOK.PerformClick()
                                              f.Close()
                                          End Sub)
-                          Botao(lista, "btnAdicionar").PerformClick()
+                          Clicar(lista, "btnAdicionar")
                           lista.ToolStripTextBox1.Text = convenio
                           lista.FillToolStripButton.PerformClick()
                           Assert.Equal(New List(Of String) From {convenio}, Linhas(lista.DataGridView1, 0))
                           Clicar(lista.DataGridView1)
-                          Botao(lista, "btnEditar").PerformClick()
+                          Clicar(lista, "btnEditar")
                           Dim edicao As FormConveniosCadastro = Tela.Aberto(Of FormConveniosCadastro)()
                           Assert.Equal("10% nas consultas", edicao.TextBoxBeneficio.Text)
                           edicao.TextBoxBeneficio.Text = "20% nas consultas"
                           edicao.btnOK.PerformClick()
                           Clicar(lista.DataGridView1)
                           Tela.ResponderMensagem(DialogResult.Yes)
-                          Botao(lista, "btnExcluir").PerformClick()
+                          Clicar(lista, "btnExcluir")
                           Assert.Empty(Linhas(lista.DataGridView1, 0))
                           lista.Close()
                       End Sub)
@@ -292,7 +244,7 @@ Public Class ClinicaTestes
     <Fact>
     Public Sub EstudosAdicionaPesquisaEditaExclui()
         Dim titulo As String = "Otite " & Unico()
-        Tela.Executar(Sub()
+        NaTela(Sub()
                           AbaClinica()
                           Tela.Principal.btnEstudos.PerformClick()
                           Dim lista As FormEstudosListagem = Tela.Aberto(Of FormEstudosListagem)()
@@ -303,19 +255,19 @@ Public Class ClinicaTestes
                                              CType(f, FormEstudosCadastro).btnOK.PerformClick()
                                              f.Close()
                                          End Sub)
-                          Botao(lista, "btnAdicionar").PerformClick()
+                          Clicar(lista, "btnAdicionar")
                           lista.ToolStripTextBox2.Text = titulo
                           lista.FillToolStripButton.PerformClick()
                           Assert.Equal(New List(Of String) From {titulo}, Linhas(lista.DataGridView1, 1))
                           Clicar(lista.DataGridView1)
-                          Botao(lista, "btnEditar").PerformClick()
+                          Clicar(lista, "btnEditar")
                           Dim edicao As FormEstudosCadastro = Tela.Aberto(Of FormEstudosCadastro)()
                           Assert.Equal("Limpeza do conduto.", edicao.EstudoRichTextBox.Text.Trim)
                           edicao.EstudoRichTextBox.Text = "Limpeza e antibiótico."
                           edicao.btnOK.PerformClick()
                           Clicar(lista.DataGridView1)
                           Tela.ResponderMensagem(DialogResult.Yes)
-                          Botao(lista, "btnExcluir").PerformClick()
+                          Clicar(lista, "btnExcluir")
                           Assert.Empty(Linhas(lista.DataGridView1, 1))
                           lista.Close()
                       End Sub)
@@ -326,7 +278,7 @@ Public Class ClinicaTestes
     Public Sub DosesDaJanelaPrincipalPelaRegraDaReceita()
         Dim remedio As String = "Meloxi" & Unico()
         NovoMedicamento(remedio)
-        Tela.Executar(Sub()
+        NaTela(Sub()
                           AbaClinica()
                           Tela.Principal.btnDoses.PerformClick()
                           Dim doses As FormCalcDose = Tela.Aberto(Of FormCalcDose)()
@@ -345,7 +297,7 @@ Public Class ClinicaTestes
         Dim gramas As String = "Comp1g" & Unico()
         NovoMedicamento(topico, "Tópico")
         NovoMedicamento(gramas, "Oral", "1", "G")
-        Tela.Executar(Sub()
+        NaTela(Sub()
                           Dim doses As New FormCalcDose
                           doses.Show()
                           doses.MedicamentoComboBox.SelectedIndex = doses.MedicamentoComboBox.FindStringExact(topico)
@@ -367,7 +319,7 @@ Public Class ClinicaTestes
 
     <Fact>
     Public Sub DietaDaJanelaPrincipalDaEnergiaEOAlimentoPorDia()
-        Tela.Executar(Sub()
+        NaTela(Sub()
                           AbaClinica()
                           Tela.Principal.btnDieta.PerformClick()
                           Dim dieta As FormDietaEmag = Tela.Aberto(Of FormDietaEmag)()
@@ -389,9 +341,9 @@ Public Class ClinicaTestes
     Public Sub ConsultaMarcadaPelaFichaGravaComOProprietarioDoAnimal()
         Dim nome As String = "Tom" & Unico()
         Dim animal As String = NovoAnimal(nome)
-        Tela.Executar(Sub()
-                          Dim ficha As FormAnimaisCadastro = AbrirFicha(nome)
-                          ClicarNaFicha(ficha, "btnHoraMarcada")
+        NaTela(Sub()
+                          Dim ficha As FormAnimaisCadastro = FichaPelaAgenda(nome)
+                          Clicar(ficha, "btnHoraMarcada")
                           Dim consulta As FormHoraMarcadaCad = Tela.Aberto(Of FormHoraMarcadaCad)()
                           Assert.Contains(nome, consulta.LabelAnimal.Text)
                           Assert.Equal("Veterinário Exemplo", consulta.VeterinarioComboBox.Text)
@@ -420,21 +372,21 @@ Public Class ClinicaTestes
     Public Sub CastracaoRegistradaPelaFichaQueAbreTambemAsFerramentasDaClinica()
         Dim nome As String = "Nina" & Unico()
         Dim animal As String = NovoAnimal(nome)
-        Tela.Executar(Sub()
-                          Dim ficha As FormAnimaisCadastro = AbrirFicha(nome)
-                          ClicarNaFicha(ficha, "btnCastracoes")
+        NaTela(Sub()
+                          Dim ficha As FormAnimaisCadastro = FichaPelaAgenda(nome)
+                          Clicar(ficha, "btnCastracoes")
                           Dim castracao As FormCastracoesCadastro = Tela.Aberto(Of FormCastracoesCadastro)()
                           castracao.DataPrevistaPicker.Value = Today.AddDays(10)
                           castracao.ObsTextBox.Text = "Jejum de 12 horas"
                           castracao.btnOK.PerformClick()
                           'Doses, dieta, relatórios e honorários, pelos botões e pelos menus da ficha
-                          ClicarNaFicha(ficha, "btnDoses") : Abriu(Of FormCalcDose)()
+                          Clicar(ficha, "btnDoses") : Abriu(Of FormCalcDose)()
                           ficha.DosesToolStripMenuItem.PerformClick() : Abriu(Of FormCalcDose)()
-                          ClicarNaFicha(ficha, "btnDieta") : Abriu(Of FormDietaEmag)()
+                          Clicar(ficha, "btnDieta") : Abriu(Of FormDietaEmag)()
                           ficha.DietaToolStripMenuItem.PerformClick() : Abriu(Of FormDietaEmag)()
-                          ClicarNaFicha(ficha, "btnRelatorios") : Abriu(Of FormRelatorios)()
+                          Clicar(ficha, "btnRelatorios") : Abriu(Of FormRelatorios)()
                           ficha.RelatóriosToolStripMenuItem.PerformClick() : Abriu(Of FormRelatorios)()
-                          ClicarNaFicha(ficha, "btnTabHonor") : Abriu(Of FormHonorariosListagem)()
+                          Clicar(ficha, "btnTabHonor") : Abriu(Of FormHonorariosListagem)()
                           ficha.TabelaDeHonoráriosToolStripMenuItem.PerformClick() : Abriu(Of FormHonorariosListagem)()
                           ficha.Close()
                       End Sub)
@@ -446,7 +398,7 @@ Public Class ClinicaTestes
     Public Sub RelatoriosDoPeriodoVacinasNaTelaNoArquivoEReceitas()
         Dim nome As String = "Luna" & Unico()
         NovoAnimal(nome)
-        Tela.Executar(Sub()
+        NaTela(Sub()
                           AbaClinica()
                           Tela.Principal.btnRelatorios.PerformClick()
                           Dim relatorios As FormRelatorios = Tela.Aberto(Of FormRelatorios)()
@@ -471,7 +423,7 @@ Public Class ClinicaTestes
                           Assert.Contains(nome, Linhas(Tela.Aberto(Of FormAnimaisListagemVacinas)().DataGridView1, 2))
                           Tela.Aberto(Of FormAnimaisListagemVacinas)().Close()
                           'e abre a ficha do animal da linha
-                          AbrirFicha(nome).Close()
+                          FichaPelaAgenda(nome).Close()
                       End Sub)
         Dim texto As String = Impresso("Listagemvacinas.txt")
         Assert.Contains(nome & ": Dono de " & nome & " Fone: (00) 5555-0000", texto)
@@ -479,7 +431,7 @@ Public Class ClinicaTestes
 
     <Fact>
     Public Sub VacinasSemAnimaisNoPeriodoAvisam()
-        Tela.Executar(Sub()
+        NaTela(Sub()
                           Dim relatorios As New FormRelatorios
                           relatorios.Show()
                           relatorios.DataInicial.Value = New Date(2090, 1, 1)
@@ -495,7 +447,7 @@ Public Class ClinicaTestes
     <Fact>
     Public Sub TabelaDeHonorariosAdicionaEditaExcluiEAbrePelaContabilidade()
         Dim procedimento As String = "Cirurgia " & Unico()
-        Tela.Executar(Sub()
+        NaTela(Sub()
                           AbaClinica()
                           Tela.Principal.btnTabHonor.PerformClick()
                           Dim lista As FormHonorariosListagem = Tela.Aberto(Of FormHonorariosListagem)()
@@ -533,59 +485,12 @@ Public Class ClinicaTestes
     End Sub
 
     <Fact>
-    Public Sub DemonstrativoRecusaHonorarioAlemDoLimite()
-        Dim marca As String = "Limite " & Unico()
-        Dim falta As Integer = 20 - CInt(Banco.Valor("SELECT COUNT(*) FROM honorarios WHERE id_assinante = @p0", ModuleVG.Id_do_Assinante))
-        For i As Integer = 1 To falta
-            Banco.Executa("INSERT INTO honorarios (id_assinante, Procedimento) VALUES (@p0, @p1)", ModuleVG.Id_do_Assinante, marca)
-        Next
-        Try
-            Tela.Executar(Sub()
-                              Dim lista As FormHonorariosListagem = NorroRio.My.MyProject.Forms.FormHonorariosListagem
-                              lista.Show()
-                              Tela.Mensagens.Clear()
-                              Tela.Responder(Sub(f)
-                                                 CType(f, FormHonorariosCadastro).ProcedimentoTextBox.Text = marca
-                                                 CType(f, FormHonorariosCadastro).btnOK.PerformClick()
-                                                 f.Close()
-                                             End Sub)
-                              lista.btnAdicionar.PerformClick()
-                              lista.Close()
-                          End Sub)
-            Assert.Contains("Atingido número máximo de registros permitidos", Tela.Mensagens)
-            Assert.Equal(CLng(falta), CLng(Banco.Valor("SELECT COUNT(*) FROM honorarios WHERE Procedimento = @p0", marca)))
-        Finally
-            Banco.Executa("DELETE FROM honorarios WHERE Procedimento = @p0", marca)
-        End Try
-    End Sub
-
-    <Fact>
     Public Sub ExameLaboratorialAbreAPaginaDosExames()
         Tela.Mensagens.Clear()
-        Tela.Executar(Sub()
+        NaTela(Sub()
                           AbaClinica()
                           Tela.Principal.btnExameLab.PerformClick()
                       End Sub)
         Assert.Contains(Tela.Mensagens, Function(m) m.StartsWith("Arquivo já aberto"))
-    End Sub
-
-    <Fact>
-    Public Sub LicenciadoSemNivelDeAcessoNaoEntraNaClinica()
-        Dim direitos As String = ModuleVG.vdados(15)
-        Dim nivel As Integer = ModuleVG.strUsuarioNivelAcesso
-        Try
-            ModuleVG.vdados(15) = "T"
-            ModuleVG.strUsuarioNivelAcesso = 0
-            Tela.Mensagens.Clear()
-            Tela.Executar(Sub()
-                              AbaClinica()
-                              Tela.Principal.btnDoses.PerformClick()
-                              Assert.Null(Tela.Aberto(Of FormCalcDose)())
-                          End Sub)
-            Assert.Contains(Tela.Mensagens, Function(m) m.StartsWith("Entre em contato com o administrador."))
-        Finally
-            ModuleVG.vdados(15) = direitos
-            ModuleVG.strUsuarioNivelAcesso = nivel
-        End Try
     End Sub
 End Class

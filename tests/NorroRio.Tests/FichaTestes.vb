@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Text.RegularExpressions
 Imports NorroRio
 
 ''' <summary>
@@ -8,55 +7,11 @@ Imports NorroRio
 ''' </summary>
 Public Class FichaTestes
 
-    Private Shared ReadOnly Pasta As String = AppDomain.CurrentDomain.BaseDirectory
-
-    ''' <summary>Proprietário e animal gravados no banco; devolve o código do animal.</summary>
-    Private Shared Function Animal(dono As String, nome As String) As String
-        Banco.Executa("INSERT INTO clientes (id_assinante, NomeCompleto, CPF, Endereco, Cidade, Estado, SaldoDevedor) VALUES (@p0, @p1, '529.982.247-25', 'RUA DAS FLORES, 10', 'CIDADE EXEMPLO', 'UF', '120,00')", ModuleVG.Id_do_Assinante, dono)
-        Dim prop As Object = Banco.Valor("SELECT MAX(Codigo_Proprietario) FROM clientes")
-        Banco.Executa("INSERT INTO animais (id_assinante, Codigo_Proprietario, NomeCompleto, NomeAnimal, Especie, Raca, Codigo_Raca, Sexo, Obito, ProximaVacina1, DataDaProximaVacina1) " &
-                      "VALUES (@p0, @p1, @p2, @p3, 'CANINA', 'SRD', 1, 'M', 'N', 'V10', '20310305')", ModuleVG.Id_do_Assinante, prop, dono, nome)
-        Return Banco.Valor("SELECT MAX(Codigo_Animal) FROM animais").ToString
+    ''' <summary>Proprietário (CPF, endereço, saldo devedor) e animal (V10 em 05/03/2031) gravados no banco; devolve o código do animal.</summary>
+    Private Shared Function Paciente(proprietario As String, nome As String) As String
+        Return Animal(Dono(proprietario, "CPF", "529.982.247-25", "Endereco", "RUA DAS FLORES, 10", "Cidade", "CIDADE EXEMPLO", "Estado", "UF", "SaldoDevedor", "120,00"),
+                      nome, "Sexo", "M", "ProximaVacina1", "V10", "DataDaProximaVacina1", "20310305")
     End Function
-
-    ''' <summary>Clientes > Listar, pesquisa pelo animal e Editar, como o usuário abre a ficha.</summary>
-    Private Shared Function Ficha(nome As String) As FormAnimaisCadastro
-        Tela.Principal.PgArquivo.SelectedTab = Tela.Principal.TabPageClientes
-        Tela.Principal.btnAnimais.PerformClick()
-        Dim lista As FormAnimaisListagemGeral = Tela.Aberto(Of FormAnimaisListagemGeral)()
-        lista.ToolStripComboBox1.SelectedIndex = 8
-        lista.ToolStripTextBox1.Text = nome
-        lista.ToolStripTextBox2.Text = "" : lista.ToolStripTextBox3.Text = "" : lista.ObitoToolStripTextBox.Text = ""
-        lista.FillToolStripButton.PerformClick()
-        lista.DataGridView1.CurrentCell = lista.DataGridView1.Rows(0).Cells(0)
-        Clicar(lista, "btnEditar")
-        lista.Close()
-        Return Tela.Aberto(Of FormAnimaisCadastro)()
-    End Function
-
-    ''' <summary>Clica o botão como o usuário: antes seleciona a aba em que ele está.</summary>
-    Private Shared Sub Clicar(f As Control, nome As String)
-        Dim botao As Button = CType(f.Controls.Find(nome, True)(0), Button)
-        Dim pai As Control = botao.Parent
-        Do While pai IsNot Nothing
-            If TypeOf pai Is TabPage Then CType(pai.Parent, TabControl).SelectedTab = CType(pai, TabPage)
-            pai = pai.Parent
-        Loop
-        botao.PerformClick()
-    End Sub
-
-    ''' <summary>Responde o diálogo de arquivo do Mono com este arquivo e Open.</summary>
-    Private Shared Sub EscolherArquivo(arquivo As String)
-        Tela.Responder(Sub(f)
-                           Dim todos As New List(Of Control) From {f}
-                           For i As Integer = 0 To Integer.MaxValue
-                               If i >= todos.Count Then Exit For
-                               todos.AddRange(todos(i).Controls.Cast(Of Control))
-                           Next
-                           todos.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text.Contains("*")).Text = arquivo
-                           todos.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
-                       End Sub)
-    End Sub
 
     ''' <summary>Responde o calendário (FormRetornaData) com esta data, ou Cancelar.</summary>
     Private Shared Sub EscolherData(Optional data As Date = Nothing)
@@ -66,28 +21,20 @@ Public Class FichaTestes
                        End Sub)
     End Sub
 
-    ''' <summary>Roda na tela e confere: nenhuma janela modal sem resposta, nenhuma exceção numa MsgBox.</summary>
-    Private Shared Sub NaTela(acao As Action)
-        Dim antes As Integer = Tela.Mensagens.Count, erros As Integer = Tela.Erros.Count
-        Tela.Executar(acao)
-        Assert.Equal(erros, Tela.Erros.Count)
-        Assert.DoesNotContain(Novas(antes), Function(m) m.Contains("Exception"))
-    End Sub
-
     Private Shared Function Novas(antes As Integer) As List(Of String)
         Return Tela.Mensagens.Skip(antes).ToList
     End Function
 
     <Fact>
     Public Sub AnexoEImagemInseridosVistosEExcluidos()
-        Dim codigo As String = Animal("LIA ANEXO", "FIFI ANEXO")
+        Dim codigo As String = Paciente("LIA ANEXO", "FIFI ANEXO")
         Dim origem As String = Path.Combine(Path.GetTempPath(), "exame" & codigo & ".pdf")
         Dim foto As String = Path.Combine(Path.GetTempPath(), "foto" & codigo & ".png")
         File.WriteAllText(origem, "%PDF-1.4")
         File.WriteAllText(foto, "png")
-        Dim fotos As String = Path.Combine(Pasta, "Arquivos", "BMP", "fotos")
+        Dim fotos As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Arquivos", "BMP", "fotos")
         NaTela(Sub()
-                          Dim f As FormAnimaisCadastro = Ficha("FIFI ANEXO")
+                          Dim f As FormAnimaisCadastro = AbrirFicha("FIFI ANEXO")
                           EscolherArquivo(origem)
                           Tela.ResponderMensagem(DialogResult.Yes)
                           Clicar(f, "btnInserirAnexo")
@@ -118,9 +65,9 @@ Public Class FichaTestes
 
     <Fact>
     Public Sub HospedagemRegistradaEditadaExportadaEExcluida()
-        Dim codigo As String = Animal("RUI HOTEL", "BIBO HOTEL")
+        Dim codigo As String = Paciente("RUI HOTEL", "BIBO HOTEL")
         NaTela(Sub()
-                          Dim f As FormAnimaisCadastro = Ficha("BIBO HOTEL")
+                          Dim f As FormAnimaisCadastro = AbrirFicha("BIBO HOTEL")
                           EscolherData(New Date(2031, 1, 10))
                           EscolherData(New Date(2031, 1, 12))
                           Tela.ResponderTexto("150,00")
@@ -137,9 +84,9 @@ Public Class FichaTestes
                           Assert.Equal({"10/01/2031", "13/01/2031", "180,00", "N"}, {linha.Cells("Entrada").Value, linha.Cells("Saida").Value, linha.Cells("Valor").Value, linha.Cells("Pago").Value})
                           Assert.Equal("20310113", Banco.Valor("SELECT Saida FROM hotel WHERE Codigo_Animal = @p0", codigo))
                           Clicar(f, "btnHotelExcel")
-                          Dim planilha As FileInfo = New DirectoryInfo(Path.Combine(Pasta, "Arquivos", "Impressos")).GetFiles("Excel_*.csv").OrderBy(Function(x) x.LastWriteTime).Last
-                          Assert.Contains("10/01/2031", File.ReadAllText(planilha.FullName))
-                          Assert.Contains("180,00", File.ReadAllText(planilha.FullName))
+                          Dim planilha As String = Impresso(Planilhas.Last)
+                          Assert.Contains("10/01/2031", planilha)
+                          Assert.Contains("180,00", planilha)
                           Tela.ResponderMensagem(DialogResult.Yes)
                           Clicar(f, "btnHotelExcluir")
                           Assert.Equal(1, f.DataGridViewHotel.Rows.Count)
@@ -150,14 +97,14 @@ Public Class FichaTestes
 
     <Fact>
     Public Sub TosaAgendadaEditadaExportadaEExcluidaPelaFicha()
-        Dim codigo As String = Animal("TEO TOSA", "MEL TOSA")
+        Dim codigo As String = Paciente("TEO TOSA", "MEL TOSA")
         Banco.Executa("INSERT INTO tosadores (id_assinante, Tosador) VALUES (@p0, 'TOSADOR DA MEL')", ModuleVG.Id_do_Assinante)
         Dim tosador As Integer = CInt(Banco.Valor("SELECT MAX(Codigo_Tosador) FROM tosadores"))
         Banco.Executa("INSERT INTO btprocedimentos (id_assinante, Procedimento) VALUES (@p0, 'BANHO DA MEL')", ModuleVG.Id_do_Assinante)
         'Uma segunda-feira, sem promoção
         Dim dia As Date = Today.AddDays(400 + (8 - CInt(Today.AddDays(400).DayOfWeek)) Mod 7)
         NaTela(Sub()
-                   Dim f As FormAnimaisCadastro = Ficha("MEL TOSA")
+                   Dim f As FormAnimaisCadastro = AbrirFicha("MEL TOSA")
                    Tela.Responder(Sub(x)
                                       Dim c As FormBtCadastro = CType(x, FormBtCadastro)
                                       Assert.Equal({"MEL TOSA", "TEO TOSA"}, {c.NomeAnimalTextBox.Text, c.NomeCompletoTextBox.Text})
@@ -182,8 +129,7 @@ Public Class FichaTestes
                    Clicar(f, "btnTosaEditar")
                    Assert.Equal("45", f.DataGridViewTosa.Rows(0).Cells("R$").Value)
                    Clicar(f, "btnTosaExcel")
-                   Dim planilha As FileInfo = New DirectoryInfo(Path.Combine(Pasta, "Arquivos", "Impressos")).GetFiles("Excel_*.csv").OrderBy(Function(x) x.LastWriteTime).Last
-                   Assert.Contains("TOSADOR DA MEL", File.ReadAllText(planilha.FullName))
+                   Assert.Contains("TOSADOR DA MEL", Impresso(Planilhas.Last))
                    Tela.ResponderMensagem(DialogResult.Yes)
                    Clicar(f, "btnTosaExcluir")
                    Assert.Equal(1, f.DataGridViewTosa.Rows.Count)
@@ -194,10 +140,10 @@ Public Class FichaTestes
 
     <Fact>
     Public Sub CadaImpressoDosMenusSaiDoModeloComOsDadosDoDonoEDoAnimal()
-        Animal("JOSÉ IMPRESSO", "TICO IMPRESSO")
+        Paciente("JOSÉ IMPRESSO", "TICO IMPRESSO")
         Dim impressos As New Dictionary(Of String, String)
         NaTela(Sub()
-                          Dim f As FormAnimaisCadastro = Ficha("TICO IMPRESSO")
+                          Dim f As FormAnimaisCadastro = AbrirFicha("TICO IMPRESSO")
                           Dim menus As New Dictionary(Of String, ToolStripMenuItem) From {
                               {"Aviso de Vencimento de Vacinas", f.VencimentoToolStripMenuItem1}, {"Recibo", f.ReciboToolStripMenuItem},
                               {"Nota Promissória", f.NotaPromissóriaToolStripMenuItem}, {"Aviso de Honorários", f.HonoráriosToolStripMenuItem},
@@ -213,13 +159,13 @@ Public Class FichaTestes
                               menu.Value.PerformClick()
                               'Sob o Mono o arquivo não abre: só a mensagem do programa
                               Assert.StartsWith("Arquivo já aberto", Novas(antes).Single)
-                              rtb.Rtf = File.ReadAllText(Path.Combine(Pasta, "Arquivos", "Impressos", menu.Key & ".rtf"))
+                              rtb.Rtf = Impresso(menu.Key & ".rtf")
                               impressos(menu.Key) = rtb.Text
                           Next
                           f.ComboBoxImpressos.Text = "Recibo"
-                          File.Delete(Path.Combine(Pasta, "Arquivos", "Impressos", "Recibo.rtf"))
+                          File.Delete(Path.Combine(PastaImpressos, "Recibo.rtf"))
                           Clicar(f, "btnVisualizarImpresso")
-                          Assert.True(File.Exists(Path.Combine(Pasta, "Arquivos", "Impressos", "Recibo.rtf")))
+                          Assert.True(File.Exists(Path.Combine(PastaImpressos, "Recibo.rtf")))
                           f.Close()
                       End Sub)
         For Each impresso As KeyValuePair(Of String, String) In impressos
@@ -240,9 +186,9 @@ Public Class FichaTestes
 
     <Fact>
     Public Sub AvisoDeVencimentoCopiadoParaAMemoria()
-        Animal("ANA MEMORIA", "PIPA MEMORIA")
+        Paciente("ANA MEMORIA", "PIPA MEMORIA")
         NaTela(Sub()
-                          Dim f As FormAnimaisCadastro = Ficha("PIPA MEMORIA")
+                          Dim f As FormAnimaisCadastro = AbrirFicha("PIPA MEMORIA")
                           Dim antes As Integer = Tela.Mensagens.Count
                           f.VencimentoCopiarToolStripMenuItem.PerformClick()
                           Assert.StartsWith("Utilize Ctrl/V para colar.", Novas(antes).Single)
@@ -256,13 +202,13 @@ Public Class FichaTestes
 
     <Fact>
     Public Sub EmailGeralEAvisoDeVacinasChegamAoEnvio()
-        Animal("GIL EMAIL", "NINA EMAIL")
+        Paciente("GIL EMAIL", "NINA EMAIL")
         Banco.Executa("UPDATE clientes SET Email = 'gil@exemplo.invalid' WHERE NomeCompleto = 'GIL EMAIL'")
         NaTela(Sub()
                           'A conta de envio do assinante (o servidor smtp.exemplo.invalid não existe)
                           ModuleVG.vdados(23) = "clinica@exemplo.invalid" : ModuleVG.vdados(24) = "senha"
                           Try
-                              Dim f As FormAnimaisCadastro = Ficha("NINA EMAIL")
+                              Dim f As FormAnimaisCadastro = AbrirFicha("NINA EMAIL")
                               f.GeralToolStripMenuItem.PerformClick()
                               Dim email As FormGmail = Tela.Aberto(Of FormGmail)()
                               Assert.Equal("gil@exemplo.invalid", email.txtPara.Text)
@@ -276,7 +222,7 @@ Public Class FichaTestes
                               f.vacinasToolStripMenuItem.PerformClick()
                               Assert.StartsWith("Enviar e-mail para GIL EMAIL", Novas(antes)(0))
                               Assert.StartsWith("Verifique: ", Novas(antes)(1))
-                              Assert.Contains("NINA EMAIL", File.ReadAllText(Path.Combine(Pasta, "Arquivos", "Impressos", "email.html")))
+                              Assert.Contains("NINA EMAIL", Impresso("email.html"))
                               f.Close()
                           Finally
                               ModuleVG.vdados(23) = "" : ModuleVG.vdados(24) = ""
@@ -286,9 +232,9 @@ Public Class FichaTestes
 
     <Fact>
     Public Sub HotelCanceladoNaEntradaNaoGravaESemLinhaPedeUmRegistro()
-        Dim codigo As String = Animal("ENZO SEMHOTEL", "DINO SEMHOTEL")
+        Dim codigo As String = Paciente("ENZO SEMHOTEL", "DINO SEMHOTEL")
         NaTela(Sub()
-                   Dim f As FormAnimaisCadastro = Ficha("DINO SEMHOTEL")
+                   Dim f As FormAnimaisCadastro = AbrirFicha("DINO SEMHOTEL")
                    EscolherData()
                    Clicar(f, "btnHotelAdicionar")
                    Dim antes As Integer = Tela.Mensagens.Count
@@ -302,29 +248,23 @@ Public Class FichaTestes
 
     <Fact>
     Public Sub DemonstrativoRecusaA21aHospedagem()
-        Dim codigo As String = Animal("EDU LIMITE", "BOB LIMITE")
-        Dim faltam As Long = 20 - CLng(Banco.Valor("SELECT COUNT(*) FROM hotel WHERE id_assinante = @p0", ModuleVG.Id_do_Assinante))
-        For i As Integer = 1 To CInt(faltam)
-            Banco.Executa("INSERT INTO hotel (Codigo_Animal, id_assinante, Entrada) VALUES (@p0, @p1, '20310101')", codigo, ModuleVG.Id_do_Assinante)
-        Next
-        Try
+        Dim codigo As String = Paciente("EDU LIMITE", "BOB LIMITE")
+        NoLimiteDoDemo("hotel", 20, {"Codigo_Animal", codigo, "Entrada", "20310101"}, Sub()
             NaTela(Sub()
-                       Dim f As FormAnimaisCadastro = Ficha("BOB LIMITE")
+                       Dim f As FormAnimaisCadastro = AbrirFicha("BOB LIMITE")
                        Dim antes As Integer = Tela.Mensagens.Count
                        Clicar(f, "btnHotelAdicionar")
                        Assert.Equal({"Atingido número máximo de registros permitidos"}, Novas(antes))
                        f.Close()
                    End Sub)
-        Finally
-            Banco.Executa("DELETE FROM hotel WHERE Codigo_Animal = @p0", codigo)
-        End Try
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub ImpressoSemModeloAvisaQueNaoLocalizou()
-        Animal("RITA SEMMODELO", "LOLA SEMMODELO")
+        Paciente("RITA SEMMODELO", "LOLA SEMMODELO")
         NaTela(Sub()
-                   Dim f As FormAnimaisCadastro = Ficha("LOLA SEMMODELO")
+                   Dim f As FormAnimaisCadastro = AbrirFicha("LOLA SEMMODELO")
                    f.ComboBoxImpressos.Text = "Modelo Inexistente"
                    Dim antes As Integer = Tela.Mensagens.Count
                    Clicar(f, "btnVisualizarImpresso")
