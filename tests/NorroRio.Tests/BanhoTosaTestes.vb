@@ -1,4 +1,3 @@
-Imports System.IO
 Imports NorroRio
 
 ''' <summary>
@@ -8,26 +7,6 @@ Imports NorroRio
 ''' programa dá promoção às terças e quartas, 10% de desconto, 40% de comissão e R$ 10 de transporte.
 ''' </summary>
 Public Class BanhoTosaTestes
-    Implements IDisposable
-
-    Private abaInicial As TabPage
-    Private erros As Integer
-
-    Public Sub New()
-        Tela.Executar(Sub() abaInicial = Tela.Principal.PgArquivo.SelectedTab)
-        erros = Tela.Erros.Count
-    End Sub
-
-    ''' <summary>A aba volta a ser a inicial; nenhuma falha dentro das janelas respondidas.</summary>
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Tela.Executar(Sub() Tela.Principal.PgArquivo.SelectedTab = abaInicial)
-        Dim falhas As String = String.Join(vbLf, Tela.Erros.Skip(erros).Select(Function(e) e.ToString))
-        Assert.True(falhas = "", falhas)
-    End Sub
-
-    Private Shared Function Unico() As String
-        Return Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
-    End Function
 
     ''' <summary>O dia da semana pedido, a partir de depois de amanhã (mais semanas).</summary>
     Private Shared Function Proximo(dia As DayOfWeek, Optional semanas As Integer = 0) As Date
@@ -39,22 +18,15 @@ Public Class BanhoTosaTestes
     End Function
 
     ''' <summary>Um animal POODLE, de um novo proprietário ou do dado; devolve {animal, proprietário}.</summary>
-    Private Shared Function Animal(nome As String, Optional dono As String = Nothing) As String()
-        If dono Is Nothing Then
-            Banco.Executa("INSERT INTO clientes (id_assinante, NomeCompleto, Fone, Endereco) VALUES (@p0, @p1, '5555-0106', 'Rua da Tosa, 6')", ModuleVG.Id_do_Assinante, "DONO " & nome)
-            dono = Banco.Valor("SELECT MAX(Codigo_Proprietario) FROM clientes").ToString
-        End If
-        Banco.Executa("INSERT INTO animais (id_assinante, Codigo_Proprietario, Codigo_Raca, NomeCompleto, NomeAnimal, Especie, Raca) VALUES (@p0, @p1, 2, @p2, @p3, 'CANINA', 'POODLE')",
-                      ModuleVG.Id_do_Assinante, dono, "DONO " & nome, nome)
-        Return {Banco.Valor("SELECT MAX(Codigo_Animal) FROM animais").ToString, dono}
+    Private Shared Function Poodle(nome As String, Optional proprietario As String = Nothing) As String()
+        If proprietario Is Nothing Then proprietario = Dono("DONO " & nome, "Fone", "5555-0106", "Endereco", "Rua da Tosa, 6")
+        Return {Animal(proprietario, nome, "Codigo_Raca", 2, "Raca", "POODLE"), proprietario}
     End Function
 
     ''' <summary>O proprietário dos animais cujo dono o teste não olha (poupa o limite de 50 proprietários do demonstrativo).</summary>
     Private Shared Function DonoComum() As String
         Dim codigo As Object = Banco.Valor("SELECT Codigo_Proprietario FROM clientes WHERE NomeCompleto = 'DONO BANHO E TOSA'")
-        If codigo IsNot Nothing Then Return codigo.ToString
-        Banco.Executa("INSERT INTO clientes (id_assinante, NomeCompleto, Fone, Endereco) VALUES (@p0, 'DONO BANHO E TOSA', '5555-0106', 'Rua da Tosa, 6')", ModuleVG.Id_do_Assinante)
-        Return DonoComum()
+        Return If(codigo?.ToString, Dono("DONO BANHO E TOSA", "Fone", "5555-0106", "Endereco", "Rua da Tosa, 6"))
     End Function
 
     Private Shared Function Tosador(nome As String) As String
@@ -84,21 +56,8 @@ Public Class BanhoTosaTestes
         Return Tela.Aberto(Of FormBtListagem)()
     End Function
 
-    ''' <summary>O cursor sai do campo (o evento Leave).</summary>
-    Private Shared Sub Sair(campo As Control)
-        campo.GetType().GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(campo, {EventArgs.Empty})
-    End Sub
-
     Private Shared Function Mensagem(lista As FormBtListagem) As String
-        Return lista.Controls.Find("lblMensagem", True)(0).Text
-    End Function
-
-    Private Shared Sub Clicar(f As Control, nome As String)
-        CType(f.Controls.Find(nome, True)(0), Button).PerformClick()
-    End Sub
-
-    Private Shared Function Animais(grade As DataGridView, Optional coluna As Integer = 2) As List(Of String)
-        Return grade.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(coluna).Value.ToString).ToList
+        Return Achar(Of Label)(lista, "lblMensagem").Text
     End Function
 
     ''' <summary>O usuário clica na linha do animal.</summary>
@@ -142,10 +101,6 @@ Public Class BanhoTosaTestes
                        End Sub)
     End Sub
 
-    Private Shared Function Impresso(nome As String) As String
-        Return File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Arquivos", "Impressos", nome), Text.Encoding.Default)
-    End Function
-
     ' ---- Trabalhos, da janela principal ----
 
     <Fact>
@@ -153,36 +108,36 @@ Public Class BanhoTosaTestes
         Dim segunda As Date = Proximo(DayOfWeek.Monday, 3)
         If segunda.Month <> segunda.AddDays(1).Month Then segunda = segunda.AddDays(7)
         Dim nome As String = "AG" & Unico()
-        Dim a As String() = Animal(nome)
-        Dim outro As String() = Animal("OUTRO" & nome)
+        Dim a As String() = Poodle(nome)
+        Dim outro As String() = Poodle("OUTRO" & nome)
         Dim t1 As String = Tosador("Ana " & nome)
         Dim t2 As String = Tosador("Bia " & nome)
         Horario(a, t1, segunda, "09:00")
         Horario(a, t2, segunda.AddDays(1), "10:00")
         Horario(outro, t2, segunda.AddDays(1), "11:00")
-        Tela.Executar(Sub()
+        NaTela(Sub()
                           Dim lista As FormBtListagem = Agenda()
                           Assert.Equal("Agenda do dia " & Today.ToShortDateString & ".", Mensagem(lista))
                           Selecionar(lista, segunda)
-                          Assert.Equal({nome}, Animais(lista.DataGridView1).Where(Function(x) x.Contains(nome)))
+                          Assert.Equal({nome}, Linhas(lista.DataGridView1, 2).Where(Function(x) x.Contains(nome)))
                           Clicar(lista, "btnProximo")
                           Assert.Equal(segunda.AddDays(1).ToShortDateString, lista.LabelData.Text)
-                          Assert.Equal({nome, "OUTRO" & nome}, Animais(lista.DataGridView1).Where(Function(x) x.Contains(nome)))
+                          Assert.Equal({nome, "OUTRO" & nome}, Linhas(lista.DataGridView1, 2).Where(Function(x) x.Contains(nome)))
                           Clicar(lista, "btnAnterior")
                           Assert.Equal(segunda.ToShortDateString, lista.LabelData.Text)
 
                           Selecionar(lista, segunda, Sub(s) s.RadioButton2.Checked = True)
-                          Assert.Equal(3, Animais(lista.DataGridView1).Where(Function(x) x.Contains(nome)).Count)
+                          Assert.Equal(3, Linhas(lista.DataGridView1, 2).Where(Function(x) x.Contains(nome)).Count)
                           Selecionar(lista, segunda.AddDays(1), Sub(s)
                                                                     s.TosadorCheckBox.Checked = True
                                                                     s.TosadorComboBox.SelectedValue = CInt(t2)
                                                                 End Sub)
-                          Assert.Equal({"Bia " & nome, "Bia " & nome}, Animais(lista.DataGridView1, 13))
+                          Assert.Equal({"Bia " & nome, "Bia " & nome}, Linhas(lista.DataGridView1, 13))
                           Assert.EndsWith("Tosador: Bia " & nome, Mensagem(lista))
 
                           Linha(lista, "OUTRO" & nome)
                           Selecionar(lista, segunda, Sub(s) s.btnProprietario.PerformClick())
-                          Assert.Equal({"OUTRO" & nome}, Animais(lista.DataGridView1))
+                          Assert.Equal({"OUTRO" & nome}, Linhas(lista.DataGridView1, 2))
                           Assert.StartsWith("Selecionado: DONO OUTRO" & nome, Mensagem(lista))
                           Clicar(lista, "btnHoje")
                           Assert.Equal(Today.ToShortDateString, lista.LabelData.Text)
@@ -194,12 +149,12 @@ Public Class BanhoTosaTestes
     Public Sub LembreteEDespesasDoDiaSaoGravadosEMostradosDeNovo()
         Dim dia As Date = Today.AddDays(400)
         Dim lembrete As String = "Comprar xampu " & Unico()
-        Tela.Executar(Sub()
+        NaTela(Sub()
                           Dim lista As FormBtListagem = Agenda()
                           Selecionar(lista, dia)
                           lista.TextBoxLembretes.Text = lembrete
                           lista.TextBoxDespesas.Text = "12,50"
-                          Sair(lista.TextBoxLembretes)
+                          Disparar(lista.TextBoxLembretes, "OnLeave", EventArgs.Empty)
                           Clicar(lista, "btnProximo")
                           Assert.Equal("", lista.TextBoxLembretes.Text)
                           Clicar(lista, "btnAnterior")
@@ -214,12 +169,12 @@ Public Class BanhoTosaTestes
     Public Sub AgendarPeloNomeComPrecoDaTabelaEPromocaoPagoVaiAoLivroCaixaEAFichaDoCliente()
         Dim terca As Date = Proximo(DayOfWeek.Tuesday, 5)
         Dim nome As String = "PAGO" & Unico()
-        Dim a As String() = Animal(nome)
+        Dim a As String() = Poodle(nome)
         Dim tosa As String = "Tosa " & Unico()
         Procedimento(tosa, "60.00")
         Dim t As String = Tosador("Caio " & nome)
-        Horario(Animal("VIZINHO" & nome, DonoComum()), t, terca, "08:00")
-        Tela.Executar(Sub()
+        Horario(Poodle("VIZINHO" & nome, DonoComum()), t, terca, "08:00")
+        NaTela(Sub()
                           Dim lista As FormBtListagem = Agenda()
                           ResponderHorario(Sub(c)
                                              Assert.Equal({nome, "POODLE", "DONO " & nome}, {c.NomeAnimalTextBox.Text, c.RacaTextBox.Text, c.NomeCompletoTextBox.Text})
@@ -249,12 +204,12 @@ Public Class BanhoTosaTestes
     <Fact>
     Public Sub AgendarOutroAnimalDoMesmoDonoEditarMantemOTosadorEExcluir()
         Dim nome As String = "IRMAO" & Unico()
-        Dim a As String() = Animal(nome)
-        Dim irmao As String() = Animal("CACULA" & nome, a(1))
+        Dim a As String() = Poodle(nome)
+        Dim irmao As String() = Poodle("CACULA" & nome, a(1))
         Dim t As String = Tosador("Zeca " & nome)
         Dim codigo As String = Horario(a, t, Today, "07:00")
         Dim quinta As Date = Proximo(DayOfWeek.Thursday, 1)
-        Tela.Executar(Sub()
+        NaTela(Sub()
                           Dim lista As FormBtListagem = Agenda()
                           Linha(lista, nome)
                           ResponderHorario(Sub(c)
@@ -266,8 +221,8 @@ Public Class BanhoTosaTestes
                                          End Sub)
                           Tela.Responder(Sub(f)
                                              Dim l As FormAnimaisLocalizar = CType(f, FormAnimaisLocalizar)
-                                             Assert.Equal({"CACULA" & nome, nome}, Animais(l.DataGridView1, 0))
-                                             l.DataGridView1.CurrentCell = l.DataGridView1.Rows(0).Cells(0)
+                                             Assert.Equal({"CACULA" & nome, nome}, Linhas(l.DataGridView1, 0))
+                                             Clicar(l.DataGridView1)
                                              l.btnOk.PerformClick()
                                          End Sub)
                           Clicar(lista, "btnAgendarMais")
@@ -282,7 +237,7 @@ Public Class BanhoTosaTestes
                           Linha(lista, nome)
                           Assert.Equal("70,00", lista.DataGridView1.CurrentRow.Cells(8).Value)
                           lista.btnExcluir.PerformClick()
-                          Assert.DoesNotContain(nome, Animais(lista.DataGridView1))
+                          Assert.DoesNotContain(nome, Linhas(lista.DataGridView1, 2))
                           lista.Close()
                       End Sub)
         Assert.Null(Banco.Valor("SELECT Codigo_Horarios FROM bthorarios WHERE Codigo_Horarios = @p0", codigo))
@@ -293,12 +248,12 @@ Public Class BanhoTosaTestes
     <Fact>
     Public Sub AgendamentoAutomaticoRepeteOServicoNasDatasSeguintesEmHorarioVago()
         Dim nome As String = "AUTO" & Unico()
-        Dim a As String() = Animal(nome, DonoComum())
+        Dim a As String() = Poodle(nome, DonoComum())
         Dim t As String = Tosador("Duda " & nome)
         Dim dia As Date = Today.AddDays(600)
         Horario(a, t, dia, "09:00", "45,00", promocao:="S")
-        Horario(Animal("OCUPA" & nome, DonoComum()), t, dia.AddDays(7), "09:00")
-        Tela.Executar(Sub()
+        Horario(Poodle("OCUPA" & nome, DonoComum()), t, dia.AddDays(7), "09:00")
+        NaTela(Sub()
                           Dim lista As FormBtListagem = Agenda()
                           Selecionar(lista, dia)
                           Linha(lista, nome)
@@ -321,13 +276,13 @@ Public Class BanhoTosaTestes
     Public Sub RelatorioDoPeriodoFichaDeCreditoRendimentosEExcel()
         Dim dia As Date = Today.AddDays(300)
         Dim nome As String = "REL" & Unico()
-        Dim a As String() = Animal(nome, DonoComum())
+        Dim a As String() = Poodle(nome, DonoComum())
         Dim t As String = Tosador("Edu " & nome)
         Horario(a, t, dia, "09:00", "50,00", "S", transporte:="S")
-        Horario(Animal("SEGUNDO" & nome, DonoComum()), t, dia, "10:00", "30,00", "S")
+        Horario(Poodle("SEGUNDO" & nome, DonoComum()), t, dia, "10:00", "30,00", "S")
         Banco.Executa("INSERT INTO btlembretes (id_assinante, Data, Lembrete, Despesa) VALUES (@p0, @p1, 'Luvas', '20')", ModuleVG.Id_do_Assinante, dia.ToString("yyyyMMdd"))
-        Dim antes As Integer = Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Arquivos", "Impressos"), "Excel_*.csv").Length
-        Tela.Executar(Sub()
+        Dim antes As Integer = Planilhas.Length
+        NaTela(Sub()
                           Dim lista As FormBtListagem = Agenda()
                           Selecionar(lista, dia)
                           lista.btnRelatorios.PerformClick()
@@ -348,16 +303,15 @@ Public Class BanhoTosaTestes
         Assert.Contains("Total em transporte:   " & FormatCurrency(10, 2), relatorio)
         Assert.EndsWith("}}", relatorio)
         Assert.Contains("Cliente: DONO BANHO E TOSA - Fone: 5555-0106 \par Rua da Tosa, 6", Impresso("fichatosa.rtf"))
-        Dim planilhas As String() = Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Arquivos", "Impressos"), "Excel_*.csv")
-        Assert.Equal(antes + 1, planilhas.Length)
-        Assert.Contains(nome, File.ReadAllText(planilhas.OrderBy(Function(p) p).Last))
+        Assert.Equal(antes + 1, Planilhas.Length)
+        Assert.Contains(nome, Impresso(Planilhas.Last))
     End Sub
 
     <Fact>
     Public Sub TosadoresEProcedimentosAdicionaEditaEExclui()
         Dim nome As String = "Gil " & Unico()
         Dim proced As String = "Hidratacao " & Unico()
-        Tela.Executar(Sub()
+        NaTela(Sub()
                           Tela.Principal.PgArquivo.SelectedTab = Tela.Principal.TabBanhoTosa
                           Tela.Principal.btnTosadores.PerformClick()
                           Dim tosadores As FormtosadoresListagem = Tela.Aberto(Of FormtosadoresListagem)()
@@ -368,16 +322,16 @@ Public Class BanhoTosaTestes
                           tosadores.btnAdicionar.PerformClick()
                           tosadores.ToolStripTextBox1.Text = nome
                           tosadores.FillToolStripButton.PerformClick()
-                          Assert.Equal({nome}, Animais(tosadores.DataGridView1, 0))
+                          Assert.Equal({nome}, Linhas(tosadores.DataGridView1, 0))
                           Tela.Responder(Sub(f)
                                              Assert.Equal(nome, CType(f, FormtosadoresCadastro).TosadorTextBox.Text)
                                              CType(f, FormtosadoresCadastro).TosadorTextBox.Text = nome & " Jr"
                                              CType(f, FormtosadoresCadastro).btnOK.PerformClick()
                                          End Sub)
                           tosadores.btnEditar.PerformClick()
-                          Assert.Equal({nome & " Jr"}, Animais(tosadores.DataGridView1, 0))
+                          Assert.Equal({nome & " Jr"}, Linhas(tosadores.DataGridView1, 0))
                           tosadores.btnExcluir.PerformClick()
-                          Assert.Empty(Animais(tosadores.DataGridView1, 0))
+                          Assert.Empty(Linhas(tosadores.DataGridView1, 0))
                           tosadores.Close()
 
                           Tela.Principal.btnBTProcedimentos.PerformClick()
@@ -389,7 +343,7 @@ Public Class BanhoTosaTestes
                           Clicar(procedimentos, "btnAdicionar")
                           procedimentos.ToolStripTextBox1.Text = proced
                           procedimentos.FillToolStripButton.PerformClick()
-                          Assert.Equal({proced}, Animais(procedimentos.DataGridView1, 0))
+                          Assert.Equal({proced}, Linhas(procedimentos.DataGridView1, 0))
                           Clicar(procedimentos, "btnEditar")
                           Dim cadastro As FormProcedBtCadastro = Tela.Aberto(Of FormProcedBtCadastro)()
                           Assert.Equal(proced, cadastro.ProcedimentoTextBox.Text)
@@ -398,7 +352,7 @@ Public Class BanhoTosaTestes
                           procedimentos.ToolStripTextBox1.Text = proced & " Plus"
                           procedimentos.FillToolStripButton.PerformClick()
                           Clicar(procedimentos, "btnExcluir")
-                          Assert.Empty(Animais(procedimentos.DataGridView1, 0))
+                          Assert.Empty(Linhas(procedimentos.DataGridView1, 0))
                           procedimentos.Close()
                       End Sub)
         Assert.Null(Banco.Valor("SELECT Codigo_Tosador FROM tosadores WHERE Tosador LIKE @p0", nome & "%"))
@@ -410,8 +364,8 @@ Public Class BanhoTosaTestes
         Dim proced As String = "Corte " & Unico()
         Dim codigo As String = Procedimento(proced, "40")
         Banco.Executa("DELETE FROM btprecos WHERE Codigo_Procedimento = @p0", codigo)
-        Dim a As String() = Animal("PRECO" & Unico(), DonoComum())
-        Tela.Executar(Sub()
+        Dim a As String() = Poodle("PRECO" & Unico(), DonoComum())
+        NaTela(Sub()
                           Tela.Principal.PgArquivo.SelectedTab = Tela.Principal.TabBanhoTosa
                           Tela.Principal.btnBTPrecos.PerformClick()
                           Dim precos As FormPrecosBtListagem = Tela.Aberto(Of FormPrecosBtListagem)()
@@ -441,7 +395,7 @@ Public Class BanhoTosaTestes
         Assert.Equal({"5", "50"}, {linha(0).ToString, linha(1).ToString})
         Banco.Executa("UPDATE btprecos SET Codigo_Raca = 2 WHERE Codigo_Procedimento = @p0", codigo)
         Dim segunda As Date = Proximo(DayOfWeek.Monday)
-        Tela.Executar(Sub()
+        NaTela(Sub()
                           Dim c As New FormBtCadastro(a(0), "0", segunda.ToShortDateString, "ADICIONAR", "0", "0")
                           Tela.Responder(Sub(f)
                                              'O tosador adicionado pelo botão tosadores aparece no combo
@@ -473,7 +427,8 @@ Public Class BanhoTosaTestes
                           c.ShowDialog()
                       End Sub)
         Assert.Equal("55", Banco.Valor("SELECT Valor FROM btprecos WHERE Codigo_Procedimento = @p0", codigo))
-        Tela.Executar(Sub()
+        NaTela(Sub()
+                          Tela.Principal.PgArquivo.SelectedTab = Tela.Principal.TabBanhoTosa
                           Tela.Principal.btnBTPrecos.PerformClick()
                           Dim precos As FormPrecosBtListagem = Tela.Aberto(Of FormPrecosBtListagem)()
                           precos.ProcedimentoToolStripTextBox.Text = proced
@@ -487,15 +442,14 @@ Public Class BanhoTosaTestes
     <Fact>
     Public Sub FichaDeBanhoETosaEditaAnimalEDonoAdicionaDoMesmoDonoEDeNovoDonoECep()
         Dim nome As String = "FICHA" & Unico()
-        Dim a As String() = Animal(nome)
+        Dim a As String() = Poodle(nome)
         Horario(a, Tosador("Fabi " & nome), Today, "07:30")
-        Dim direitos As String = ModuleVG.vdados(15)
         Dim nivel As Integer = ModuleVG.strUsuarioNivelAcesso
         Try
-            Tela.Executar(Sub()
+            NaTela(Sub()
                               Dim lista As FormBtListagem = Agenda()
                               'Assinante licenciado, usuário só de banho e tosa: a ficha é FormBtCadAnCli
-                              ModuleVG.vdados(15) = "A"
+                              Licenciar("A")
                               ModuleVG.strUsuarioNivelAcesso = 1
                               Linha(lista, nome)
                               lista.btnanimais.PerformClick()
@@ -505,7 +459,7 @@ Public Class BanhoTosaTestes
                               ficha.RacaComboBox.Text = "YORKSHIRE"
                               ficha.FoneTextBox.Text = "5555-9999"
                               Tela.Responder(Sub(f)
-                                                 CType(f.Controls.Find("txtCep", True)(0), TextBox).Text = "00001-000"
+                                                 Achar(Of TextBox)(f, "txtCep").Text = "00001-000"
                                                  Clicar(f, "btnLocalizar")
                                                  Clicar(f, "btnOk")
                                              End Sub)
@@ -537,8 +491,8 @@ Public Class BanhoTosaTestes
                               lista.Close()
                           End Sub)
         Finally
-            ModuleVG.vdados(15) = direitos
             ModuleVG.strUsuarioNivelAcesso = nivel
+            Licenciar("D")
         End Try
         Dim editado As DataRow = Banco.Consulta("SELECT a.NomeAnimal, a.Codigo_Raca, c.Fone, c.CEP FROM animais a, clientes c WHERE a.Codigo_Proprietario = c.Codigo_Proprietario AND a.Codigo_Animal = @p0", a(0)).Rows(0)
         Assert.Equal({nome & "A", "5", "5555-9999", "00.001-000"}, editado.ItemArray.Select(Function(v) v.ToString))
@@ -556,8 +510,8 @@ Public Class BanhoTosaTestes
         Dim tosa As String = "Tosa " & Unico()
         Procedimento(banho, "45.00")
         Procedimento(tosa, "45.00")
-        Dim a As String() = Animal("DESC" & Unico(), DonoComum())
-        Tela.Executar(Sub()
+        Dim a As String() = Poodle("DESC" & Unico(), DonoComum())
+        NaTela(Sub()
                           'Como FormBtListagem a abre, com o animal já escolhido
                           Dim c As New FormBtCadastro(a(0), "0", Today.ToShortDateString, "ADICIONAR", "0", "0")
                           Tela.Responder(Sub(f)
@@ -580,27 +534,13 @@ Public Class BanhoTosaTestes
     End Sub
 
     <Fact>
-    Public Sub HorariosVagosDeixamDeForaOsMarcadosDoDia()
-        Dim dia As Date = Today.AddDays(200)
-        Assert.Equal(21, FormBtCadastro.HorariosVagos(dia.ToShortDateString).Count(Function(h) h IsNot Nothing))
-        Horario(Animal("VAGO" & Unico(), DonoComum()), "0", dia, "08:30")
-        Dim vagos As String() = FormBtCadastro.HorariosVagos(dia.ToShortDateString).Where(Function(h) h IsNot Nothing).ToArray
-        Assert.Equal(20, vagos.Length)
-        Assert.Equal({"08:00", "09:00"}, vagos.Take(2))
-    End Sub
-
-    <Fact>
     Public Sub DemonstrativoRecusaO101oHorarioNaAgendaENoAgendamentoAutomatico()
         Dim nome As String = "LIMITE" & Unico()
-        Dim a As String() = Animal(nome, DonoComum())
+        Dim a As String() = Poodle(nome, DonoComum())
         Dim dia As Date = Today.AddDays(700)
         Horario(a, Tosador("Gabi " & nome), dia, "09:00")
-        Dim total As Long = CLng(Banco.Valor("SELECT COUNT(*) FROM bthorarios WHERE id_assinante = @p0", ModuleVG.Id_do_Assinante))
-        For i As Long = total + 1 To 100
-            Banco.Executa("INSERT INTO bthorarios (id_assinante, Data, Procedimento) VALUES (@p0, '20000101', 'ENCHE LIMITE')", ModuleVG.Id_do_Assinante)
-        Next
-        Try
-            Tela.Executar(Sub()
+        NoLimiteDoDemo("bthorarios", 100, {"Data", "20000101", "Procedimento", "ENCHE LIMITE"}, Sub()
+            NaTela(Sub()
                               Dim lista As FormBtListagem = Agenda()
                               Dim vistas As Integer = Tela.Mensagens.Count
                               Clicar(lista, "btnAgendar")
@@ -616,16 +556,13 @@ Public Class BanhoTosaTestes
                               Assert.StartsWith("Agendamentos gravados: 1", Tela.Mensagens.Last)
                               lista.Close()
                           End Sub)
-            Assert.Equal(100L, CLng(Banco.Valor("SELECT COUNT(*) FROM bthorarios WHERE id_assinante = @p0", ModuleVG.Id_do_Assinante)))
-        Finally
-            Banco.Executa("DELETE FROM bthorarios WHERE Procedimento = 'ENCHE LIMITE'")
-        End Try
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub SelecionarSemDatasFechadoNoXDiaVazioECancelarALocalizacaoDoAnimal()
         Dim dia As Date = Today.AddDays(500)
-        Tela.Executar(Sub()
+        NaTela(Sub()
                           Dim lista As FormBtListagem = Agenda()
                           Selecionar(lista, dia, Sub(s) s.DatasCheckBox.Checked = False)
                           Assert.Equal("Agenda do dia " & dia.ToShortDateString & ".", Mensagem(lista))

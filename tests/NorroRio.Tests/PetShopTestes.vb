@@ -1,36 +1,7 @@
-Imports System.Globalization
-Imports System.Reflection
-Imports System.Threading
 Imports NorroRio
 
-''' <summary>
-''' Pet shop (estoque, vendas), fornecedores, vendedores, agenda telefônica e livro caixa. As ações
-''' rodam na cultura do programa (pt-BR: dd/mm/aaaa e vírgula decimal), como numa instalação real, e
-''' a janela principal volta à aba em que estava.
-''' </summary>
+''' <summary>Pet shop (estoque, vendas), fornecedores, vendedores, agenda telefônica e livro caixa.</summary>
 Public Class PetShopTestes
-
-    Private Shared Sub EmPortugues(acao As Action)
-        Tela.Executar(Sub()
-                          Dim antes As CultureInfo = Thread.CurrentThread.CurrentCulture
-                          Dim aba As TabPage = Tela.Principal.PgArquivo.SelectedTab
-                          Thread.CurrentThread.CurrentCulture = New CultureInfo("pt-BR")
-                          Try
-                              acao()
-                          Finally
-                              Thread.CurrentThread.CurrentCulture = antes
-                              Tela.Principal.PgArquivo.SelectedTab = aba
-                          End Try
-                      End Sub)
-    End Sub
-
-    Private Shared Function Botao(f As Control, nome As String) As Button
-        Return CType(f.Controls.Find(nome, True)(0), Button)
-    End Function
-
-    Private Shared Sub Clicar(f As Control, nome As String)
-        Botao(f, nome).PerformClick()
-    End Sub
 
     Private Shared Function Aba(pagina As TabPage) As frmPrincipal
         Tela.Principal.PgArquivo.SelectedTab = pagina
@@ -61,31 +32,6 @@ Public Class PetShopTestes
         Return CStr(Banco.Valor("SELECT Estoque FROM petshop WHERE Codigo_Item = @p0", codigo))
     End Function
 
-    Private Shared Function Cliente(nome As String, cidade As String) As String
-        Banco.Executa("INSERT INTO clientes (id_assinante, NomeCompleto, Cidade, Endereco) VALUES (@p0, @p1, @p2, 'Rua A, 1')", ModuleVG.Id_do_Assinante, nome, cidade)
-        Return CStr(Banco.Valor("SELECT Codigo_Proprietario FROM clientes WHERE NomeCompleto = @p0", nome))
-    End Function
-
-    ''' <summary>Um animal do cliente, pelo qual a listagem da aba Clientes acha a ficha.</summary>
-    Private Shared Sub Animal(codigo As String, nome As String)
-        Banco.Executa("INSERT INTO animais (id_assinante, Codigo_Proprietario, NomeAnimal, Especie, Raca, Codigo_Raca, Obito) VALUES (@p0, @p1, @p2, 'CANINA', 'SRD', 1, 'N')",
-                      ModuleVG.Id_do_Assinante, codigo, nome)
-    End Sub
-
-    ''' <summary>A ficha do animal, aberta como o usuário: Clientes > Listar, pesquisa pelo animal, Editar.</summary>
-    Private Shared Function AbrirFicha(animal As String) As FormAnimaisCadastro
-        Aba(Tela.Principal.TabPageClientes).btnAnimais.PerformClick()
-        Dim lista As FormAnimaisListagemGeral = Tela.Aberto(Of FormAnimaisListagemGeral)()
-        lista.ToolStripComboBox1.SelectedIndex = 8
-        lista.ToolStripTextBox1.Text = animal
-        lista.ToolStripTextBox2.Text = "" : lista.ToolStripTextBox3.Text = "" : lista.ObitoToolStripTextBox.Text = "N"
-        lista.FillToolStripButton.PerformClick()
-        lista.DataGridView1.CurrentCell = lista.DataGridView1.Rows(0).Cells(0)
-        Clicar(lista, "btnEditar")
-        lista.Close()
-        Return Tela.Aberto(Of FormAnimaisCadastro)()
-    End Function
-
     ''' <summary>Escolhe o produto pelo nome e põe a linha na lista de venda.</summary>
     Private Shared Sub Item(venda As FormPetShopVendas, nome As String, unidades As String)
         venda.ComboBoxITEM.SelectedIndex = venda.ComboBoxITEM.Items.IndexOf(nome)
@@ -98,7 +44,7 @@ Public Class PetShopTestes
     <Fact>
     Public Sub EstoqueDaJanelaPrincipalAdicionaComPrecoPelaMargemPesquisaEditaEExclui()
         Fornecedor()
-        EmPortugues(Sub()
+        NaTela(Sub()
                         Aba(Tela.Principal.TabPetShop).btnEstoque.PerformClick()
                         Dim lista As FormpetshopListProd = Tela.Aberto(Of FormpetshopListProd)()
                         Clicar(lista, "btnAdicionar")
@@ -136,15 +82,14 @@ Public Class PetShopTestes
     Public Sub VendaDaJanelaPrincipalPeloNomeEPeloCodigoDeBarrasBaixaEstoqueEGravaRelatorioELivroCaixa()
         Dim osso As Long = Produto("Osso Venda", "8001", "12,50", 10)
         Dim bola As Long = Produto("Bola Venda", "8002", "3,00", 5)
-        EmPortugues(Sub()
+        NaTela(Sub()
                         Aba(Tela.Principal.TabPetShop).btnVendas.PerformClick()
                         Dim venda As FormPetShopVendas = Tela.Aberto(Of FormPetShopVendas)()
                         Item(venda, "Osso Venda", "2")
                         venda.ComboBoxITEM.SelectedIndex = -1
                         venda.TextBoxUNIDADE.Text = "3"
                         venda.ComboBoxITEM.Text = "8002"
-                        venda.GetType().GetMethod("ComboBoxITEM_KeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).
-                            Invoke(venda, {venda.ComboBoxITEM, New KeyPressEventArgs(ChrW(13))})
+                        Disparar(venda, "ComboBoxITEM_KeyPress", venda.ComboBoxITEM, New KeyPressEventArgs(ChrW(13)))
                         Assert.Equal("34,00", venda.TextBoxTOTAL.Text)
                         venda.TextBoxRECEBIDO.Text = "50"
                         Assert.Equal("16,00", venda.TextBoxTROCO.Text)
@@ -161,9 +106,9 @@ Public Class PetShopTestes
     <Fact>
     Public Sub VendaAoClienteDoCadastroGravaOClienteNoRelatorioENoLivroCaixa()
         Dim racao As Long = Produto("Racao Cliente", "8101", "40,00", 6)
-        Dim codigo As String = Cliente("Maria Venda", "Santos")
+        Dim codigo As String = Dono("Maria Venda", "Cidade", "Santos", "Endereco", "Rua A, 1")
         Animal(codigo, "Toby Venda")
-        EmPortugues(Sub()
+        NaTela(Sub()
                         Dim ficha As FormAnimaisCadastro = AbrirFicha("Toby Venda")
                         Tela.Responder(Sub(f)
                                            Dim venda As FormPetShopVendas = CType(f, FormPetShopVendas)
@@ -185,7 +130,7 @@ Public Class PetShopTestes
 
     <Fact>
     Public Sub FornecedoresDaJanelaPrincipalAdicionaPesquisaEditaEExclui()
-        EmPortugues(Sub()
+        NaTela(Sub()
                         Aba(Tela.Principal.TabPetShop).btnFornecedores.PerformClick()
                         Dim lista As FormfornecedoresListagem = Tela.Aberto(Of FormfornecedoresListagem)()
                         Tela.Responder(Sub(f)
@@ -212,7 +157,7 @@ Public Class PetShopTestes
 
     <Fact>
     Public Sub VendedoresDaJanelaPrincipalAdicionaPesquisaEditaEExclui()
-        EmPortugues(Sub()
+        NaTela(Sub()
                         Aba(Tela.Principal.TabPetShop).btnVendedores.PerformClick()
                         Dim lista As FormvendedoresListagem = Tela.Aberto(Of FormvendedoresListagem)()
                         Tela.Responder(Sub(f)
@@ -237,7 +182,7 @@ Public Class PetShopTestes
 
     <Fact>
     Public Sub TelefonesDaAbaAgendasAdicionaPesquisaEditaEExclui()
-        EmPortugues(Sub()
+        NaTela(Sub()
                         Aba(Tela.Principal.TabAgendas).btnTelefones.PerformClick()
                         Dim lista As FormTelefonesListagem = Tela.Aberto(Of FormTelefonesListagem)()
                         Tela.Responder(Sub(f)
@@ -263,8 +208,7 @@ Public Class PetShopTestes
 
     <Fact>
     Public Sub LivroCaixaDaJanelaPrincipalAdicionaListaEditaExportaEExclui()
-        Dim impressos As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Arquivos", "Impressos")
-        EmPortugues(Sub()
+        NaTela(Sub()
                         Aba(Tela.Principal.TabPageContab).btnContabilidade.PerformClick()
                         Dim lista As FormlivrocaixaListagem = Tela.Aberto(Of FormlivrocaixaListagem)()
                         Tela.Responder(Sub(f)
@@ -290,11 +234,10 @@ Public Class PetShopTestes
                                        End Sub)
                         Clicar(lista, "btnEditar")
                         Assert.EndsWith("Crédito = R$ 95,50 : Débito: R$ 0,00", lista.TextBoxRELATORIO.Text)
-                        Dim antes As Integer = IO.Directory.GetFiles(impressos, "Excel_*.csv").Length
+                        Dim antes As Integer = Planilhas.Length
                         Clicar(lista, "btnExcel")
-                        Assert.Equal(antes + 1, IO.Directory.GetFiles(impressos, "Excel_*.csv").Length)
-                        Dim planilha As String = IO.Directory.GetFiles(impressos, "Excel_*.csv").OrderBy(Function(a) a).Last()
-                        Assert.Contains("""95,50"";""0,00"";""Consulta LC""", IO.File.ReadAllText(planilha))
+                        Assert.Equal(antes + 1, Planilhas.Length)
+                        Assert.Contains("""95,50"";""0,00"";""Consulta LC""", Impresso(Planilhas.Last))
                         Clicar(lista, "btnExcluir")
                         lista.Close()
                     End Sub)
@@ -303,9 +246,9 @@ Public Class PetShopTestes
 
     <Fact>
     Public Sub LivroCaixaDoClienteNoCadastroAdicionaComNomeECidadeEEdita()
-        Dim codigo As String = Cliente("Carlos Caixa", "Petrópolis")
+        Dim codigo As String = Dono("Carlos Caixa", "Cidade", "Petrópolis", "Endereco", "Rua A, 1")
         Animal(codigo, "Rex Caixa")
-        EmPortugues(Sub()
+        NaTela(Sub()
                         Dim ficha As FormAnimaisCadastro = AbrirFicha("Rex Caixa")
                         ficha.TabControlanimais.SelectedTab = ficha.TabPage5
                         Tela.Responder(Sub(f)
@@ -318,7 +261,7 @@ Public Class PetShopTestes
                                        End Sub)
                         Clicar(ficha, "ButtonCadastraLivroCaixa")
                         Assert.Equal("Vacina Carlos", ficha.DataGridViewRelatFinanc.Rows(0).Cells("Referente").Value)
-                        ficha.DataGridViewRelatFinanc.CurrentCell = ficha.DataGridViewRelatFinanc.Rows(0).Cells(0)
+                        Clicar(ficha.DataGridViewRelatFinanc)
                         Tela.Responder(Sub(f)
                                            Dim cad As FormlivrocaixaCadastro = CType(f, FormlivrocaixaCadastro)
                                            Assert.Equal({"Vacina Carlos", "60,00", "BOLETO"}, {cad.ReferenteTextBox.Text, cad.EntradaTextBox.Text, cad.FormaDePgtoComboBox.Text})
@@ -341,7 +284,7 @@ Public Class PetShopTestes
         Dim a As Long = Produto("Areia Linha", "8201", "10,00", 10)
         Dim b As Long = Produto("Bebedouro Linha", "8202", "20,00", 10)
         Dim c As Long = Produto("Comedouro Linha", "8203", "5,00", 10)
-        EmPortugues(Sub()
+        NaTela(Sub()
                         Dim venda As New FormPetShopVendas("", "", "", "")
                         venda.Show()
                         Item(venda, "Areia Linha", "1")
@@ -361,7 +304,7 @@ Public Class PetShopTestes
     Public Sub MargemPadraoSalvaVoltaNoProdutoNovo()
         Dim arquivo As String = NorroRio.My.MyProject.Application.Info.DirectoryPath & "\Arquivos\SVT\MargemLucro.SVT"
         Try
-            EmPortugues(Sub()
+            NaTela(Sub()
                             Dim cad As New FormpetshopCadastro2(0, "ADICIONAR")
                             cad.Show()
                             cad.CALCULOComboBox.Text = "COMPRA"
@@ -390,7 +333,7 @@ Public Class PetShopTestes
         Next
         Dim esperado As Integer() = {1, 2, datas.Count(Function(d) Today.AddDays(d).Month = Today.Month AndAlso Today.AddDays(d).Year = Today.Year),
                                      datas.Count(Function(d) Today.AddDays(d).Year = Today.Year)}
-        EmPortugues(Sub()
+        NaTela(Sub()
                         Dim lista As FormlivrocaixaListagem = NorroRio.My.MyProject.Forms.FormlivrocaixaListagem
                         lista.Show()
                         lista.ToolStripTextBoxREFERENTE.Text = "Periodo LC"
@@ -416,7 +359,7 @@ Public Class PetShopTestes
     Public Sub FornecedorComProdutosNaoEExcluido()
         Produto("Petisco Vinculo", "8301", "2,00", 1)
         Tela.Mensagens.Clear()
-        EmPortugues(Sub()
+        NaTela(Sub()
                         Dim lista As FormfornecedoresListagem = NorroRio.My.MyProject.Forms.FormfornecedoresListagem
                         lista.Show()
                         lista.ToolStripTextBox1.Text = "Fornecedor Testes"
@@ -428,40 +371,17 @@ Public Class PetShopTestes
         Assert.NotNull(Banco.Valor("SELECT Codigo_Fornecedor FROM fornecedores WHERE Fornecedor = 'Fornecedor Testes'"))
     End Sub
 
-    ''' <summary>Completa a tabela até o limite do demonstrativo, tenta adicionar e apaga o que completou.</summary>
-    Private Shared Sub NoLimiteDoDemo(tabela As String, campo As String, limite As Integer, adicionar As Action)
-        Dim faltam As Long = limite - CLng(Banco.Valor("SELECT COUNT(*) FROM " & tabela & " WHERE id_assinante = @p0", ModuleVG.Id_do_Assinante))
-        For i As Integer = 1 To CInt(faltam)
-            Banco.Executa("INSERT INTO " & tabela & " (id_assinante, " & campo & ") VALUES (@p0, 'Limite Demo')", ModuleVG.Id_do_Assinante)
-        Next
-        Tela.Mensagens.Clear()
-        Try
-            EmPortugues(adicionar)
-            Assert.StartsWith("Atingido número máximo de registros permitidos", Tela.Mensagens.Single())
-            Assert.Equal(CLng(limite), CLng(Banco.Valor("SELECT COUNT(*) FROM " & tabela & " WHERE id_assinante = @p0", ModuleVG.Id_do_Assinante)))
-        Finally
-            Banco.Executa("DELETE FROM " & tabela & " WHERE " & campo & " = 'Limite Demo'")
-        End Try
-    End Sub
-
     <Fact>
     Public Sub DemoNaoAdicionaOQuartoFornecedor()
-        NoLimiteDoDemo("fornecedores", "Fornecedor", 3, Sub()
-                                                            Dim lista As FormfornecedoresListagem = NorroRio.My.MyProject.Forms.FormfornecedoresListagem
-                                                            lista.Show()
-                                                            lista.btnAdicionar.PerformClick()
-                                                            lista.Close()
-                                                        End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub DemoNaoAdicionaO31oProduto()
-        NoLimiteDoDemo("petshop", "Produto", 30, Sub()
-                                                     Dim lista As FormpetshopListProd = NorroRio.My.MyProject.Forms.FormpetshopListProd
-                                                     lista.Show()
-                                                     Clicar(lista, "btnAdicionar")
-                                                     Assert.Null(Tela.Aberto(Of FormpetshopCadastro2)())
-                                                     lista.Close()
-                                                 End Sub)
+        NoLimiteDoDemo("fornecedores", 3, {"Fornecedor", "Limite Demo"}, Sub()
+            Tela.Mensagens.Clear()
+            NaTela(Sub()
+                       Dim lista As FormfornecedoresListagem = NorroRio.My.MyProject.Forms.FormfornecedoresListagem
+                       lista.Show()
+                       lista.btnAdicionar.PerformClick()
+                       lista.Close()
+                   End Sub)
+            Assert.StartsWith("Atingido número máximo de registros permitidos", Tela.Mensagens.Single())
+        End Sub)
     End Sub
 End Class

@@ -1,18 +1,7 @@
-Imports System.Globalization
-Imports System.Threading
 Imports NorroRio.ModuleVG
 
 ''' <summary>Manutenção > Sistema (FormSistemaLocal), a posição dos campos da carteira de vacinas e o Sobre licenciado.</summary>
 Public Class SistemaTestes
-
-    Public Sub New()
-        'O programa parte (e recria o banco) antes dos dados que o teste grava
-        Tela.Executar(Sub() Exit Sub)
-    End Sub
-
-    Private Shared Function Unico(prefixo As String) As String
-        Return prefixo & " " & Guid.NewGuid().ToString("N").Substring(0, 8)
-    End Function
 
     ''' <summary>Abre o Sistema pelo botão da aba Manutenção (dentro de Tela.Executar).</summary>
     Private Shared Function AbrirSistema() As NorroRio.FormSistemaLocal
@@ -23,25 +12,13 @@ Public Class SistemaTestes
         Return Tela.Aberto(Of NorroRio.FormSistemaLocal)()
     End Function
 
-    ''' <summary>O teste simula um assinante licenciado ("T") ou volta ao demonstrativo ("D").</summary>
-    Private Shared Sub Licenciar(direitos As String)
-        Banco.Executa("UPDATE assinantes SET direitos = @p0 WHERE id_assinante = @p1", direitos, Id_do_Assinante)
-        vdados(15) = direitos
-        'de volta ao demonstrativo, relê o assinante como na partida
-        If direitos = "D" Then vdados(15) = "" : Tela.Executar(Sub() Call New NorroRio.ClasseRotinasDiversas().Personalizar())
-    End Sub
-
-    Private Shared Function Linhas(grade As DataGridView, coluna As Integer) As List(Of String)
-        Return grade.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(coluna).Value)).ToList()
-    End Function
-
     Private Shared Function Assinante(coluna As String) As String
         Return CStr(Banco.Valor("SELECT " & coluna & " FROM assinantes WHERE id_assinante = @p0", Id_do_Assinante))
     End Function
 
     <Fact>
     Public Sub SistemaMostraOsDadosDaClinicaEOsImpressos()
-        Dim nome As String = Unico("Atestado")
+        Dim nome As String = "Atestado " & Unico()
         Banco.Executa("INSERT INTO impressos (id_assinante, nome, rtf) VALUES (@p0, @p1, '{~rtf1 x~par}'), (@p0, 'Hemograma Teste', '')", Id_do_Assinante, nome)
         Tela.Mensagens.Clear()
         Tela.Executar(Sub()
@@ -187,7 +164,7 @@ Public Class SistemaTestes
 
     <Fact>
     Public Sub CadastrarEEditarUmImpresso()
-        Dim nome As String = Unico("Declaração")
+        Dim nome As String = "Declaração " & Unico()
         Tela.Mensagens.Clear()
         Try
             Tela.Executar(Sub()
@@ -216,7 +193,7 @@ Public Class SistemaTestes
 
     <Fact>
     Public Sub ImpressosNoDemonstrativoNaoSeCadastramNemSeSalvam()
-        Dim nome As String = Unico("Recibo")
+        Dim nome As String = "Recibo " & Unico()
         Banco.Executa("INSERT INTO impressos (id_assinante, nome, rtf) VALUES (@p0, @p1, '{~rtf1 Original~par}')", Id_do_Assinante, nome)
         Tela.Mensagens.Clear()
         Tela.Executar(Sub()
@@ -242,10 +219,7 @@ Public Class SistemaTestes
     Public Sub PosicaoDosCamposDaCarteiraDeVacinasGravadaERelida()
         Dim arquivo As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Arquivos", "SVT", "CartVacPosCampos.svt")
         Dim original() As String = IO.File.ReadAllLines(arquivo)
-        Banco.Executa("INSERT INTO clientes (id_assinante, NomeCompleto) VALUES (@p0, 'Dono Carteira')", Id_do_Assinante)
-        Banco.Executa("INSERT INTO animais (id_assinante, Codigo_Proprietario, NomeAnimal, Especie, Raca, Codigo_Raca) " &
-                      "SELECT @p0, MAX(Codigo_Proprietario), 'Bidu Carteira', 'CANINA', 'SRD', 1 FROM clientes", Id_do_Assinante)
-        Dim animal As String = Banco.Valor("SELECT MAX(Codigo_Animal) FROM animais").ToString
+        Dim bidu As String = Animal(Dono("Dono Carteira"), "Bidu Carteira")
         Tela.Mensagens.Clear()
         Try
             Tela.Executar(Sub()
@@ -264,14 +238,9 @@ Public Class SistemaTestes
                               Assert.Equal("400", relida.DataGridView1.Rows(2).Cells(2).Value)
                               relida.Close()
                               'A carteira da ficha (como a listagem a abre), desenhada numa imagem: a raça sai em (180, 400), não em (180, 108)
-                              Dim ficha As New NorroRio.FormAnimaisCadastro(animal, "0", "EDITAR")
+                              Dim ficha As New NorroRio.FormAnimaisCadastro(bidu, "0", "EDITAR")
                               ficha.Show()
-                              Dim pagina As New Drawing.Bitmap(1169, 827)
-                              Dim g As Drawing.Graphics = Drawing.Graphics.FromImage(pagina)
-                              g.Clear(Drawing.Color.White)
-                              Dim area As New Drawing.Rectangle(0, 0, 1169, 827)
-                              ficha.GetType().GetMethod("PrintDocument1_PrintPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                                  Invoke(ficha, New Object() {ficha.PrintDocument1, New Drawing.Printing.PrintPageEventArgs(g, area, area, New Drawing.Printing.PageSettings)})
+                              Dim pagina As Drawing.Bitmap = Carteira(ficha)
                               ficha.Close()
                               Assert.True(Escrito(pagina, 180, 400))
                               Assert.False(Escrito(pagina, 180, 108))
@@ -290,8 +259,8 @@ Public Class SistemaTestes
 
     <Fact>
     Public Sub BackupGravaOsRegistrosDoAssinante()
-        Dim nome As String = Unico("Cliente do Backup")
-        Banco.Executa("INSERT INTO clientes (id_assinante, NomeCompleto, Cidade) VALUES (@p0, @p1, 'Cidade Exemplo')", Id_do_Assinante, nome)
+        Dim nome As String = "Cliente do Backup " & Unico()
+        Dono(nome, "Cidade", "Cidade Exemplo")
         Banco.Executa("INSERT INTO clin_horarios (id_assinante, Data, Horario, Procedimento) VALUES (@p0, '20240105', '10:00', @p1)", Id_do_Assinante, nome)
         Dim arquivo As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Backup", "backup_assinante_" & Id_do_Assinante & "_em_" &
                                                 Today.Year & "_" & Today.Month & "_" & Today.Day & "_.sql")
@@ -325,20 +294,12 @@ Public Class SistemaTestes
         Assert.Equal("Procedimento não permitido", Tela.Mensagens.Last())
     End Sub
 
-    ''' <summary>Escolhe o arquivo na janela Abrir do Mono (a caixa do nome do arquivo e o botão Open).</summary>
-    Private Shared Sub ResponderArquivo(caminho As String)
-        Tela.Responder(Sub(f)
-                           f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = caminho
-                           Tela.Botoes(f).First(Function(b) b.Text = "Open").PerformClick()
-                       End Sub)
-    End Sub
-
     <Fact>
     Public Sub ImportarDaVersaoAnteriorEOsAcertosNosDadosImportados()
-        Dim mdb As String = IO.Path.Combine(IO.Path.GetTempPath(), Unico("antigo").Replace(" ", "_") & ".mdb")
+        Dim mdb As String = IO.Path.Combine(IO.Path.GetTempPath(), "antigo_" & Unico() & ".mdb")
         IO.File.WriteAllText(mdb, "")
         'Registros como a importação os deixa: sem assinante (0), código antigo do proprietário no animal, datas dd/mm/aaaa
-        Dim cliente As String = Unico("Proprietário Antigo"), animal As String = Unico("Rex"), fornecedor As String = Unico("Fornecedor Antigo")
+        Dim cliente As String = "Proprietário Antigo " & Unico(), animal As String = "Rex " & Unico(), fornecedor As String = "Fornecedor Antigo " & Unico()
         Banco.Executa("INSERT INTO clientes (id_assinante, Antigo_Codigo_Proprietario, NomeCompleto, SaldoDevedor, DataAlteracao, DataDivida) VALUES " &
                       "(0, 7001, @p0, '150,00', '25/12/2009', '10/01/2010'), (0, 7002, CONCAT(@p0, ' 2'), '0,00', NULL, NULL)", cliente)
         Banco.Executa("INSERT INTO animais (id_assinante, Codigo_Proprietario, NomeAnimal, Especie, Raca, Obito, DataRetorno) VALUES (0, 7001, @p0, 'CANINA', 'POODLE', '', '05/03/2010')", animal)
@@ -350,17 +311,10 @@ Public Class SistemaTestes
                               Dim f As NorroRio.FormSistemaLocal = AbrirSistema()
                               Licenciar("T")
                               f.TabSistema.SelectedTab = f.TabPage2
-                              ResponderArquivo(mdb)
+                              EscolherArquivo(mdb)
                               f.btnLocalizarBcoDados.PerformClick()
                               Assert.Equal(mdb, f.RalsanexMDBTextBox.Text)
-                              'o programa lê as datas pela configuração regional da máquina da clínica
-                              Dim cultura As CultureInfo = Thread.CurrentThread.CurrentCulture
-                              Thread.CurrentThread.CurrentCulture = New CultureInfo("pt-BR")
-                              Try
-                                  f.btnRecBcoDadosVerAnt.PerformClick()
-                              Finally
-                                  Thread.CurrentThread.CurrentCulture = cultura
-                              End Try
+                              f.btnRecBcoDadosVerAnt.PerformClick()
                               Assert.Equal("Término das operações.", f.lblMensagem.Text)
                               f.Close()
                           End Sub)
@@ -396,7 +350,7 @@ Public Class SistemaTestes
 
     <Fact>
     Public Sub ImportarRecusaDemonstrativoArquivoInexistenteESemConfirmacao()
-        Dim mdb As String = IO.Path.Combine(IO.Path.GetTempPath(), Unico("recusa").Replace(" ", "_") & ".mdb")
+        Dim mdb As String = IO.Path.Combine(IO.Path.GetTempPath(), "recusa_" & Unico() & ".mdb")
         Tela.Mensagens.Clear()
         Try
             Tela.Executar(Sub()
