@@ -275,7 +275,8 @@ Public Class BanhoTosaTestes
     <Fact>
     Public Sub RelatorioDoPeriodoFichaDeCreditoRendimentosEExcel()
         Dim dia As Date = Today.AddDays(300)
-        Dim nome As String = "REL" & Unico()
+        'Acentos no nome: o relatório é gravado em Encoding.Default (Windows-1252 no locale do README)
+        Dim nome As String = "JOÃ" & Unico()
         Dim a As String() = Poodle(nome, DonoComum())
         Dim t As String = Tosador("Edu " & nome)
         Horario(a, t, dia, "09:00", "50,00", "S", transporte:="S")
@@ -297,7 +298,7 @@ Public Class BanhoTosaTestes
         Assert.StartsWith("{\rtf1", relatorio)
         Assert.Contains(dia.ToShortDateString & " 09:00   " & nome & "  ", relatorio)
         Assert.Contains("\par Lembrete:Luvas\par Despesas: R$ 20", relatorio)
-        Assert.Contains("dito:               " & FormatCurrency(80, 2), relatorio)
+        Assert.Contains("Crédito:               " & FormatCurrency(80, 2), relatorio)
         Assert.Contains("(40%)", relatorio)
         Assert.Contains("\par Total:                 R$ 36,00" & vbTab & "(60%)", relatorio)
         Assert.Contains("Total em transporte:   " & FormatCurrency(10, 2), relatorio)

@@ -254,10 +254,8 @@ Public Class ClientesTestes
                         Tela.ResponderMensagem(DialogResult.Yes)
                         Clicar(f, "ButtonVacAplicEditar")
                         Assert.Equal(0L, CLng(Banco.Valor("SELECT COUNT(*) FROM vacinasaplicadas WHERE Codigo_Animal = @p0", CodigoAnimal("BOLT VACINA"))))
-                        'Sem impressora nesta máquina: a pré-visualização do Mono avisa; a página é desenhada numa imagem
-                        Tela.ResponderMensagem(DialogResult.OK)
-                        Tela.Responder(Sub(x) x.Close())
-                        f.PreencherToolStripMenuItem.PerformClick()
+                        'As janelas da impressão do Mono variam com a máquina; a página é desenhada numa imagem
+                        Tela.FecharModais(Sub() f.PreencherToolStripMenuItem.PerformClick())
                         Dim imagem As Drawing.Bitmap = Carteira(f)
                         Assert.True(Enumerable.Range(40, 100).Any(Function(x) imagem.GetPixel(x, 80).R < 128), "nome do animal em 40, 73")
                         Tela.ResponderTexto("LAB EXEMPLO")

@@ -20,6 +20,7 @@ Friend Module Tela
     Private ReadOnly Trava As New Object
     Private ReadOnly TravaRespostas As New Object
     Private Ponte As Control
+    Private Varrer As Boolean
 
     ''' <summary>Roda a ação na thread da tela e espera o fim; uma exceção da ação chega ao teste.</summary>
     Public Sub Executar(acao As Action)
@@ -53,6 +54,20 @@ Friend Module Tela
         SyncLock TravaRespostas
             Respostas.Enqueue(acao)
         End SyncLock
+    End Sub
+
+    ''' <summary>
+    ''' Roda a ação respondendo toda janela modal que abrir até ela voltar, em qualquer ordem: MsgBox
+    ''' recebe o primeiro botão, as outras são fechadas (de novo a cada volta, até fecharem). As
+    ''' janelas da impressão do Mono mudam de uma máquina para outra.
+    ''' </summary>
+    Public Sub FecharModais(acao As Action)
+        Varrer = True
+        Try
+            acao()
+        Finally
+            Varrer = False
+        End Try
     End Sub
 
     ''' <summary>A próxima MsgBox é respondida com este botão.</summary>
@@ -121,7 +136,13 @@ Friend Module Tela
 
     Private Sub ResponderDialogos(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not f.Modal OrElse Not f.Visible OrElse Vistos.Contains(f) Then Continue For
+            If Not f.Modal OrElse Not f.Visible Then Continue For
+            Dim EhMensagem As Boolean = f.GetType().Name = "MessageBoxForm"
+            If Varrer AndAlso Not EhMensagem Then
+                f.Close()
+                Continue For
+            End If
+            If Vistos.Contains(f) Then Continue For
             Vistos.Add(f)
             'Um formulário padrão pode voltar a ser mostrado com ShowDialog: ao fechar, deixa de ser visto
             AddHandler f.VisibleChanged, Sub(x, ev) If Not f.Visible Then Vistos.Remove(f)
@@ -129,7 +150,6 @@ Friend Module Tela
             SyncLock TravaRespostas
                 If Respostas.Count > 0 Then acao = Respostas.Dequeue()
             End SyncLock
-            Dim EhMensagem As Boolean = f.GetType().Name = "MessageBoxForm"
             If EhMensagem Then Mensagens.Add(TextoDaMensagem(f))
             If acao Is Nothing Then
                 If EhMensagem Then
