@@ -180,7 +180,7 @@ Partial Public Class FormAnimaisCadastro
                         FileName = reader.ReadLine()
                         ' Every attachment name starts with the animal code, as set in
                         ' InserirAnexo, so the listing is filtered by that prefix.
-                        If FileName Like strCodigoAnimal & "*" Then
+                        If FileName Like strCodigoAnimal & "_*" Then
                             ComboBoxAnexos.Items.Add(FileName)
                         End If
                     Loop
@@ -201,7 +201,7 @@ Partial Public Class FormAnimaisCadastro
 
             Dim pastaAnexos As New DirectoryInfo(DiretorioFotos)
             ' This local listing uses the same animal-code prefix rule as the server listing.
-            Dim files As FileInfo() = pastaAnexos.GetFiles(strCodigoAnimal & "*.*")
+            Dim files As FileInfo() = pastaAnexos.GetFiles(strCodigoAnimal & "_*.*")
             Dim arquivoAnexo As FileInfo
 
             For Each arquivoAnexo In files
@@ -235,19 +235,19 @@ Partial Public Class FormAnimaisCadastro
         Dim Arquivo As FileInfo
         ' Images are collected in three passes, one per extension pattern. The combo lists png
         ' files first, then jpg, then JPEG.
-        Arquivos = DirInfo.GetFiles(strCodigoAnimal & "*.png")
+        Arquivos = DirInfo.GetFiles(strCodigoAnimal & "_*.png")
 
         For Each Arquivo In Arquivos
             ComboBoxImagens.Items.Add(Arquivo.Name)
         Next
 
-        Arquivos = DirInfo.GetFiles(strCodigoAnimal & "*.jpg")
+        Arquivos = DirInfo.GetFiles(strCodigoAnimal & "_*.jpg")
 
         For Each Arquivo In Arquivos
             ComboBoxImagens.Items.Add(Arquivo.Name)
         Next
 
-        Arquivos = DirInfo.GetFiles(strCodigoAnimal & "*.JPEG")
+        Arquivos = DirInfo.GetFiles(strCodigoAnimal & "_*.JPEG")
 
         For Each Arquivo In Arquivos
             ComboBoxImagens.Items.Add(Arquivo.Name)
@@ -361,7 +361,7 @@ Partial Public Class FormAnimaisCadastro
                     .InitialDirectory = DiretorioFotos
                     ' The prefilled pattern only starts the dialog on this animal's files. The
                     ' path the user picks is the one deleted.
-                    .FileName = strCodigoAnimal & "*"
+                    .FileName = strCodigoAnimal & "_*"
                     If .ShowDialog() <> DialogResult.OK Then
                         Exit Sub
                     End If

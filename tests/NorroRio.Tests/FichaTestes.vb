@@ -10,7 +10,7 @@ Public Class FichaTestes
     ''' <summary>Proprietário (CPF, endereço, saldo devedor) e animal (V10 em 05/03/2031) gravados no banco; devolve o código do animal.</summary>
     Private Shared Function Paciente(proprietario As String, nome As String) As String
         Return Animal(Dono(proprietario, "CPF", "529.982.247-25", "Endereco", "RUA DAS FLORES, 10", "Cidade", "CIDADE EXEMPLO", "Estado", "UF", "SaldoDevedor", "120,00"),
-                      nome, "Sexo", "M", "ProximaVacina1", "V10", "DataDaProximaVacina1", "20310305")
+                      nome, "Sexo", "M", "Peso", "12", "ProximaVacina1", "V10", "DataDaProximaVacina1", "20310305")
     End Function
 
     ''' <summary>Responde o calendário (FormRetornaData) com esta data, ou Cancelar.</summary>
@@ -61,6 +61,18 @@ Public Class FichaTestes
                           f.Close()
                       End Sub)
         Assert.Empty(Directory.GetFiles(fotos, codigo & "_*"))
+        'Os arquivos de outro animal cujo código começa com o deste não entram nas listas
+        Dim alheios As String() = {Path.Combine(fotos, codigo & "1_alheio.pdf"), Path.Combine(fotos, codigo & "1_alheio.png")}
+        Array.ForEach(alheios, Sub(a) File.WriteAllText(a, "x"))
+        Try
+            NaTela(Sub()
+                       Dim f As FormAnimaisCadastro = AbrirFicha("FIFI ANEXO")
+                       Assert.Equal(0, f.ComboBoxAnexos.Items.Count + f.ComboBoxImagens.Items.Count)
+                       f.Close()
+                   End Sub)
+        Finally
+            Array.ForEach(alheios, AddressOf File.Delete)
+        End Try
     End Sub
 
     <Fact>
@@ -162,6 +174,14 @@ Public Class FichaTestes
                               rtb.Rtf = Impresso(menu.Key & ".rtf")
                               impressos(menu.Key) = rtb.Text
                           Next
+                          'Os modelos de Arquivos\RTF: o hemograma preenchido com o dono e o animal; a carteira em branco
+                          f.HemogramaCaesToolStripMenuItem.PerformClick()
+                          rtb.Rtf = Impresso("HemogramaCao.rtf")
+                          impressos("Hemograma") = rtb.Text
+                          For Each carteira As String In {"CartVacFrente.rtf", "CartVacVerso.rtf"}
+                              rtb.Rtf = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Arquivos", "RTF", carteira), Text.Encoding.Default)
+                              Assert.Contains("VACINA", rtb.Text)
+                          Next
                           f.ComboBoxImpressos.Text = "Recibo"
                           File.Delete(Path.Combine(PastaImpressos, "Recibo.rtf"))
                           Clicar(f, "btnVisualizarImpresso")
@@ -182,6 +202,9 @@ Public Class FichaTestes
             Assert.Contains("TICO IMPRESSO", impressos(nome))
         Next
         Assert.Contains(Today.ToShortDateString, impressos("Recibo"))
+        Assert.Contains("Cidade: CIDADE EXEMPLO", impressos("Hemograma"))
+        Assert.Contains("Animal: TICO IMPRESSO", impressos("Hemograma"))
+        Assert.Contains("Peso: 12 kg", impressos("Hemograma"))
     End Sub
 
     <Fact>
