@@ -96,7 +96,9 @@ Partial Public Class ClasseRotinasDiversas
                     XlsApp.Cells(1, i) = xDataGrid.Columns(i - 1).HeaderText
                 Next
 
-                For y = 0 To xDataGrid.Rows.Count - 2
+                For y = 0 To xDataGrid.Rows.Count - 1
+                    'A linha nova da grade, quando há, fica fora
+                    If xDataGrid.Rows(y).IsNewRow Then Exit For
                     For x = 0 To xDataGrid.Columns.Count - 1
                         XlsApp.Cells(y + 2, x + 1) = xDataGrid.Rows(y).Cells(x).Value.ToString
 

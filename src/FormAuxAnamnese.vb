@@ -35,9 +35,9 @@ Public Class FormAuxAnamnese
     End Sub
 
     Private Sub btnOk_Click(sender As Object, e As EventArgs) Handles btnOk.Click
-        ' The date uses the current culture's short format. The main complaint follows it even
-        ' when empty.
-        Dim textoDestino As String = Today.ToShortDateString() & ": ".ToString() & QueixaTextBox.Text
+        ' The date uses the current culture's short format followed by a period, the stamp the
+        ' record's visit log looks for. The main complaint follows it even when empty.
+        Dim textoDestino As String = Today.ToShortDateString() & ". ".ToString() & QueixaTextBox.Text
         ' A row goes into the note only if its box is ticked, even when its text is empty. Text
         ' typed into a row that was later unticked is dropped. The order of these lines sets the
         ' order in the note, not the on-screen order.

@@ -213,17 +213,18 @@ Public Class ClientesTestes
                                            aux.btnOk.PerformClick()
                                        End Sub)
                         Clicar(f, "btnAuxAnam")
-                        Assert.Contains(Today.ToShortDateString & ": TOSSE" & vbNewLine & "Temperatura:39,5", f.RelatorioClinicoTextBox.Text)
+                        Assert.Contains(Today.ToShortDateString & ". TOSSE" & vbNewLine & "Temperatura:39,5", f.RelatorioClinicoTextBox.Text)
+                        Disparar(f.RelatorioClinicoTextBox, "OnLeave", EventArgs.Empty)
+                        'Um atendimento por dia: a nota seguinte, com a data da ficha, não grava outro
                         Disparar(f.RelatorioClinicoTextBox, "OnDoubleClick", EventArgs.Empty)
                         f.RelatorioClinicoTextBox.AppendText(" CONSULTA DE ROTINA")
-                        Disparar(f.RelatorioClinicoTextBox, "OnLeave", EventArgs.Empty)
                         Disparar(f.RelatorioClinicoTextBox, "OnLeave", EventArgs.Empty)
                         f.Close()
                     End Sub)
         Dim visitas As DataTable = Banco.Consulta("SELECT Data, Atendimento FROM atendimentos WHERE Codigo_Animal = @p0", CodigoAnimal("PITOCO ANAMNESE"))
         Assert.Equal(1, visitas.Rows.Count)
         Assert.Equal(Today.ToString("yyyyMMdd"), visitas.Rows(0)("Data"))
-        Assert.Equal(" CONSULTA DE ROTINA", visitas.Rows(0)("Atendimento"))
+        Assert.StartsWith(" TOSSE" & vbNewLine & "Temperatura:39,5", visitas.Rows(0)("Atendimento"))
     End Sub
 
     <Fact>
