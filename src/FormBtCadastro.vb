@@ -70,7 +70,7 @@ Public Class FormBtCadastro
     Private Sub PreencherCamposParaEdicao()
         Dim ObjNovaRotinasDiversas As New ClasseRotinasDiversas
         Dim SQL As String = "SELECT t.Tosador, h.Hora, h.Data, a.NomeAnimal, r.Raca, c.NomeCompleto, " &
-                                    "h.Procedimento, h.Credito, h.Status, h.Transporte, h.Pago, h.Codigo_Animal " &
+                                    "h.Procedimento, h.Credito, h.Status, h.Transporte, h.Pago, h.Codigo_Animal, a.Codigo_Proprietario " &
                                     "FROM bthorarios AS h, animais AS a,  clientes AS c, tosadores AS t, " &
                                     "racas AS r " &
                                     "WHERE h.Codigo_Animal = a.Codigo_Animal AND  a.Codigo_Proprietario = " &
@@ -109,8 +109,9 @@ Public Class FormBtCadastro
             RacaTextBox.Text = ObjNovoOleDb.rdrRegistro("Raca").ToString
             NomeCompletoTextBox.Text = ObjNovoOleDb.rdrRegistro("NomeCompleto").ToString
             ' In edit mode the animal comes from the stored booking, replacing the code passed to
-            ' the constructor.
+            ' the constructor, and the owner from that animal.
             If xAcao = "EDITAR" Then strCodigoAnimal = ObjNovoOleDb.rdrRegistro("Codigo_Animal").ToString
+            strCodigo_Proprietario = ObjNovoOleDb.rdrRegistro("Codigo_Proprietario").ToString
             ObjNovoOleDb.Fechar()
         Catch ex As Exception
             ' Any failure, including no booking row for strCodigoHorario, ends here and closes the
@@ -533,14 +534,17 @@ Public Class FormBtCadastro
                             "') " &
                             "ORDER BY racas.Raca, btprocedimentos.Procedimento"
         Dim ObjNovoOleDb As New ClasseOleDb
+        Dim Tabela As DataTable = Nothing
         ObjNovoOleDb.Abrir()
         Try
-            DataTable5DataGridView.DataSource = ObjNovoOleDb.RetornaTable(SQL)
+            Tabela = ObjNovoOleDb.RetornaTable(SQL)
+            DataTable5DataGridView.DataSource = Tabela
             ObjNovaRotinasDiversas.DaUmTempo(1)
-            ' Cell indexes follow the SELECT column order above: 3 is btprecos.Valor and 1 is
-            ' racas.Raca. Reordering the query moves these. The dot becomes a comma before CInt so
-            ' "45.00" reads as 45 under a comma-decimal culture.
-            Valor = Replace(DataTable5DataGridView.Rows(0).Cells(3).Value.ToString, ".", ",")
+            ' Column indexes follow the SELECT column order above: 3 is btprecos.Valor and 1 is
+            ' racas.Raca. Reordering the query moves these. They are read from the table, not from
+            ' the hidden grid, whose rows Mono may not have filled yet. The dot becomes a comma
+            ' before CInt so "45.00" reads as 45 under a comma-decimal culture.
+            Valor = Replace(Tabela.Rows(0)(3).ToString, ".", ",")
             Valor = CInt(Valor).ToString
         Catch ex As Exception
 
@@ -557,7 +561,7 @@ Public Class FormBtCadastro
         Try
             ' Asks for confirmation only when a value is already typed, the price row is for this
             ' animal's breed, and the new value differs. Answering No keeps the typed value.
-            If ValorTextBox.Text.Length > 0 And DataTable5DataGridView.Rows(0).Cells(1).Value.ToString = RacaTextBox.Text _
+            If ValorTextBox.Text.Length > 0 And Tabela.Rows(0)(1).ToString = RacaTextBox.Text _
                And ValorTextBox.Text <> Valor Then
                 If MsgBoxResult.No = MsgBox("Alterar o valor do procedimento", MsgBoxStyle.YesNo, "Banho e Tosa") Then
                     Exit Sub

@@ -234,6 +234,8 @@ Public Class BanhoTosaTestes
                                              c.btnOk3.PerformClick()
                                          End Sub)
                           Clicar(lista, "btnEditar")
+                          'A edição mantém o dono do animal do horário
+                          Assert.Equal(a(1), Banco.Valor("SELECT Codigo_Proprietario FROM bthorarios WHERE Codigo_Horarios = @p0", codigo).ToString)
                           Linha(lista, nome)
                           Assert.Equal("70,00", lista.DataGridView1.CurrentRow.Cells(8).Value)
                           lista.btnExcluir.PerformClick()
@@ -305,7 +307,9 @@ Public Class BanhoTosaTestes
         Assert.EndsWith("}}", relatorio)
         Assert.Contains("Cliente: DONO BANHO E TOSA - Fone: 5555-0106 \par Rua da Tosa, 6", Impresso("fichatosa.rtf"))
         Assert.Equal(antes + 1, Planilhas.Length)
+        'Todas as linhas da agenda, a última também
         Assert.Contains(nome, Impresso(Planilhas.Last))
+        Assert.Contains("SEGUNDO" & nome, Impresso(Planilhas.Last))
     End Sub
 
     <Fact>
@@ -420,6 +424,8 @@ Public Class BanhoTosaTestes
                                                                 precos.FillToolStripButton.PerformClick()
                                                                 precos.btnOk.PerformClick()
                                                             End Sub)
+                                             'O Mono não aceita a data curta no Text: a segunda-feira entra por Value
+                                             c.DateTimePicker1.Value = segunda
                                              c.PromocaoCheckBox.Checked = False
                                              c.btnPrecos.PerformClick()
                                              Assert.Equal("55,00", c.ValorTextBox.Text)
@@ -518,14 +524,16 @@ Public Class BanhoTosaTestes
                           Tela.Responder(Sub(f)
                                              c.DateTimePicker1.Value = Proximo(DayOfWeek.Monday)
                                              c.PromocaoCheckBox.Checked = False
-                                             c.ProcedimentoComboBox.SelectedItem = banho
+                                             'O primeiro procedimento vem escolhido, com o preço de hoje (com ou sem promoção)
+                                             c.ValorTextBox.Text = ""
+                                             c.ProcedimentoComboBox.SelectedItem = tosa
                                              Assert.Equal("45", c.ValorTextBox.Text)
                                              c.PromocaoCheckBox.Checked = True
                                              Tela.ResponderMensagem(DialogResult.No)
-                                             c.ProcedimentoComboBox.SelectedItem = tosa
+                                             c.ProcedimentoComboBox.SelectedItem = banho
                                              Assert.Equal({"45", "Alterar o valor do procedimento"}, {c.ValorTextBox.Text, Tela.Mensagens.Last})
                                              Tela.ResponderMensagem(DialogResult.Yes)
-                                             c.ProcedimentoComboBox.SelectedItem = banho
+                                             c.ProcedimentoComboBox.SelectedItem = tosa
                                              Assert.Equal("40", c.ValorTextBox.Text)
                                              c.Close()
                                          End Sub)
