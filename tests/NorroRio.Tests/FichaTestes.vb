@@ -7,7 +7,7 @@ Imports NorroRio
 ''' </summary>
 Public Class FichaTestes
 
-    ''' <summary>Proprietário (CPF, endereço, saldo devedor) e animal (V10 em 05/03/2031) gravados no banco; devolve o código do animal.</summary>
+    ''' <summary>Proprietário (CPF, endereço, saldo devedor) e animal (12 kg, V10 em 05/03/2031) gravados no banco; devolve o código do animal.</summary>
     Private Shared Function Paciente(proprietario As String, nome As String) As String
         Return Animal(Dono(proprietario, "CPF", "529.982.247-25", "Endereco", "RUA DAS FLORES, 10", "Cidade", "CIDADE EXEMPLO", "Estado", "UF", "SaldoDevedor", "120,00"),
                       nome, "Sexo", "M", "Peso", "12", "ProximaVacina1", "V10", "DataDaProximaVacina1", "20310305")
