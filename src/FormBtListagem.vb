@@ -958,7 +958,7 @@ Public Class FormBtListagem
         Dim objRotinas As New ClasseRotinasDiversas
 
 
-        strRelatBTX = New System.IO.StreamWriter(My.Application.Info.DirectoryPath & "\Arquivos\Impressos\fichatosa.rtf")
+        strRelatBTX = New System.IO.StreamWriter(My.Application.Info.DirectoryPath & "\Arquivos\Impressos\fichatosa.rtf", False, System.Text.Encoding.Default)
 
         Teste = New System.IO.StreamReader(My.Application.Info.DirectoryPath & "\Arquivos\RTF\fichatosa.rtf", System.Text.Encoding.Default)
 
@@ -971,6 +971,8 @@ Public Class FormBtListagem
         Dim strPet As String = ""
         If DataGridView1.RowCount < 1 Then
             MsgBox("Ausência de registros no período")
+            Teste.Close()
+            strRelatBTX.Close()
             Exit Sub
         End If
 

@@ -279,7 +279,8 @@ Public Class BanhoTosaTestes
         Dim dia As Date = Today.AddDays(300)
         'Acentos no nome: o relatório é gravado em Encoding.Default (Windows-1252 no locale do README)
         Dim nome As String = "JOÃ" & Unico()
-        Dim a As String() = Poodle(nome, DonoComum())
+        'A ficha de crédito também: o proprietário e o endereço com acentos
+        Dim a As String() = Poodle(nome, Dono("ESTEVÃO MOURA", "Fone", "5555-3003", "Endereco", "Travessa São João, 7"))
         Dim t As String = Tosador("Edu " & nome)
         Horario(a, t, dia, "09:00", "50,00", "S", transporte:="S")
         Horario(Poodle("SEGUNDO" & nome, DonoComum()), t, dia, "10:00", "30,00", "S")
@@ -287,6 +288,11 @@ Public Class BanhoTosaTestes
         Dim antes As Integer = Planilhas.Length
         NaTela(Sub()
                           Dim lista As FormBtListagem = Agenda()
+                          'Num dia sem horários a ficha só avisa, e não deixa arquivo aberto para a seguinte
+                          Selecionar(lista, dia.AddDays(1))
+                          Clicar(lista, "btnFicha")
+                          Assert.Equal("Ausência de registros no período", Tela.Mensagens.Last)
+                          IO.File.Open(IO.Path.Combine(PastaImpressos, "fichatosa.rtf"), IO.FileMode.Open, IO.FileAccess.Write, IO.FileShare.None).Close()
                           Selecionar(lista, dia)
                           lista.btnRelatorios.PerformClick()
                           Linha(lista, nome)
@@ -305,7 +311,7 @@ Public Class BanhoTosaTestes
         Assert.Contains("\par Total:                 R$ 36,00" & vbTab & "(60%)", relatorio)
         Assert.Contains("Total em transporte:   " & FormatCurrency(10, 2), relatorio)
         Assert.EndsWith("}}", relatorio)
-        Assert.Contains("Cliente: DONO BANHO E TOSA - Fone: 5555-0106 \par Rua da Tosa, 6", Impresso("fichatosa.rtf"))
+        Assert.Contains("Cliente: ESTEVÃO MOURA - Fone: 5555-3003 \par Travessa São João, 7", Impresso("fichatosa.rtf"))
         Assert.Equal(antes + 1, Planilhas.Length)
         'Todas as linhas da agenda, a última também
         Assert.Contains(nome, Impresso(Planilhas.Last))
