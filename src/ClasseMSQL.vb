@@ -115,7 +115,9 @@ Public Class ClasseMSQL
             ' If building the new connection fails, ConexaoBD keeps its old value, and the Open
             ' below acts on that.
             dCS = strCEPConexao
-            ConexaoBD = New MySqlConnection(dCS)
+            Dim novaConexao As New MySqlConnection(dCS)
+            ConexaoBD.Close()
+            ConexaoBD = novaConexao
 
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -217,14 +219,14 @@ Public Class ClasseMSQL
                 MsgBox(ex.Message & vbNewLine & Comandos.CommandText, , "Erro em tempo de execução")
             End Try
 
-            ' This runs after each attempt, whether the statement succeeded or not.
-            Comandos.Dispose()
-
             If xgrava = True Then
                 Exit For
             End If
 
         Next
+
+        ' This runs once after the attempts, whether the statement succeeded or not.
+        Comandos.Dispose()
 
         Return xgrava
 
