@@ -640,12 +640,15 @@ Partial Public Class ClasseRotinasDiversas
         Dim sql As String = "SELECT MAX(" +
                 Nome_Id + ") FROM " + Pasta
         Dim resposta As String
-        BD.AtivaRdrRegistro(sql)
-        BD.rdrRegistro.Read()
-        ' MAX over an empty table gives NULL, whose ToString is "". The check below turns that
-        ' into "0".
-        resposta = BD.rdrRegistro(0).ToString
-        BD.Fechar()
+        Try
+            BD.AtivaRdrRegistro(sql)
+            BD.rdrRegistro.Read()
+            ' MAX over an empty table gives NULL, whose ToString is "". The check below turns that
+            ' into "0".
+            resposta = BD.rdrRegistro(0).ToString
+        Finally
+            BD.Fechar()
+        End Try
         If resposta.Length = 0 Then
             resposta = "0"
         End If
