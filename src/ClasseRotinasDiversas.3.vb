@@ -75,6 +75,7 @@ Partial Public Class ClasseRotinasDiversas
             TextoRTF = Replace(TextoRTF, "¨", "'")
             TextoRTF = Replace(TextoRTF, "~", "\")
         Catch ex As Exception
+            comSql.Fechar()
             MsgBox(ex.ToString, , "Texto rtf Cabeçalho")
         End Try
 
@@ -100,7 +101,7 @@ Partial Public Class ClasseRotinasDiversas
                     'A linha nova da grade, quando há, fica fora
                     If xDataGrid.Rows(y).IsNewRow Then Exit For
                     For x = 0 To xDataGrid.Columns.Count - 1
-                        XlsApp.Cells(y + 2, x + 1) = xDataGrid.Rows(y).Cells(x).Value.ToString
+                        XlsApp.Cells(y + 2, x + 1) = Convert.ToString(xDataGrid.Rows(y).Cells(x).Value)
 
                     Next
                 Next
@@ -110,6 +111,8 @@ Partial Public Class ClasseRotinasDiversas
                 MessageBox.Show("Erro : " & ex.Message)
                 XlsApp.Quit()
             End Try
+        Else
+            XlsApp.Quit()
         End If
         Cursor.Current = Cursors.Default
     End Sub
@@ -143,8 +146,9 @@ Partial Public Class ClasseRotinasDiversas
         Next
 
         'Cria as logo abaixo do cabeçalho
-        conteudo = conteudo & "</tr>" & vbCrLf & "<tr>" & vbCrLf
+        conteudo = conteudo & "</tr>" & vbCrLf
         For y = 0 To xDataGrid.RowCount - 1
+            conteudo = conteudo & "<tr>" & vbCrLf
             'determinando dados das linhas
             For x = 0 To xDataGrid.ColumnCount - 1
                 Try
@@ -219,6 +223,8 @@ Partial Public Class ClasseRotinasDiversas
             End If
             comsql.Fechar()
         Catch ex As Exception
+            If Not comsql.rdrRegistro.IsClosed Then comsql.rdrRegistro.Close()
+            comsql.Fechar()
             MsgBox(ex.ToString)
         End Try
     End Sub
@@ -317,6 +323,7 @@ Partial Public Class ClasseRotinasDiversas
         click_duplo = "<td bgcolor = 'white'></td>"
         Dim comsql As New ClasseOleDb
         comsql.Abrir()
+        Try
         comsql.AtivaRdrRegistro(sql)
         Do While comsql.rdrRegistro.Read
             conteudo = conteudo & "<tr>"
@@ -353,27 +360,27 @@ Partial Public Class ClasseRotinasDiversas
                     Case "Data_Prox_Vac_1"
                         If comsql.rdrRegistro(i).ToString.Length > 2 Then
                             valor = DesinverteData(valor)
-                            If valor < Today.ToShortDateString Then
+                            If IsDate(valor) AndAlso CDate(valor) < Today Then
                                 click_duplo = "<td bgcolor = 'red'><font color = 'white'><input type='text' name='xxx' size = 7 maxlength=8  value = '{" & valor & "}'></font></td>"
                             End If
-                            If valor = Today.ToShortDateString Then
+                            If IsDate(valor) AndAlso CDate(valor) = Today Then
                                 click_duplo = "<td bgcolor = 'yellow'><font color = 'white'><input type='text' name='xxx' size = 7 maxlength=8  value = '{" & valor & "}'></font></td>"
 
                             End If
-                            If valor = Today.ToShortDateString Then
+                            If IsDate(valor) AndAlso CDate(valor) > Today Then
                                 click_duplo = "<td bgcolor = 'green'><font color = 'white'><input type='text' name='xxx' size = 7 maxlength=8  value = '{" & valor & "}'></font></td>"
                             End If
                         End If
                     Case "Data_Prox_Vac_2"
                         If comsql.rdrRegistro(i).ToString.Length > 2 Then
                             valor = DesinverteData(valor)
-                            If valor < Today.ToShortDateString Then
+                            If IsDate(valor) AndAlso CDate(valor) < Today Then
                                 click_duplo = "<td bgcolor = 'red'><font color = 'white'><input type='text' name='xxx' size = 7 maxlength=8  value = '{" & valor & "}'></font></td>"
                             End If
-                            If valor = Today.ToShortDateString Then
+                            If IsDate(valor) AndAlso CDate(valor) = Today Then
                                 click_duplo = "<td bgcolor = 'yellow'><font color = 'white'><input type='text' name='xxx' size = 7 maxlength=8  value = '{" & valor & "}'></font></td>"
                             End If
-                            If valor = Today.ToShortDateString Then
+                            If IsDate(valor) AndAlso CDate(valor) > Today Then
                                 click_duplo = "<td bgcolor = 'green'><font color = 'white'><input type='text' name='xxx' size = 7 maxlength=8  value = '{" & valor & "}'></font></td>"
                             End If
                         End If
@@ -427,7 +434,9 @@ Partial Public Class ClasseRotinasDiversas
         Loop
         'Fim do texto para o HTML
         conteudo = conteudo & "</table>"
+        Finally
         comsql.Fechar()
+        End Try
         'Abrindo o arquivo de texto em HTML..
         arquivo = New System.IO.StreamWriter(My.Application.Info.DirectoryPath & "\Arquivos\Impressos\planilha.xls")
 
@@ -444,13 +453,13 @@ Partial Public Class ClasseRotinasDiversas
 
     Public Function TotalNaString(ByVal Caractere As String, ByVal Texto As String) As Integer
         Dim b As Integer, c As Integer
-        b = 1
+        b = 0
         c = 0
         Try
-            Do While b > 0
+            Do
                 b = InStr(b + 1, Texto, Caractere)
                 If b > 0 Then c = c + 1
-            Loop
+            Loop While b > 0
         Catch ex As Exception
 
         End Try
