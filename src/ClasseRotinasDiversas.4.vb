@@ -65,7 +65,7 @@ Partial Public Class ClasseRotinasDiversas
                     Case Else
                         Texto = Microsoft.VisualBasic.Left(Texto, (Ind - 1)) & Substituta & Microsoft.VisualBasic.Right(Texto, Len(Texto) - ((Ind + Len(Localizar)) - 1))
                 End Select
-                Ind = InStr(1, Texto, Localizar, vbBinaryCompare)
+                Ind = InStr(Ind + Len(Substituta), Texto, Localizar, vbBinaryCompare)
             Loop
         Catch Ex As Exception
         End Try
@@ -88,7 +88,7 @@ Partial Public Class ClasseRotinasDiversas
         Dim Pesquisa As String = "876"
         Dim conexao As New ClasseOleDb
         conexao.Abrir()
-        Dim strCmdSql As String = "SELECT Codigo_Raca FROM racas WHERE especie = '" + especie.Trim + "' AND RACA = '" + raca.Trim + "'"
+        Dim strCmdSql As String = "SELECT Codigo_Raca FROM racas WHERE especie = '" + especie.Trim.Replace("'", "''") + "' AND RACA = '" + raca.Trim.Replace("'", "''") + "'"
         conexao.AtivaRdrRegistro(strCmdSql)
         If conexao.rdrRegistro.Read Then
             Pesquisa = conexao.rdrRegistro.Item(0).ToString
@@ -100,7 +100,7 @@ Partial Public Class ClasseRotinasDiversas
         Dim i As Integer
         Dim conexao As New ClasseOleDb
         conexao.Abrir()
-        Dim strCmdSql As String = "SELECT Codigo_Raca FROM racas WHERE especie like '" + especie + "' AND raca like '" + raca + "'"
+        Dim strCmdSql As String = "SELECT Codigo_Raca FROM racas WHERE especie like '" + especie.Replace("'", "''") + "' AND raca like '" + raca.Replace("'", "''") + "'"
         Dim NumReg As Integer = conexao.NumeroDeRegistros(strCmdSql)
         Dim Retorno(NumReg) As String
 
@@ -121,7 +121,6 @@ Partial Public Class ClasseRotinasDiversas
         Dim i As Integer
         Dim strLine As String
         Dim arquivo As String
-        Dim escrever As New StreamWriter(My.Application.Info.DirectoryPath + "\Arquivos\Impressos\Listagemvacinas.txt") 'Nome do arquivo
 
         Dim Msg As String = "LISTA DE animais A SEREM VACINADOS NO PERÍODO DE " + Data1 + " ATÉ " + Data2 + vbCrLf + vbCrLf
         Dim strCmdSql As String = "SELECT  Codigo_Proprietario, NomeAnimal, DataDaUltimaVacina1, DataDaProximaVacina1, DataDaUltimaVacina2, DataDaProximaVacina2, UltimaVacina1, ProximaVacina1, UltimaVacina2, ProximaVacina2 " + _
@@ -129,8 +128,9 @@ Partial Public Class ClasseRotinasDiversas
                     "(id_assinante = " + Id_do_Assinante.ToString + " AND DataDaProximaVacina2 >= '" + DataInvertida(CDate(CDate(Data1).ToShortDateString), False) + "'  AND  DataDaProximaVacina2 <= '" + DataInvertida(CDate(CDate(Data2).ToShortDateString), False) + "') "
         strCmdSql += "ORDER BY NomeCompleto"
         Dim CamposAnimais As Array = CriaMatrizCampos("animais", strCmdSql)
+        Dim escrever As New StreamWriter(My.Application.Info.DirectoryPath + "\Arquivos\Impressos\Listagemvacinas.txt") 'Nome do arquivo
         Dim EmailGeral As String = ""
-        Dim NumeroAnimais As Integer = CamposAnimais.Length / 10
+        Dim NumeroAnimais As Integer = CamposAnimais.GetLength(0)
         NumeroAnimais -= 1
         If NumeroAnimais < 1 Then '0 registros
             If Mensagem Then
