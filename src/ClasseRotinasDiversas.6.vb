@@ -131,9 +131,10 @@ Partial Public Class ClasseRotinasDiversas
         If Logotipo Then
             rtfCab.SelectionAlignment = HorizontalAlignment.Center
             Try
-                Dim i As System.Drawing.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\ARQUIVOS\BMP\LOGOTIPO.BMP")
-                System.Windows.Forms.Clipboard.SetImage(i)
-                rtfCab.Paste()
+                Using i As System.Drawing.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\ARQUIVOS\BMP\LOGOTIPO.BMP")
+                    System.Windows.Forms.Clipboard.SetImage(i)
+                    rtfCab.Paste()
+                End Using
                 rtfCab.SelectedText = msg & vbCr
             Catch ex As Exception
             End Try
@@ -222,7 +223,7 @@ Partial Public Class ClasseRotinasDiversas
 
             letra = Mid(texto, f, 1)
             If letra = Chr(10) Then
-                If Mid(texto, f - 1, 1) = Chr(13) Then
+                If f > 1 AndAlso Mid(texto, f - 1, 1) = Chr(13) Then
                     MsgBox(Mid(texto, cont, f - cont - 1))
                     cont = f
                 End If
@@ -265,16 +266,18 @@ Partial Public Class ClasseRotinasDiversas
 
             posicao = 1
         Next
-        For i = 1 To Texto.Length
+        i = 1
+        Do While i <= Texto.Length
             car = Mid(Texto, i, 1)
             If car = vbLf Then
-                If Mid(Texto, i - 1, 1) = vbCr Then
+                If i > 1 AndAlso Mid(Texto, i - 1, 1) = vbCr Then
                     Texto = Mid(Texto, 1, i - 2) & "\par " & Mid(Texto, i + 1, Texto.Length - i)
                     i = i + 1
 
                 End If
             End If
-        Next
+            i = i + 1
+        Loop
         Return Texto
     End Function
 
