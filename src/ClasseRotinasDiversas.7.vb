@@ -188,7 +188,7 @@ Partial Public Class ClasseRotinasDiversas
     'LarguraFolha = Mostra a largura que a carta deve ter. ver tamanho mínimo de 60 
 
     Function Formatar(ByRef TextoParaFormatar As String, ByVal LarguraFolha As Integer, ByVal TamanhoFonte As Integer)
-        Dim Fim, i, LetrasMax, Texto_Comprimento As Integer
+        Dim Fim, i, LetrasMax, Texto_Comprimento, Posicao As Integer
         Dim Texto As String
         Texto = TextoParaFormatar
         i = 1
@@ -206,15 +206,21 @@ Partial Public Class ClasseRotinasDiversas
                         If Asc(Mid(Texto, i + 1, 1)) <> 13 Then
                             ' With no space before position i, i walks down to 0. Mid then throws,
                             ' the Catch shows the error, and the original text is returned.
+                            Posicao = i
                             Do While Mid(Texto, i, 1) <> " "
                                 i = i - 1
                             Loop
-                            Texto = Left(Texto, i) & vbCrLf & Right(Texto, Texto_Comprimento - i)
-                            ' Recomputed because the insert adds two characters and the loop must
-                            ' reach the new end.
-                            Texto_Comprimento = Len(Texto)
-                            ' The count restarts past the space and the inserted CR LF.
-                            Fim = i + 3
+                            If i > Fim Then
+                                Texto = Left(Texto, i) & vbCrLf & Right(Texto, Texto_Comprimento - i)
+                                ' Recomputed because the insert adds two characters and the loop must
+                                ' reach the new end.
+                                Texto_Comprimento = Len(Texto)
+                                ' The count restarts past the space and the inserted CR LF.
+                                Fim = i + 3
+                            Else
+                                ' No space in the current line: the word is left whole.
+                                i = Posicao
+                            End If
                         End If
                     End If
                 End If
