@@ -146,7 +146,7 @@ Partial Public Class ClasseRotinasDiversas
             k = 10
             Milhar = M & " E " & Unidade(ValorComoTexto, k)
         Else
-            Milhar = ValorComoTexto
+            If M = "" Then Milhar = ValorComoTexto
         End If
     End Function
 
@@ -192,7 +192,7 @@ Partial Public Class ClasseRotinasDiversas
             k = 10
             Milhao = M & " E " & Unidade(ValorComoTexto, k)
         Else
-            Milhao = ValorComoTexto
+            If M = "" Then Milhao = ValorComoTexto
         End If
     End Function
 
