@@ -11,6 +11,7 @@ Partial Public Class ClasseRotinasDiversas
         'Send time request
         'Receive data
         'Close connection to socket
+        Dim S As Socket = Nothing
         Try
 
             'NTP has tick every second and starts at midnihgt on the 1st jan 1900.
@@ -35,7 +36,7 @@ Partial Public Class ClasseRotinasDiversas
             'IPEndpoint represents a network endpoint as an IP address and a port number.
             'Socket comprised of a address and port.
 
-            Dim S As New Socket(AddressFamily.InterNetwork, SocketType.Dgram, ProtocolType.Udp)
+            S = New Socket(AddressFamily.InterNetwork, SocketType.Dgram, ProtocolType.Udp)
 
             'Socket - Used to connect a querry to an address, in this case our first value in the IPList array
             'and port 123. 
@@ -87,6 +88,7 @@ Partial Public Class ClasseRotinasDiversas
         Catch MyEx As Exception
             ' Any failure, including DNS lookup or a receive timeout, returns DateTime.MinValue,
             ' so callers must check for that value instead of catching an exception.
+            If S IsNot Nothing Then S.Close()
             Return DateTime.MinValue
         End Try
 
@@ -116,8 +118,9 @@ Partial Public Class ClasseRotinasDiversas
     ''' </summary>
     Function ExisteTabela(ByVal tabela As String) As Object
         Dim Achou As Boolean = True
+        Dim cnx As ClasseOleDb = Nothing
         Try
-            Dim cnx As New ClasseOleDb
+            cnx = New ClasseOleDb
             cnx.Abrir()
             Dim ComandoSql As String = "SELECT * FROM " & tabela
             cnx.AtivaRdrRegistro(ComandoSql)
@@ -126,6 +129,11 @@ Partial Public Class ClasseRotinasDiversas
             cnx.rdrRegistro.Read()
         Catch ex As Exception
             Achou = False
+        Finally
+            Try
+                If cnx IsNot Nothing Then cnx.Fechar()
+            Catch
+            End Try
         End Try
         Return Achou
     End Function
