@@ -52,7 +52,7 @@ Partial Public Class FormAnimaisCadastro
     Private Function SalvarAlteracoes() As Boolean
         Dim res As Boolean = False
 
-        If GravarDadosAnimais() And GravarContabEProprietario() Then
+        If GravarDadosAnimais() AndAlso GravarContabEProprietario() Then
             res = True
             acao = "EDITAR"
         End If
@@ -245,8 +245,8 @@ Partial Public Class FormAnimaisCadastro
         End If
 
 
+        Dim oCnn As New ClasseOleDb
         Try
-            Dim oCnn As New ClasseOleDb
 
             oCnn.Abrir()
             oCnn.LimparParametros()
@@ -337,6 +337,8 @@ Partial Public Class FormAnimaisCadastro
 
             MsgBox(ex.ToString)
 
+        Finally
+            oCnn.Fechar()
         End Try
 
         If ok Then
@@ -554,7 +556,7 @@ Partial Public Class FormAnimaisCadastro
         If DevedorCheckBox.Checked = True Then
             NomeAnimalTextBox.ForeColor = Color.Red
         Else
-            NomeCompletoTextBox.ForeColor = Color.Black
+            NomeAnimalTextBox.ForeColor = Color.Black
         End If
     End Sub
 
