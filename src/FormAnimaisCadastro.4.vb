@@ -280,9 +280,8 @@ Partial Public Class FormAnimaisCadastro
             strCab = Rotinas.RetornaTextoCabecalho
             ' The header loses its last character so the body lands inside it, and the "}" added
             ' below closes it again. For example "{\rtf1 ABC}" becomes "{\rtf1 ABC", then the
-            ' body, then "}". A header that trims to nothing gives a length of -1, and Mid throws
-            ' outside any Try.
-            strCab = Mid(strCab.Trim, 1, strCab.Trim.Length - 1)
+            ' body, then "}". A header that trims to nothing stays empty.
+            strCab = Mid(strCab.Trim, 1, Math.Max(strCab.Trim.Length - 1, 0))
         End If
 
         ' Clients are filled first. NOMECOMPLETO and DataAlteracao are in both field lists, so
@@ -349,7 +348,7 @@ Partial Public Class FormAnimaisCadastro
             strCab = ""
             If Cabecalho Then
                 strCab = Rotinas.RetornaTextoCabecalho
-                strCab = Mid(strCab.Trim, 1, strCab.Trim.Length - 1)
+                strCab = Mid(strCab.Trim, 1, Math.Max(strCab.Trim.Length - 1, 0))
             End If
 
             ' Same client-then-animal order as in MontarArqImp. Pasta is compared in upper case,
@@ -479,6 +478,7 @@ Partial Public Class FormAnimaisCadastro
                             strResult = Rotinas.TransformaRtf(strResultado) & "\par "
                         Catch ex
                             'Não fazer nada
+                            strResult = ""
                         End Try
 
                     ' Date columns go through DesinverteData only and are not RTF-escaped.
@@ -538,9 +538,8 @@ Partial Public Class FormAnimaisCadastro
 
     Private Sub DevedorCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DevedorCheckBox.CheckedChanged
         DevedorEmVermelho()
-        ' Val stops at the comma, so "12,50" reads as 12 and "0,50" as 0. A balance below 1 skips
-        ' the payment question, keeps its value and is only hidden.
-        If DevedorCheckBox.Checked = False And Val(SaldoDevedorTextBox.Text) > 0 Then
+        ' The comma is read as the decimal point, so "12,50" reads as 12.5 and "0,50" as 0.5.
+        If DevedorCheckBox.Checked = False And Val(Replace(SaldoDevedorTextBox.Text, ",", ".")) > 0 Then
             If MsgBoxResult.No = MsgBox("Foi pago o valor de R$ " & SaldoDevedorTextBox.Text & ".", MsgBoxStyle.YesNo, NomeCompletoTextBox.Text) Then
                 ' Re-checking raises this handler again, which colours and shows the debt fields.
                 ' Exit Sub then skips the hiding below.
@@ -565,11 +564,11 @@ Partial Public Class FormAnimaisCadastro
     End Sub
     ''' <summary>
     ''' Returns True when there is nothing to post or a cash-book row already exists for this owner
-    ''' on the change date. Because Val truncates at the comma, a credit of "0,80" counts as zero
-    ''' and returns True.
+    ''' on the change date. The comma is read as the decimal point, so a credit of "0,80" is not
+    ''' zero.
     ''' </summary>
     Private Function JaGravadoNoLivroCaixa() As Boolean
-        If Val(CreditoTextBox.Text) = 0 Then
+        If Val(Replace(CreditoTextBox.Text, ",", ".")) = 0 Then
             Return True
         End If
 
