@@ -138,7 +138,8 @@ Partial Public Class FormAnimaisCadastro
 
         ' An unmatched unit leaves soma at 0, which gives today's date, so a unit is forced before
         ' the Select.
-        If cmbAnos.SelectedIndex = -1 Then cmbAnos.SelectedIndex = 0
+        Dim idadeDigitada As String = txtIdade.Text
+        If cmbAnos.SelectedIndex = -1 Then cmbAnos.SelectedIndex = 0 : txtIdade.Text = idadeDigitada
         If txtIdade.Text.Length > 0 Then
             If NascAnoTextBox.Text <> "" Then
                 ' When called without asking (pergunta False), an existing birth year is never
@@ -278,13 +279,13 @@ Partial Public Class FormAnimaisCadastro
             Else
                 .Text = .Text & "CONSULTA"
             End If
-            If Val(CreditoTextBox.Text) > 0 Then
+            If Val(Replace(CreditoTextBox.Text, ",", ".")) > 0 Then
                 .Text = .Text & ". " & FormaPagComboBox.Text & " R$ " & entrada
             End If
             Try
                 ' The debt is shown only when the balance is positive. An unparsable balance is
                 ' skipped and not reported.
-                If Val(SaldoDevedorTextBox.Text) > 0 Then .Text = .Text & ". DEVE R$ " & Format(CDbl(SaldoDevedorTextBox.Text), "#,###.00").ToString
+                If Val(Replace(SaldoDevedorTextBox.Text, ",", ".")) > 0 Then .Text = .Text & ". DEVE R$ " & Format(CDbl(SaldoDevedorTextBox.Text), "#,###.00").ToString
             Catch ex As Exception
 
             End Try
@@ -326,6 +327,7 @@ Partial Public Class FormAnimaisCadastro
                 ' 4 and 6 being the two vaccine dates, and AbrirOutraFicha reads Codigo_Animal by
                 ' name, so reordering the query breaks both.
                 DataGridView1.DataSource = cn.RetornaTable(SQLDataGrid)
+                cn.Fechar()
 
                 AcertaTabelaAnimal()
 
@@ -426,12 +428,14 @@ Partial Public Class FormAnimaisCadastro
                     ' An empty code from the search form means no owner was chosen.
                     If texto.Length = 0 Then
                         MsgBox("Operação cancelada")
+                        cn.Fechar()
                         Exit Sub
                     End If
                     '-----------------------
                     'Alterando proprietário
                     '-----------------------
                     Try
+                        cn.Fechar()
                         cn = New ClasseOleDb()
                         cn.Abrir()
                         rr = New ClasseRotinasDiversas()
@@ -465,10 +469,12 @@ Partial Public Class FormAnimaisCadastro
                     'fim alterando proprietário
                     '---------------------
                 Else
+                    cn.Fechar()
                     Exit Sub
                 End If
             End If
         Catch ex As Exception
+            MsgBox(ex.ToString)
         End Try
         cn.Fechar()
     End Sub
