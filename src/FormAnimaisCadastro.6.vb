@@ -31,8 +31,8 @@ Partial Public Class FormAnimaisCadastro
             MsgBox("Você ainda não cadastrou sua senha do Gmail")
             If objClasseRotinasDiversas.PodeEntrar("CONFIGURACOES", True) Then
                 FormSistemaLocal.Show()
-                Exit Sub
             End If
+            Exit Sub
 
         End If
 
@@ -178,7 +178,7 @@ Partial Public Class FormAnimaisCadastro
 
             'Por fim, adicionamos um destinatário para caso queiram
             'responder o email, pois o destinatário padrão será o informado no login
-            myMail.ReplyToList.Add(EmailTextBox.Text)
+            myMail.ReplyToList.Add(dados.Gmail)
 
             'Enviamos o email
             mySmtpClient.Send(myMail)
