@@ -141,7 +141,7 @@ Partial Public Class FormAnimaisCadastro
     End Sub
 
     Private Sub btnHoraMarcada_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHoraMarcada.Click
-        SalvarAlteracoes()
+        If Not SalvarAlteracoes() AndAlso Val(strCodigoAnimal) < 1 Then Exit Sub
         Dim oForm As New FormHoraMarcadaCad("0", strCodigoAnimal, "ADICIONAR")
         oForm.Show()
     End Sub
@@ -251,6 +251,7 @@ Partial Public Class FormAnimaisCadastro
 
             ' On success the result is the server's status text.
             UploadFile = Response.StatusDescription
+            Response.Close()
         Catch ex As Exception
             MsgBox(ex.ToString())
             GoTo conca
@@ -291,7 +292,7 @@ conca:
 
     Private Sub btnCastracoes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCastracoes.Click
         ' The castration form opens only after a successful save. The appointment button above
-        ' opens its form whatever the save returned.
+        ' opens its form whatever the save returned, unless a new animal was not saved.
         If SalvarAlteracoes() = True Then
             Dim oForm As New FormCastracoesCadastro("0", strCodigoAnimal, "ADICIONAR")
             oForm.Show()
@@ -420,7 +421,7 @@ conca:
     End Sub
 
     Private Sub ButtonEditaLivroCaixa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEditaLivroCaixa.Click
-        Dim idLivroCaixa As String = DataGridViewRelatFinanc.CurrentRow.Cells("Id").Value.ToString
+        Dim idLivroCaixa As String = If(DataGridViewRelatFinanc.CurrentRow Is Nothing, "", Convert.ToString(DataGridViewRelatFinanc.CurrentRow.Cells("Id").Value))
         If Val(idLivroCaixa) > 0 Then
             Dim frmLiv As New FormlivrocaixaCadastro(idLivroCaixa, strCodigoCliente, "EDITAR")
             frmLiv.ShowDialog()
@@ -440,7 +441,7 @@ conca:
     End Sub
 
     Private Sub ButtonExcluiLivroCaixa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonExcluiLivroCaixa.Click
-        Dim idLivroCaixa As String = DataGridViewRelatFinanc.CurrentRow.Cells("Id").Value.ToString
+        Dim idLivroCaixa As String = If(DataGridViewRelatFinanc.CurrentRow Is Nothing, "", Convert.ToString(DataGridViewRelatFinanc.CurrentRow.Cells("Id").Value))
         Dim coleOleDb As ClasseOleDb
         If Val(idLivroCaixa) > 0 Then
             If MsgBox("Excluir " & DataGridViewRelatFinanc.CurrentRow.Cells(1).Value.ToString & " de " & DataGridViewRelatFinanc.CurrentRow.Cells(0).Value.ToString & "?", MsgBoxStyle.YesNo, "Financinas - Exclusão registro") = MsgBoxResult.Yes Then
@@ -515,16 +516,15 @@ conca:
 
             animal = coleabeta.rdrRegistro(1).ToString
             relatclin = coleabeta.rdrRegistro(2).ToString
-            ' ABreviaData is not reset per row. Each search starts where the previous one ended,
-            ' in this row's notes or in the last row's.
-            ABreviaData = InStr(ABreviaData, relatclin, data)
+            ' Each search starts at the beginning of this row's notes.
+            ABreviaData = InStr(1, relatclin, data)
 
             ' If the date is found, the excerpt skips the date and one separator. A 10-character
             ' date found at 1 gives a start of 12. If it is not found, the excerpt starts at 1.
             ABreviaData = IIf(ABreviaData = 0, 1, ABreviaData + data.Length + 1)
             nova = InStr(ABreviaData + 1, relatclin, Chr(13))
             ' With no later carriage return, the excerpt runs to the end of the text.
-            If nova <= ABreviaData Then nova = relatclin.Length
+            If nova <= ABreviaData Then nova = relatclin.Length + 1
 
             Try
                 ' A start past the end gives a negative length, so Mid throws and the excerpt
@@ -537,12 +537,12 @@ conca:
 
             prop = coleabeta.rdrRegistro(3).ToString
             Financeiro = coleabeta.rdrRegistro(4).ToString
-            ' Same extraction as for the clinical notes, starting from the position left by that
-            ' search.
-            ABreviaData = InStr(ABreviaData, Financeiro, data)
+            ' Same extraction as for the clinical notes, searching from the start of the
+            ' financial text.
+            ABreviaData = InStr(1, Financeiro, data)
             ABreviaData = IIf(ABreviaData = 0, 1, ABreviaData + data.Length + 1)
             nova = InStr(ABreviaData + 1, Financeiro, Chr(13))
-            If nova <= ABreviaData Then nova = Financeiro.Length
+            If nova <= ABreviaData Then nova = Financeiro.Length + 1
             Try
                 Financeiro = Mid(Financeiro, ABreviaData, nova - ABreviaData)
             Catch ex As Exception
