@@ -2342,7 +2342,7 @@ Partial Class FormAnimaisCadastro
         '
         Me.VendasToolStripMenuItem.Name = "VendasToolStripMenuItem"
         Me.VendasToolStripMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
-            Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
+            Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
         Me.VendasToolStripMenuItem.Size = New System.Drawing.Size(185, 22)
         Me.VendasToolStripMenuItem.Text = "Vendas"
         '
@@ -2357,7 +2357,7 @@ Partial Class FormAnimaisCadastro
         '
         Me.TabelaDeHonoráriosToolStripMenuItem.Name = "TabelaDeHonoráriosToolStripMenuItem"
         Me.TabelaDeHonoráriosToolStripMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
-            Or System.Windows.Forms.Keys.H), System.Windows.Forms.Keys)
+            Or System.Windows.Forms.Keys.T), System.Windows.Forms.Keys)
         Me.TabelaDeHonoráriosToolStripMenuItem.Size = New System.Drawing.Size(262, 22)
         Me.TabelaDeHonoráriosToolStripMenuItem.Text = "&Tabela de Honorários"
         '
@@ -2394,7 +2394,7 @@ Partial Class FormAnimaisCadastro
         '
         Me.vacinasToolStripMenuItem.Name = "vacinasToolStripMenuItem"
         Me.vacinasToolStripMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
-            Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
+            Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
         Me.vacinasToolStripMenuItem.Size = New System.Drawing.Size(186, 22)
         Me.vacinasToolStripMenuItem.Text = "vacinas"
         '
