@@ -110,6 +110,7 @@ Public Class FormAnimaisListagemGeral
                 Case 9
                     strSQL += " AND animais.Especie LIKE '%" & EscaparSQL(ToolStripTextBox2.Text) & "%'"
                 Case 10 '"Raça", 
+                    strRaca = ""
                     vetor = rotinas.RetornaVetorId_Raca("%", "%" & ToolStripTextBox2.Text & "%")
                     For f = 0 To vetor.Length - 1
                         strRaca += vetor(f)
@@ -151,6 +152,7 @@ Public Class FormAnimaisListagemGeral
                 Case 9
                     strSQL += " AND animais.Especie LIKE '%" & EscaparSQL(ToolStripTextBox3.Text) & "%'"
                 Case 10 '"Raça", 
+                    strRaca = ""
                     vetor = rotinas.RetornaVetorId_Raca("%", "%" & ToolStripTextBox3.Text & "%")
                     For f = 0 To vetor.Length - 1
                         strRaca += vetor(f)
@@ -340,7 +342,7 @@ Public Class FormAnimaisListagemGeral
             Try
                 strAnimal = rotinas.TamanhoFixo(DataGridView1.Rows(i).Cells(1).Value, " ", 10, "E")
             Catch ex As Exception
-                strAnimal = "         "
+                strAnimal = "          "
             End Try
             Try
                 strEspecie = rotinas.TamanhoFixo(DataGridView1.Rows(i).Cells(2).Value, " ", 10, "E")

@@ -656,7 +656,7 @@ Public Class FormBtListagem
             Try
                 objFB = clnFicha.TamanhoFixo(CStr(Me.DataGridView1.Rows(c).Cells(1).Value), " ", 7, "E")
             Catch ex As Exception
-                objFB = "      "
+                objFB = "       "
             End Try
             'Preparando colunas...
             'Colocar centro, direita e esquerda...
