@@ -116,6 +116,7 @@ Public Class FormBtCadastro
         Catch ex As Exception
             ' Any failure, including no booking row for strCodigoHorario, ends here and closes the
             ' form.
+            ObjNovoOleDb.Fechar()
             MsgBox("Selecione um registro para editar!")
             Me.Close()
         End Try
@@ -156,9 +157,10 @@ Public Class FormBtCadastro
             ObjNovaRotinasDiversas.DataInvertida(CDate(xdata), False) & "'"
         Dim ObjNovoOleDb As New ClasseOleDb
         ObjNovoOleDb.Abrir()
-        ' When the date query gives zero, the full 21-slot list is returned straight away and the
-        ' past-time filter below is not applied.
-        If ObjNovoOleDb.NumeroDeRegistros(SQL) = 0 Then
+        ' When the date query gives zero for a day other than today, the full 21-slot list is
+        ' returned straight away, since the past-time filter below only applies to today.
+        If ObjNovoOleDb.NumeroDeRegistros(SQL) = 0 AndAlso CDate(xdata).ToShortDateString <> Today.ToShortDateString Then
+            ObjNovoOleDb.Fechar()
             Return Hora_Cada_30_Minutos
         End If
 
@@ -293,6 +295,7 @@ Public Class FormBtCadastro
         If strCodigoAnimal = "" Or strCodigoAnimal = "0" Then Me.Close()
 
         Dim ObjNovaRotinasDiversas As New ClasseRotinasDiversas
+        Dim ObjNovoOleDb As New ClasseOleDb
         Try
             Dim SQL As String = "SELECT  a.NomeAnimal, r.Raca, a.Codigo_Proprietario, c.NomeCompleto " &
                                 "FROM  animais AS a, clientes AS c, racas AS r " &
@@ -300,7 +303,6 @@ Public Class FormBtCadastro
                                 "r.Codigo_Raca = a.Codigo_Raca " &
                                 "AND a.id_assinante = " & Id_do_Assinante & " AND a.Codigo_Animal = " &
                                 strCodigoAnimal
-            Dim ObjNovoOleDb As New ClasseOleDb
             ObjNovoOleDb.Abrir()
             ObjNovoOleDb.AtivaRdrRegistro(SQL)
             ObjNovoOleDb.rdrRegistro.Read()
@@ -310,7 +312,7 @@ Public Class FormBtCadastro
             NomeCompletoTextBox.Text = ObjNovoOleDb.rdrRegistro("nomecompleto").ToString
             ObjNovoOleDb.Fechar()
         Catch ex As Exception
-
+            ObjNovoOleDb.Fechar()
         End Try
     End Sub
 
@@ -704,6 +706,8 @@ Public Class FormBtCadastro
             If MsgBoxResult.Yes = MsgBox("Continuar no formulário?", MsgBoxStyle.YesNo, "Falha ao salvar dados") Then
                 Exit Sub
             End If
+            Me.Close()
+            Exit Sub
         End If
         ' JaEstavaPago is set only when an edited booking was already marked paid, so reopening
         ' and saving a paid booking does not post it to the cash book and client history a second
