@@ -13,7 +13,7 @@ Public Class FormConveniosCadastro
             strValorCodRegistro = My.Forms.FormConveniosListagem.StrCodigoRegistro
             acao = My.Forms.FormConveniosListagem.acao
         Catch ex As Exception
-            MsgBox(ex.ToString(), vbAbortRetryIgnore Or vbYesNo, "Erro ao pegar código do registro ou ação")
+            MsgBox(ex.ToString(), vbOKOnly, "Erro ao pegar código do registro ou ação")
             Me.Close()
         End Try
 
