@@ -14,14 +14,15 @@ Public Class FormEstudosCadastro
         Try
             BancoDados.Abrir()
         Catch ex As Exception
-            MsgBox(ex.ToString, MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo, "Erro ao abrir banco de dados")
+            MsgBox(ex.ToString, MsgBoxStyle.Critical, "Erro ao abrir banco de dados")
             Me.Close()
+            Exit Sub
         End Try
         Try
             strValorCodRegistro = FormEstudosListagem.StrCodigoRegistro
             acao = FormEstudosListagem.acao
         Catch ex As Exception
-            MsgBox(ex.ToString, MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo, "Erro ao pegar código do registro ou ação")
+            MsgBox(ex.ToString, MsgBoxStyle.Critical, "Erro ao pegar código do registro ou ação")
             Me.Close()
         End Try
         Dim objControle As ComboBox
@@ -53,9 +54,9 @@ Public Class FormEstudosCadastro
 
         End Try
         If strValorCodRegistro <> "" Then
+            Dim BancoDados As ClasseOleDb = Nothing
             Try
                 Dim strComandoSQLBusca As String = ""
-                Dim BancoDados As ClasseOleDb
                 strComandoSQLBusca = 'Iniciando String
                     "SELECT * FROM estudos " &
                     "WHERE id_assinante = " & ModuleVG.Id_do_Assinante & " AND " &
@@ -73,6 +74,7 @@ Public Class FormEstudosCadastro
                 EstudoRichTextBox.Rtf = strEstudo
                 BancoDados.Fechar()
             Catch ex As Exception
+                If BancoDados IsNot Nothing Then BancoDados.Fechar()
                 MsgBox(ex.ToString, , "Erro ao carregar campos")
             End Try
         Else
