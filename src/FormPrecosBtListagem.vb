@@ -82,6 +82,7 @@ Public Class FormPrecosBtListagem
     End Sub
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
+        If DataTable5DataGridView.CurrentRow Is Nothing OrElse DataTable5DataGridView.CurrentRow.Cells(2).Value Is Nothing Then Exit Sub
         StrValorRetorno = DataTable5DataGridView.CurrentRow.Cells(2).Value.ToString
         Me.Close()
     End Sub
@@ -209,7 +210,7 @@ Public Class FormPrecosBtListagem
             Mensagem = "Corrigidos valores em " & valor.ToString & "%."
             'ACERTA O SQL PARA ATUALIZAR OS VALORES EM PORCENTAGEM
             valor = valor / 100
-            sqli &= "valor =  valor + (valor * " & Replace(valor.ToString, ",", ".") & ")"
+            sqli &= "valor =  valor + (valor * " & Replace(valor.ToString, ",", ".") & ") WHERE id_assinante = " & Id_do_Assinante
 
             'EXECUTA O SQL
             bancodados.ComandoSQL = sqli
@@ -221,7 +222,7 @@ Public Class FormPrecosBtListagem
                 selecionar()
             End If
         Catch ex As Exception
-            MsgBox(Err.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -405,6 +405,8 @@ Public Class BanhoTosaTestes
         Dim linha As DataRow = Banco.Consulta("SELECT Codigo_Raca, Valor FROM btprecos WHERE Codigo_Procedimento = @p0", codigo).Rows(0)
         Assert.Equal({"5", "50"}, {linha(0).ToString, linha(1).ToString})
         Banco.Executa("UPDATE btprecos SET Codigo_Raca = 2 WHERE Codigo_Procedimento = @p0", codigo)
+        'O preço de outro assinante para o mesmo procedimento fica fora do reajuste
+        Banco.Executa("INSERT INTO btprecos (id_assinante, Codigo_Raca, Codigo_Procedimento, Valor) VALUES (@p0, 2, @p1, 50)", ModuleVG.Id_do_Assinante + 1, codigo)
         Dim segunda As Date = Proximo(DayOfWeek.Monday)
         NaTela(Sub()
                           Dim c As New FormBtCadastro(a(0), "0", segunda.ToShortDateString, "ADICIONAR", "0", "0")
@@ -439,6 +441,8 @@ Public Class BanhoTosaTestes
                                          End Sub)
                           c.ShowDialog()
                       End Sub)
+        Assert.Equal("50", Banco.Valor("SELECT Valor FROM btprecos WHERE id_assinante <> @p0 AND Codigo_Procedimento = @p1", ModuleVG.Id_do_Assinante, codigo))
+        Banco.Executa("DELETE FROM btprecos WHERE id_assinante <> @p0 AND Codigo_Procedimento = @p1", ModuleVG.Id_do_Assinante, codigo)
         Assert.Equal("55", Banco.Valor("SELECT Valor FROM btprecos WHERE Codigo_Procedimento = @p0", codigo))
         NaTela(Sub()
                           Tela.Principal.PgArquivo.SelectedTab = Tela.Principal.TabBanhoTosa
