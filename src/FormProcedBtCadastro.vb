@@ -17,7 +17,7 @@ Public Class FormProcedBtCadastro
             strValorCodRegistro = FormProcedBtListagem.StrCodigoRegistro
             acao = FormProcedBtListagem.acao
         Catch ex As Exception
-            MsgBox(ex.ToString, MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo, "Erro ao pegar código do registro ou ação")
+            MsgBox(ex.ToString, MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical, "Erro ao pegar código do registro ou ação")
             Me.Close()
         End Try
 
