@@ -226,7 +226,7 @@ Public Class FormRecRapida
             Dim Cod_Medic As String = LocalAbrir2.rdrRegistro("Codigo_Medicamento")
             ' IIf evaluates both of its arguments, so EscreveReceita runs twice for each medicine
             ' and opens two connections; both calls produce the same text.
-            TXT_Receita = IIf(TXT_Receita.Length > 0, TXT_Receita & vbCrLf & EscreveReceita(Cod_Medic, TXT_Peso, N_Itens), EscreveReceita(LocalAbrir2.rdrRegistro("Codigo_Medicamento"), TXT_Peso, N_Itens))
+            TXT_Receita = IIf(TXT_Receita.Length > 0, TXT_Receita & vbCrLf & EscreveReceita(Cod_Medic, Val(Replace(TXT_Peso, ",", ".")), N_Itens), EscreveReceita(LocalAbrir2.rdrRegistro("Codigo_Medicamento"), Val(Replace(TXT_Peso, ",", ".")), N_Itens))
             Txt = "INSERT INTO relat_receitas (Codigo_Medicamento,id_assinante,Codigo_Animal,Data) "
             Txt = Txt & " VALUES ("
             Txt = Txt & Cod_Medic & ", "
@@ -242,6 +242,7 @@ Public Class FormRecRapida
         End While
 
         LocalAbrir2.Fechar()
+        LocalAbrir1.Fechar()
 
         Dim LocalAbrir3 As ClasseOleDb = New ClasseOleDb
         LocalAbrir3.Abrir()

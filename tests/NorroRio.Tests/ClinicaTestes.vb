@@ -84,6 +84,28 @@ Public Class ClinicaTestes
     End Sub
 
     <Fact>
+    Public Sub ReceitaRapidaComPesoDigitadoComPontoDaADoseDessePeso()
+        Dim nome As String = "Bob" & Unico()
+        NovoAnimal(nome)
+        Dim remedio As String = "Cefa" & Unico()
+        NovoMedicamento(remedio, contem:="25")
+        NaTela(Sub()
+                          Dim ficha As FormAnimaisCadastro = FichaPelaAgenda(nome)
+                          ficha.ToolStripMenuItem6.PerformClick()
+                          Dim rapida As FormRecRapida = Tela.Aberto(Of FormRecRapida)()
+                          rapida.PesoTextBox.Text = "2.5"
+                          rapida.TextSelecMed.Text = remedio
+                          rapida.btnSeleciona.PerformClick()
+                          rapida.btnTodos.PerformClick()
+                          rapida.btnOkFinalizar.PerformClick()
+                          Dim receita As FormreceitasCadastro = Tela.Aberto(Of FormreceitasCadastro)()
+                          Assert.Contains("Dê 1 comprimidos cada 12 horas", receita.ReceitaTextBox.Text)
+                          receita.Close()
+                          ficha.Close()
+                      End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ReceitaNovaDaFichaGravaUmaVezAlteraEPelaListagemEditaEExclui()
         Dim nome As String = "Mel" & Unico()
         Dim animal As String = NovoAnimal(nome)
