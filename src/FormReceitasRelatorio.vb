@@ -7,12 +7,12 @@ Public Class FormReceitasRelatorio
 
     Private Sub Pesquisar()
         Dim bd As New ClasseOleDb
-        bd.Abrir()
-
         ' CDate parses with the current culture, and no Try covers these lines, so empty or
         ' unreadable date text throws out of Pesquisar.
         Dim de As String = rotinas.DataInvertida(CDate(ToolStripTextBoxDe.Text), False)
         Dim ate As String = rotinas.DataInvertida(CDate(ToolStripTextBoxAte.Text), False)
+
+        bd.Abrir()
 
         Dim SEL As String
         ' The mode is picked by the combo's displayed text, so these strings must match the
@@ -40,6 +40,7 @@ Public Class FormReceitasRelatorio
                 End With
 
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
 
             End Try
         ElseIf ToolStripComboBox1.Text = "Clientes Não Identificados" Then
@@ -58,6 +59,7 @@ Public Class FormReceitasRelatorio
                 End With
 
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
 
             End Try
         Else
@@ -77,6 +79,7 @@ Public Class FormReceitasRelatorio
                 End With
 
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
 
             End Try
         End If

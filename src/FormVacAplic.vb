@@ -64,7 +64,6 @@ Public Class FormVacAplic
         Dim Retorno As Boolean = False
         Dim varClasseRotinasDiversas As New ClasseRotinasDiversas
         Dim varClasseOleDb As New ClasseOleDb
-        varClasseOleDb.Abrir()
         ' Any action other than "ADICIONAR" takes the update path, while the load step tests for
         ' "EDITAR".
         If Acao = "ADICIONAR" Then
@@ -83,6 +82,7 @@ Public Class FormVacAplic
         If Acao <> "ADICIONAR" Then
             varClasseOleDb.AdicionaParametros("@Codigo_VacinaAplicada", strCodigoVacAplic)
         End If
+        varClasseOleDb.Abrir()
         If varClasseOleDb.ExecutaSQL = True Then
             Retorno = True
         Else
