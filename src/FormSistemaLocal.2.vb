@@ -23,8 +23,8 @@ Partial Public Class FormSistemaLocal
         Try
             DadosIn.AtivaRdrRegistro(sql)
             ' Only the first row of assinantes is read, and Read's result is not checked. With no
-            ' row, the field reads below throw, the catch discards the error, and the form opens
-            ' with these boxes empty.
+            ' row, the field reads below throw, and the catch reports the error and disables
+            ' saving so the empty boxes cannot overwrite the stored data.
             DadosIn.rdrRegistro.Read() 'Ler 1º linha
             xSenhaLogin = DadosIn.rdrRegistro("senha").ToString ' guardar senha
             xEmailLogin = DadosIn.rdrRegistro("email").ToString  ' guardar email
@@ -43,7 +43,8 @@ Partial Public Class FormSistemaLocal
             TextBoxSenhaGmail.Text = DadosIn.rdrRegistro("gmail_senha").ToString
             DadosIn.Fechar()
         Catch p_ex As Exception
-            p_ex.ToString()
+            btnSalvar.Enabled = False
+            MsgBox(p_ex.ToString)
         End Try
 
         TextBoxArqBase.Text = "Os impressos que são abertos pelo editor de texto antes de serem impressos são do formato RTF. Os textos bases para esses arquivos estão guardados no banco de dados." &
