@@ -23,7 +23,7 @@ Partial Public Class FormSistemaLocal
         End If
 
         ' Set before the long read so the user sees that work is in progress. It is reset to
-        ' Default only at the end of the method.
+        ' Default at the end of the method, or when reading the tables fails.
         Cursor = Cursors.WaitCursor
         Try
             ' CreateDirectory does nothing when the folder already exists. Any error here is
@@ -48,6 +48,7 @@ Partial Public Class FormSistemaLocal
         Dim objWriter As New System.IO.StreamWriter(My.Application.Info.DirectoryPath & "\Backup\backup_assinante_" & Id_del.ToString() & "_em_" & Today.Year.ToString() & "_" & Today.Month.ToString() & "_" & Today.Day.ToString() & "_.sql")
 
         Dim db As New ClasseOleDb
+        Try
         db.Abrir()
 
         ' agendadecompromissos
@@ -843,6 +844,14 @@ Partial Public Class FormSistemaLocal
         objWriter.WriteLine(sqlinsert)
         contador = 0
         sqlinsert = ""
+
+        Catch
+            If db.rdrRegistro IsNot Nothing Then db.rdrRegistro.Dispose()
+            db.Fechar()
+            objWriter.Close()
+            Cursor = Cursors.Default
+            Throw
+        End Try
 
         ' The database work ends here; the remaining steps touch only the file and the UI.
         db.Fechar()
