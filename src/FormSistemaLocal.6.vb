@@ -41,6 +41,7 @@ Partial Public Class FormSistemaLocal
             Catch ex As Exception
                 MsgBox(ex.ToString)
             End Try
+            ClasseOleDb.Fechar()
         Else
             MsgBox("Os emails não conferem. Digite-os novamente.")
 
@@ -180,6 +181,7 @@ Partial Public Class FormSistemaLocal
         Else
             MsgBox("Registro editado com sucesso", , "Assinante - Cadastro")
         End If
+        ClasseOleDb.Fechar()
     End Sub
 
     ''' <summary>
@@ -205,6 +207,7 @@ Partial Public Class FormSistemaLocal
         ' Opens the old file through Jet 4.0 at the path typed in RalsanexMDBTextBox.
         Dim strConnectionMDB As String = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" + pathBancoMDB + "; Jet OLEDB:Database Password=SENHA_DO_BANCO;"
         Dim connMDB As New OleDbConnection(strConnectionMDB)
+        Try
         connMDB.Open()
         Dim ComandoMDB As String = "SELECT " + aPara(0) + " FROM animais"
         Dim command As New OleDbCommand(ComandoMDB, connMDB)
@@ -220,16 +223,19 @@ Partial Public Class FormSistemaLocal
                 ComandoSQLInsercao &= dr(0) & ",'" & Replace(dr(1) & "", "'", "''") & "','" & Replace(dr(2) & "", "'", "''") & "','" & Replace(dr(3) & "", "'", "''") & "','" & Replace(dr(4) & "", "'", "''") & "','" & Replace(dr(5) & "", "'", "''") & "','" & Replace(dr(6) & "", "'", "''") & "','" & Replace(dr(7) & "", "'", "''") & "','" & Replace(dr(8) & "", "'", "''") & "','" & Replace(dr(9) & "", "'", "''") & "','" & Replace(dr(10) & "", "'", "''") & "','" & Replace(dr(11) & "", "'", "''") & "','" & Replace(dr(12) & "", "'", "''") & "','" & Replace(dr(13) & "", "'", "''") & "','" & Replace(dr(14) & "", "'", "''") & "','" & Replace(dr(15) & "", "'", "''") & "','" & Replace(dr(16) & "", "'", "''") & "','" & Replace(dr(17) & "", "'", "''") & "','" & Replace(dr(18) & "", "'", "''") & "','" & Replace(dr(19) & "", "'", "''") & "','" & Replace(dr(20) & "", "'", "''") & "','" & Replace(dr(21) & "", "'", "''") & "','" & Replace(dr(22) & "", "'", "''") & "','" & Replace(dr(23) & "", "'", "''") & "','" & Replace(dr(24) & "", "'", "''") & "','" & Replace(dr(25) & "", "'", "''") & "')"
                 ClasseOleDb.ComandoSQL = ComandoSQLInsercao
                 ClasseOleDb.CriaComandoSQL()
-                ' Both a false result and an exception land on the next row, so a failed row is
-                ' skipped without notice.
+                ' A false result is reported by ExecutaSQL and an exception below; either way the
+                ' copy goes on to the next row.
                 If Not ClasseOleDb.ExecutaSQL() Then GoTo NaoExecutou
 
 NaoExecutou:
             Catch w As Exception
+                MsgBox("Erro ao recuperar animal" + vbCrLf + w.ToString)
             End Try
         End While
+        Finally
         connMDB.Close()
         ClasseOleDb.Fechar()
+        End Try
         MsgBox("Término da recuperação de clientes")
 
     End Sub

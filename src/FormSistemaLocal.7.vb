@@ -42,11 +42,11 @@ Partial Public Class FormSistemaLocal
 
     Private Sub btnVerConteudo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVerConteudo.Click
 
+        Dim con As OleDbConnection = Nothing
         Try
             Dim tabela As DataTable
             Dim restaurado As OleDbDataAdapter
             Dim restaurando As OleDbCommand
-            Dim con As OleDbConnection
             Dim cmd As OleDbCommand
             Dim strconAntiga As String
             Dim sql As String
@@ -71,6 +71,7 @@ Partial Public Class FormSistemaLocal
             Me.DataGridView1.DataSource = tabela
             con.Close()
         Catch ex As Exception
+            If con IsNot Nothing Then con.Close()
             MsgBox(ex.ToString)
         End Try
     End Sub
