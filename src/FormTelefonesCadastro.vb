@@ -9,7 +9,7 @@ Public Class FormTelefonesCadastro
             strValorCodRegistro = FormTelefonesListagem.StrCodigoRegistro
             acao = FormTelefonesListagem.acao
         Catch Excecao As Exception
-            MsgBox(Excecao.ToString, vbAbortRetryIgnore + vbYesNo, "Erro ao pegar código do registro ou ação")
+            MsgBox(Excecao.ToString, MsgBoxStyle.OkOnly, "Erro ao pegar código do registro ou ação")
             Me.Close()
         End Try
 
@@ -32,6 +32,7 @@ Public Class FormTelefonesCadastro
                     "AND Codigo_Nome = " & strValorCodRegistro
                 Dim BancoDados As New ClasseOleDb
                 BancoDados.Abrir()
+                Try
                 BancoDados.AtivaRdrRegistro(Comando)
                 BancoDados.rdrRegistro.Read()
 
@@ -44,7 +45,9 @@ Public Class FormTelefonesCadastro
                 FoneTextBox.Text = BancoDados.rdrRegistro("Fone").ToString
                 NomeTextBox.Text = BancoDados.rdrRegistro("Nome").ToString
 
-                BancoDados.Fechar()
+                Finally
+                    BancoDados.Fechar()
+                End Try
             Catch Excecao As Exception
                 MsgBox(Excecao.ToString, MsgBoxStyle.OkOnly, "Erro ao carregar campos")
             End Try
