@@ -13,7 +13,7 @@ Public Class FormfornecedoresCadastro
 
 
         Catch ex As Exception
-            MsgBox(ex.ToString, MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo, _
+            MsgBox(ex.ToString, MsgBoxStyle.Critical, _
             "Erro ao pegar código do registro ou ação")
             Me.Close()
 
@@ -30,7 +30,7 @@ Public Class FormfornecedoresCadastro
 
     Private Sub PreencherCampos()
         Dim strSQL As String
-        Dim bd As ClasseOleDb
+        Dim bd As ClasseOleDb = Nothing
 
         If strValorCodRegistro <> "" Then
             Try
@@ -62,11 +62,14 @@ Public Class FormfornecedoresCadastro
                 Me.TelefoneTextBox.Text = bd.rdrRegistro("Telefone").ToString
 
 
-                bd.Fechar()
             Catch ex As Exception
                 MsgBox(ex.ToString, , _
                 "Erro ao carregar campos")
 
+            Finally
+                If bd IsNot Nothing Then
+                    bd.Fechar()
+                End If
             End Try
         End If
     End Sub
