@@ -7,7 +7,7 @@ Public Class FormlivrocaixaListagem
 
         'pega a data atual
         Dim ano As String = Today.Year.ToString
-        Dim MES As String = Today.Month.ToString
+        Dim MES As String = Today.Month.ToString("00")
         Dim semana As String = Today.ToShortDateString
         Dim veterinario As String = ToolStripComboBoxVETERINARIO.Text
         Dim referente As String = ToolStripTextBoxREFERENTE.Text
@@ -272,7 +272,7 @@ Public Class FormlivrocaixaListagem
         rotinas.ExecutarArquivo("http://vetmanual.example/tutorial/index.html")
     End Sub
 
-    Private Sub ToolStripComboBoxSELECIONARPOR_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ToolStripComboBoxDATA.KeyPress, ToolStripTextBoxREFERENTE.KeyPress, ToolStripComboBoxSELECIONARPOR.KeyPress, ToolStripComboBoxVETERINARIO.KeyPress
+    Private Sub ToolStripComboBoxSELECIONARPOR_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ToolStripComboBoxDATA.KeyPress, ToolStripTextBoxREFERENTE.KeyPress, ToolStripComboBoxSELECIONARPOR.KeyPress, ToolStripComboBoxVETERINARIO.KeyPress, ToolStripTextBoxCLIENTE.KeyPress
         Select Case e.KeyChar
             Case Chr(13)
                 Pesquisar()
