@@ -177,10 +177,13 @@ Public Class FormmedicamentosCadastro
                     & " WHERE descritivo = '" & xClasseRotinasDiversas.SanitizaCampo(ESPFARMComboBox.Text) & "'"
         Dim xClasseOleDb As New ClasseOleDb
         xClasseOleDb.Abrir()
-        xClasseOleDb.AtivaRdrRegistro(strSQL)
-        xClasseOleDb.rdrRegistro.Read()
-        idEspfarm = xClasseOleDb.rdrRegistro(0).ToString
-        xClasseOleDb.Fechar()
+        Try
+            xClasseOleDb.AtivaRdrRegistro(strSQL)
+            xClasseOleDb.rdrRegistro.Read()
+            idEspfarm = xClasseOleDb.rdrRegistro(0).ToString
+        Finally
+            xClasseOleDb.Fechar()
+        End Try
     End Function
 
     Private Function SalvarAlteracoes() As Boolean
@@ -241,6 +244,7 @@ Public Class FormmedicamentosCadastro
                 If strCodigoMedicamento.Length = 0 Then
                     MsgBox("Código de medicamento inválido.")
                     resultado = False
+                    xClasseOLEDB.Fechar()
                     Return resultado
                 Else
                     'se o codigo_do_medicamento está preenchido, continua
