@@ -19,9 +19,9 @@ Public Class FormpetshopCadastro2
         ReDim ValPadrao(1)
         ValPadrao(0) = "VENDA"
         ValPadrao(1) = "35"
+        Dim x As Short
+        x = FreeFile()
         Try
-            Dim x As Short
-            x = FreeFile()
             FileOpen(x, My.Application.Info.DirectoryPath & "\Arquivos\SVT\MargemLucro.SVT",
                  OpenMode.Input)
 
@@ -30,6 +30,7 @@ Public Class FormpetshopCadastro2
 
             FileClose(x)
         Catch ex As Exception
+            FileClose(x)
         End Try
         ValPadrao(0) = IIf(ValPadrao(0) = "VENDA" Or ValPadrao(0) = "COMPRA", ValPadrao(0), "VENDA")
         ValPadrao(1) = IIf((Val(ValPadrao(1)) > 0) And (Val(ValPadrao(1)) < 100), ValPadrao(1), "35")
