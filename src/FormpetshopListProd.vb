@@ -2,6 +2,7 @@ Public Class FormpetshopListProd
     Public strValorCodProduto As String = "", acao As String = ""
     Dim Rotinas As New ClasseRotinasDiversas
     Private bancodados As ClasseOleDb
+    Private limpandoPesquisa As Boolean = False
 
     Private Sub FillToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FillToolStripButton.Click
         Filtrar()
@@ -140,16 +141,25 @@ Public Class FormpetshopListProd
     ''' Each of these three handlers blanks the other two search boxes when its own text changes.
     ''' </summary>
     Private Sub CodigoDeBarraToolStripTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CodigoDeBarraToolStripTextBox.TextChanged
+        If limpandoPesquisa Then Exit Sub
+        limpandoPesquisa = True
         ProdutoToolStripTextBox.Text = ""
         FornecedorToolStripTextBox.Text = ""
+        limpandoPesquisa = False
     End Sub
     Private Sub ProdutoToolStripTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProdutoToolStripTextBox.TextChanged
+        If limpandoPesquisa Then Exit Sub
+        limpandoPesquisa = True
         FornecedorToolStripTextBox.Text = ""
         CodigoDeBarraToolStripTextBox.Text = ""
+        limpandoPesquisa = False
     End Sub
     Private Sub FornecedorToolStripTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles FornecedorToolStripTextBox.TextChanged
+        If limpandoPesquisa Then Exit Sub
+        limpandoPesquisa = True
         CodigoDeBarraToolStripTextBox.Text = ""
         ProdutoToolStripTextBox.Text = ""
+        limpandoPesquisa = False
     End Sub
 
     Private Sub FormpetshopListProd_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
