@@ -9,7 +9,7 @@ Public Class FormvendedoresCadastro
             acao = FormvendedoresListagem.acao
         Catch ex As Exception
 
-            MsgBox(ex.ToString, MsgBoxStyle.YesNo + MsgBoxStyle.AbortRetryIgnore, "Erro ao pegar código do registro ou ação")
+            MsgBox(ex.ToString, MsgBoxStyle.Critical, "Erro ao pegar código do registro ou ação")
             Me.Close()
 
         End Try
@@ -23,17 +23,21 @@ Public Class FormvendedoresCadastro
 
     Private Sub PreencherCampos()
         If strValorCodRegistro <> "" Then
+            Dim acessoSQL As ClasseOleDb = Nothing
             Try
                 Dim sql As String = "SELECT * FROM vendedores WHERE id_assinante = " & Id_do_Assinante & " AND Codigo_Vendedor = " & strValorCodRegistro
-                Dim acessoSQL As New ClasseOleDb
+                acessoSQL = New ClasseOleDb
 
                 acessoSQL.Abrir()
                 acessoSQL.AtivaRdrRegistro(sql)
                 acessoSQL.rdrRegistro.Read()
                 VendedorTextBox.Text = acessoSQL.rdrRegistro.Item("Vendedor").ToString
-                acessoSQL.Fechar()
             Catch ex As Exception
                 MsgBox(ex.ToString, , "Erro ao carregar campos")
+            Finally
+                If acessoSQL IsNot Nothing Then
+                    acessoSQL.Fechar()
+                End If
             End Try
 
         End If
