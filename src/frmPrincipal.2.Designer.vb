@@ -1187,7 +1187,7 @@ Partial Class frmPrincipal
         '
         Me.AgendasToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CompromissosToolStripMenuItem, Me.HoraMarcadaToolStripMenuItem, Me.AgConsVacRetToolStripMenuItem, Me.TelefonesToolStripMenuItem, Me.LinksToolStripMenuItem, Me.CastraçõesToolStripMenuItem})
         Me.AgendasToolStripMenuItem.Name = "AgendasToolStripMenuItem"
-        Me.AgendasToolStripMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) Or System.Windows.Forms.Keys.H), System.Windows.Forms.Keys)
+        Me.AgendasToolStripMenuItem.ShortcutKeys = System.Windows.Forms.Keys.None
         Me.AgendasToolStripMenuItem.Size = New System.Drawing.Size(65, 20)
         Me.AgendasToolStripMenuItem.Text = "A&gendas"
         '
