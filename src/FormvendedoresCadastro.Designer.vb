@@ -78,6 +78,7 @@ Partial Class FormvendedoresCadastro
         Me.Codigo_VacinaTextBox.Name = "Codigo_VacinaTextBox"
         Me.Codigo_VacinaTextBox.Size = New System.Drawing.Size(43, 20)
         Me.Codigo_VacinaTextBox.TabIndex = 13
+        Me.Codigo_VacinaTextBox.TabStop = False
         '
         'FormvendedoresCadastro
         '
