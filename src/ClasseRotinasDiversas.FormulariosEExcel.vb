@@ -223,7 +223,6 @@ Partial Public Class ClasseRotinasDiversas
             End If
             comsql.Fechar()
         Catch ex As Exception
-            If Not comsql.rdrRegistro.IsClosed Then comsql.rdrRegistro.Close()
             comsql.Fechar()
             MsgBox(ex.ToString)
         End Try

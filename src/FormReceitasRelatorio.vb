@@ -40,7 +40,7 @@ Public Class FormReceitasRelatorio
                 End With
 
             Catch ex As Exception
-                MessageBox.Show(ex.Message)
+                MsgBox(ex.Message)
 
             End Try
         ElseIf ToolStripComboBox1.Text = "Clientes Não Identificados" Then
@@ -59,7 +59,7 @@ Public Class FormReceitasRelatorio
                 End With
 
             Catch ex As Exception
-                MessageBox.Show(ex.Message)
+                MsgBox(ex.Message)
 
             End Try
         Else
@@ -79,7 +79,7 @@ Public Class FormReceitasRelatorio
                 End With
 
             Catch ex As Exception
-                MessageBox.Show(ex.Message)
+                MsgBox(ex.Message)
 
             End Try
         End If

@@ -846,7 +846,6 @@ Partial Public Class FormSistemaLocal
         sqlinsert = ""
 
         Catch
-            If db.rdrRegistro IsNot Nothing Then db.rdrRegistro.Dispose()
             db.Fechar()
             objWriter.Close()
             Cursor = Cursors.Default
