@@ -152,7 +152,7 @@ Public Class FormPetShopVendas
         i = k
         tl = ListBox1.Items.Count
         If MsgBoxResult.No = MsgBox("Remover " & Item(i) & " R$ " & Preco(i), vbYesNo, "Vendas - Pet Shop") Then Exit Sub
-        For k = i To tl - 1
+        For k = i To tl - 2
             sUnidades(k) = Unidades(k + 1)
             sItem(k) = Item(k + 1)
             sPreco(k) = Preco(k + 1)
@@ -203,7 +203,7 @@ Erro:
     Private Sub Vender()
 
         Try
-            Dim i, unidadesVendidas, saldoEstoque As Integer
+            Dim i, unidadesVendidas As Integer
             Dim aItem As Integer = 0
             Dim CodigoDoItem As String
 
@@ -228,10 +228,8 @@ Erro:
 
             For i = 0 To ListBox1.Items.Count - 1
                 aItem = i
+                ' Val reads the leading number of the padded text, so "2  " gives 2.
                 unidadesVendidas = Val(Unidades(i))
-                ' Uses the stock captured when the row was added, not a fresh read. Val reads the
-                ' leading number of the padded text, so "12 " minus "2  " gives 10.
-                saldoEstoque = Val(Estoque(i)) - unidadesVendidas
                 Texto = Texto & vbNewLine & Mid(ListBox1.Items(i).ToString, 1, 34)
                 Pedido_De_Produtos(i) = ListBox1.Items(i).ToString
                 ' Only rows with an item code touch the petshop stock and relat_vendas tables.
@@ -239,11 +237,12 @@ Erro:
                 If Codigo(i) <> Nothing Then
                     If Codigo(i).Length > 0 Then
                         ' Each write sits in its own Try, so a failed statement does not stop the
-                        ' remaining statements or rows.
+                        ' remaining statements or rows. The units come off the stock as it is now,
+                        ' so two rows of the same product both count.
                         Try
-                            odDados.ComandoSQL = "UPDATE petshop SET estoque = @estoque WHERE id_assinante = " & Id_do_Assinante & " AND CODIGO_ITEM  = @codigo"
+                            odDados.ComandoSQL = "UPDATE petshop SET estoque = estoque - @vendidas WHERE id_assinante = " & Id_do_Assinante & " AND CODIGO_ITEM  = @codigo"
                             odDados.CriaComandoSQL()
-                            odDados.AdicionaParametros("@estoque", saldoEstoque)
+                            odDados.AdicionaParametros("@vendidas", unidadesVendidas)
                             odDados.AdicionaParametros("@codigo", Codigo(i))
                             If odDados.ExecutaSQL = False Then MsgBox("Falha ao salvar dados no pet shop")
                         Catch ex As Exception
@@ -563,8 +562,9 @@ Erro:
     End Sub
 
     ''' <summary>
-    ''' Reloads the product table and reallocates every row array to the current product count. A
-    ''' read error on a column leaves that cell empty and moves on.
+    ''' Reloads the product table and resizes every row array to the current product count,
+    ''' keeping the rows already in the list. A read error on a column leaves that cell empty and
+    ''' moves on.
     ''' </summary>
     Private Sub CarregaVetores()
 
@@ -582,14 +582,14 @@ Erro:
 
             ' Column 6 and one extra row are allocated beyond what the read loop fills.
             ReDim Produtos(0 To np, 0 To 6)
-            ReDim Unidades(0 To np)
-            ReDim Item(0 To np)
-            ReDim Preco(0 To np)
-            ReDim Parcial(0 To np)
-            ReDim SubTotal(0 To np)
-            ReDim Estoque(0 To np)
-            ReDim Codigo(0 To np)
-            ReDim xCodigo_Item(0 To np)
+            ReDim Preserve Unidades(0 To np)
+            ReDim Preserve Item(0 To np)
+            ReDim Preserve Preco(0 To np)
+            ReDim Preserve Parcial(0 To np)
+            ReDim Preserve SubTotal(0 To np)
+            ReDim Preserve Estoque(0 To np)
+            ReDim Preserve Codigo(0 To np)
+            ReDim Preserve xCodigo_Item(0 To np)
 
             odDados.AtivaRdrRegistro(comandoSelect)
             For j = 0 To np - 1
@@ -708,8 +708,8 @@ Erro:
     End Sub
 
     ''' <summary>
-    ''' CarregaVetores rereads Produtos so the stock shown for later picks includes this sale. Its
-    ''' ReDim also reallocates all the row arrays.
+    ''' CarregaVetores rereads Produtos so the stock shown for later picks includes this sale. The
+    ''' rows still in the list keep their entries in the row arrays.
     ''' </summary>
     Private Sub BtnVender_Click(sender As System.Object, e As System.EventArgs) Handles BtnVender.Click
         Vender()

@@ -280,7 +280,7 @@ Public Class PetShopTestes
     ' ---- Regras ----
 
     <Fact>
-    Public Sub RemoverUmaLinhaAntesDeVenderRefazOTotalEBaixaSoOsItensQueFicam()
+    Public Sub RemoverUmaLinhaRepetirUmProdutoERecusarAntesDeVenderBaixaOEstoqueCerto()
         Dim a As Long = Produto("Areia Linha", "8201", "10,00", 10)
         Dim b As Long = Produto("Bebedouro Linha", "8202", "20,00", 10)
         Dim c As Long = Produto("Comedouro Linha", "8203", "5,00", 10)
@@ -290,14 +290,18 @@ Public Class PetShopTestes
                         Item(venda, "Areia Linha", "1")
                         Item(venda, "Bebedouro Linha", "2")
                         Item(venda, "Comedouro Linha", "3")
+                        Item(venda, "Areia Linha", "4")
                         venda.ListBox1.SelectedIndex = 1
                         venda.ToolStripButtonEXCLUIR.PerformClick()
-                        Assert.Equal(2, venda.ListBox1.Items.Count)
-                        Assert.Equal(25.0, CDbl(venda.TextBoxTOTAL.Text))
+                        Assert.Equal(3, venda.ListBox1.Items.Count)
+                        Assert.Equal(65.0, CDbl(venda.TextBoxTOTAL.Text))
+                        'Recusada a primeira vez, a lista fica e a venda seguinte baixa os mesmos itens
+                        Tela.ResponderMensagem(DialogResult.No)
+                        venda.BtnVender.PerformClick()
                         venda.BtnVender.PerformClick()
                         venda.Close()
                     End Sub)
-        Assert.Equal({"9", "10", "7"}, {Estoque(a), Estoque(b), Estoque(c)})
+        Assert.Equal({"5", "10", "7"}, {Estoque(a), Estoque(b), Estoque(c)})
     End Sub
 
     <Fact>
