@@ -181,7 +181,11 @@ Public Class FormAnimaisListagemGeral
         strSQL += " ORDER BY clientes.NomeCompleto, animais.NomeAnimal"
 
         ' Puts the finished query text on the clipboard, replacing whatever the user had copied.
-        Clipboard.SetText(strSQL)
+        ' A clipboard held by another program does not stop the search.
+        Try
+            Clipboard.SetText(strSQL)
+        Catch ex As Exception
+        End Try
 
         Dim ClasseDados As New ClasseOleDb
         DataGridView1.DataSource = ClasseDados.RetornaTable(strSQL)

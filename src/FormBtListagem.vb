@@ -136,6 +136,8 @@ Public Class FormBtListagem
                     mensagem = "Agenda do período de " & objClasseDiversas.DesinverteData(vMatriz(0)) & " a " & objClasseDiversas.DesinverteData(vMatriz(1)) & "."
                 Case "a"
                     SelAno = True
+                    vMatriz(0) = Mid(strSelecionarPor, 2, 4) & "0101"
+                    vMatriz(1) = Mid(strSelecionarPor, 2, 4) & "1231"
                     mensagem = "Agenda do período de " & objClasseDiversas.DesinverteData(Mid(strSelecionarPor, 2, 4) & "0101") & " a " & objClasseDiversas.DesinverteData(Mid(strSelecionarPor, 2, 4) & "1231") & "."
             End Select
 
@@ -152,7 +154,11 @@ Public Class FormBtListagem
             End Try
         End If
         strComando = strComando & "ORDER BY bthorarios.Data, bthorarios.Hora "
-        Clipboard.SetText(strComando)
+        ' A clipboard held by another program does not stop the list.
+        Try
+            Clipboard.SetText(strComando)
+        Catch ex As Exception
+        End Try
         Dim oAbre As New ClasseOleDb
         oAbre.Abrir()
         DataGridView1.DataSource = oAbre.RetornaTable(strComando)
@@ -909,10 +915,10 @@ Public Class FormBtListagem
             TipoData = Mid(strSelecionarPor, 1, 1)
             strData = Mid(strSelecionarPor, 2, 8)
 
-            ' The suffix is carried over only when it is exactly two characters; otherwise the
-            ' next period loads unfiltered.
-            If strSelecionarPor.Length = 11 Then
-                strComplemento = Mid(strSelecionarPor, 10, 2)
+            ' The owner or groomer suffix, marker and code of any length, is carried over to the
+            ' next period.
+            If strSelecionarPor.Length > 9 Then
+                strComplemento = Mid(strSelecionarPor, 10)
             End If
 
             DataSelecionada = objRotinasDiversas.DesinverteData(strData)
@@ -1128,6 +1134,8 @@ Public Class FormBtListagem
                     mensagem = "Agenda do período de " & objRotinas.DesinverteData(vMatriz(0)) & " a " & objRotinas.DesinverteData(vMatriz(1)) & "."
                 Case "a"
                     SelAno = True
+                    vMatriz(0) = Mid(strSelecionarPor, 2, 4) & "0101"
+                    vMatriz(1) = Mid(strSelecionarPor, 2, 4) & "1231"
                     mensagem = "Agenda do período de " & objRotinas.DesinverteData(Mid(strSelecionarPor, 2, 4) & "0101") & " a " & objRotinas.DesinverteData(Mid(strSelecionarPor, 2, 4) & "1231") & "."
             End Select
 

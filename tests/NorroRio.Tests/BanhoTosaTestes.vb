@@ -108,6 +108,9 @@ Public Class BanhoTosaTestes
         Dim segunda As Date = Proximo(DayOfWeek.Monday, 3)
         If segunda.Month <> segunda.AddDays(1).Month Then segunda = segunda.AddDays(7)
         Dim nome As String = "AG" & Unico()
+        'Códigos de proprietário de dois algarismos
+        Do While CLng(Dono("DONO " & nome)) < 9
+        Loop
         Dim a As String() = Poodle(nome)
         Dim outro As String() = Poodle("OUTRO" & nome)
         Dim t1 As String = Tosador("Ana " & nome)
@@ -139,6 +142,8 @@ Public Class BanhoTosaTestes
                           Selecionar(lista, segunda, Sub(s) s.btnProprietario.PerformClick())
                           Assert.Equal({"OUTRO" & nome}, Linhas(lista.DataGridView1, 2))
                           Assert.StartsWith("Selecionado: DONO OUTRO" & nome, Mensagem(lista))
+                          Clicar(lista, "btnProximo")
+                          Assert.Equal({"OUTRO" & nome}, Linhas(lista.DataGridView1, 2))
                           Clicar(lista, "btnHoje")
                           Assert.Equal(Today.ToShortDateString, lista.LabelData.Text)
                           lista.Close()
