@@ -322,8 +322,9 @@ Public Class ClasseOleDb
         ' SQL. Only pass names such as those in Pastas and the Campos arrays.
         AtivaRdrRegistro("SELECT MAX(" & id & ") FROM " & tabela)
         rdrRegistro.Read()
-        ' The text is converted to Integer. For example, a highest id of 41 returns "42".
-        IdMaior = rdrRegistro.Item(0).ToString
+        ' The text is converted to Integer. For example, a highest id of 41 returns "42", and an
+        ' empty table, whose MAX is NULL, returns "1".
+        IdMaior = Val(rdrRegistro.Item(0).ToString)
         rdrRegistro.Dispose()
         IdMaior = IdMaior + 1
         Proximo_Maior_Id = IdMaior.ToString
@@ -336,7 +337,7 @@ Public Class ClasseOleDb
         Dim IdMaior As Integer
         AtivaRdrRegistro("SELECT MAX(" & id & ") FROM " & tabela)
         rdrRegistro.Read()
-        IdMaior = rdrRegistro.Item(0).ToString
+        IdMaior = Val(rdrRegistro.Item(0).ToString)
         rdrRegistro.Dispose()
         Maior_Id = IdMaior.ToString
     End Function
