@@ -175,8 +175,9 @@ Partial Public Class FormAnimaisCadastro
                 Dim response As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
                 Dim responseStream As Stream = response.GetResponseStream()
                 Using reader As StreamReader = New StreamReader(responseStream)
-                    ' Peek returns -1 at the end of the FTP listing stream.
-                    Do Until reader.Peek() = -1
+                    ' EndOfStream waits for the next network read, so a listing that arrives in
+                    ' several reads is read to its end.
+                    Do Until reader.EndOfStream
                         FileName = reader.ReadLine()
                         ' Every attachment name starts with the animal code, as set in
                         ' InserirAnexo, so the listing is filtered by that prefix.
