@@ -1097,9 +1097,9 @@ Public Class FormBtListagem
     Private Sub btnFinanceiro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFinanceiro.Click
         Dim objRotinas As New ClasseRotinasDiversas
         Dim strComando As String
-        ' Credito is stored as text; dots are stripped before MySQL sums it, and only paid rows
-        ' count.
-        strComando = "SELECT SUM(REPLACE(bthorarios.Credito,'.', '')) AS total FROM bthorarios INNER JOIN animais ON (bthorarios.Codigo_Animal = animais.Codigo_Animal) INNER JOIN clientes ON (animais.Codigo_Proprietario = clientes.Codigo_Proprietario) INNER JOIN tosadores ON (bthorarios.Codigo_Tosador = tosadores.Codigo_Tosador) WHERE animais.id_assinante = " & Id_do_Assinante & " AND bthorarios.Pago = 'S' "
+        ' Credito is stored as text such as 1.250,50; dots are stripped and the decimal comma
+        ' becomes a point before MySQL sums it, and only paid rows count.
+        strComando = "SELECT SUM(REPLACE(REPLACE(bthorarios.Credito,'.', ''), ',', '.')) AS total FROM bthorarios INNER JOIN animais ON (bthorarios.Codigo_Animal = animais.Codigo_Animal) INNER JOIN clientes ON (animais.Codigo_Proprietario = clientes.Codigo_Proprietario) INNER JOIN tosadores ON (bthorarios.Codigo_Tosador = tosadores.Codigo_Tosador) WHERE animais.id_assinante = " & Id_do_Assinante & " AND bthorarios.Pago = 'S' "
         Dim Total As String = "0"
         Dim vMatriz(2) As String
         SelTosador = False

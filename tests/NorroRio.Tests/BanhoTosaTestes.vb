@@ -289,6 +289,7 @@ Public Class BanhoTosaTestes
         Dim t As String = Tosador("Edu " & nome)
         Horario(a, t, dia, "09:00", "50,00", "S", transporte:="S")
         Horario(Poodle("SEGUNDO" & nome, DonoComum()), t, dia, "10:00", "30,00", "S")
+        Horario(Poodle("CENTAVOS" & nome, DonoComum()), t, dia.AddDays(2), "10:00", "12,50", "S")
         Banco.Executa("INSERT INTO btlembretes (id_assinante, Data, Lembrete, Despesa) VALUES (@p0, @p1, 'Luvas', '20')", ModuleVG.Id_do_Assinante, dia.ToString("yyyyMMdd"))
         Dim antes As Integer = Planilhas.Length
         NaTela(Sub()
@@ -305,6 +306,9 @@ Public Class BanhoTosaTestes
                           lista.btnFinanceiro.PerformClick()
                           Assert.Equal("Total: " & FormatCurrency(80, 2), Tela.Mensagens.Last)
                           lista.btnExcel.PerformClick()
+                          Selecionar(lista, dia.AddDays(2))
+                          lista.btnFinanceiro.PerformClick()
+                          Assert.Equal("Total: " & FormatCurrency(12.5, 2), Tela.Mensagens.Last)
                           lista.Close()
                       End Sub)
         Dim relatorio As String = Impresso("RelatBTd" & dia.ToString("yyyyMMdd") & ".rtf")
