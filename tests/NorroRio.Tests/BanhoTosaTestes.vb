@@ -108,8 +108,8 @@ Public Class BanhoTosaTestes
         Dim segunda As Date = Proximo(DayOfWeek.Monday, 3)
         If segunda.Month <> segunda.AddDays(1).Month Then segunda = segunda.AddDays(7)
         Dim nome As String = "AG" & Unico()
-        'Códigos de proprietário de dois algarismos
-        Do While CLng(Dono("DONO " & nome)) < 9
+        'Os proprietários do teste com códigos de dois algarismos
+        Do While CLng(Dono("SEM ANIMAL " & nome)) < 9
         Loop
         Dim a As String() = Poodle(nome)
         Dim outro As String() = Poodle("OUTRO" & nome)
